@@ -1,0 +1,101 @@
+using System;
+using System.Runtime.InteropServices;
+
+namespace VALVIREX
+{
+
+	public class Finance_class : IDisposable
+	{
+		public Special_Multiplicator_class SP;
+
+		public int Method;
+
+		public double Operating_Net;
+
+		public double Required_rate_of_return;
+
+		public double Operating_Net_GrowingCoef;
+
+		public double Net_Capitalization_Factor;
+
+		public WACC_class WACC;
+
+		public Finance_class()
+		{
+			WACC = new WACC_class();
+			Method = 3;
+			Operating_Net = 0.0;
+			Required_rate_of_return = 6.0;
+			Operating_Net_GrowingCoef = 2.0;
+			Net_Capitalization_Factor = 1.0;
+		}
+
+		private void ReleaseMembers()
+		{
+			WACC_class wACC_class = WACC;
+			if (wACC_class != null)
+			{
+				wACC_class.Dispose();
+			}
+		}
+
+		public double Dividend_Yield_Method()
+		{
+			double result;
+			// Rates are percents: defaults (6 - 2)/100 = 0.04, so Operating_Net 100 gives 2500.
+			double num = (Required_rate_of_return - Operating_Net_GrowingCoef) / 100.0;
+			if (Module1.abs(num) > 1E-25)
+			{
+				result = Operating_Net / num;
+			}
+			else
+			{
+				result = 9999.0;
+			}
+			return result;
+		}
+
+		public double Net_Capitalization_Method()
+		{
+			double num = Operating_Net * Net_Capitalization_Factor;
+			return num;
+		}
+
+		public double Cash_Flow_Method()
+		{
+			int num2;
+			double result;
+			double num = 1.0 + SP.Calc_Rent / 100.0;
+			result = 0.0;
+			num2 = 1;
+			// SP is not set by the constructor and must be assigned first. A Calc_Time below 1
+			// returns 0.
+			while (num2 <= SP.Calc_Time)
+			{
+				// Operating_Net / num is the same every period; only the Module1.bai term is
+				// discounted by num to the power of the year.
+				result += Operating_Net / num + Module1.bai(Operating_Net, SP.Calc_Rent, Operating_Net_GrowingCoef) / Module1.pow(num, num2);
+				num2 = checked(num2 + 1);
+			}
+			double num3 = result;
+			return num3;
+		}
+
+		protected virtual void Dispose([MarshalAs(UnmanagedType.U1)] bool A_0)
+		{
+			if (!A_0)
+			{
+				return;
+			}
+			ReleaseMembers();
+
+		}
+
+		public void Dispose()
+		{
+			Dispose(true);
+			GC.SuppressFinalize(this);
+		}
+
+	}
+}

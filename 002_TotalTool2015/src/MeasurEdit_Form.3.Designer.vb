@@ -1,0 +1,52 @@
+Partial Class MeasurEdit_Form
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents IndataMenu_PeakPower_El_Int_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents IndataMenu_PeakPower_El_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PowerLabel_121 As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_PeakPower_Heat_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents IndataMenu_Energy_El_int_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Energy_El_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Energy_Heat_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Energy_El_Int_ConsLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Energy_El_ConsLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Energy_Heat_ConsLabel As System.Windows.Forms.Label
+    Friend WithEvents Label52 As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Energy_Heat_ConLabel As System.Windows.Forms.Label
+    Friend WithEvents Energy_Annual_Head As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Energy_El_Int_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents IndataMenu_Energy_El_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label55 As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Energy_Heat_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CostPanel As System.Windows.Forms.Panel
+    Friend WithEvents IndataMenu_PeakCost_Water_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents Label30 As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_PeakCost_Water_ConsLabel As System.Windows.Forms.Label
+    Friend WithEvents Cost_Peak_Head As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_PeakCost_Water_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents IndataMenu_Cost_Water_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_PeakCost_Cool_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Cost_Water_ConsLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_PeakCost_El_Int_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Cost_Water_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents IndataMenu_PeakCost_El_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_PeakCost_Heat_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_PeakCost_Cool_ConsLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_PeakCost_El_Int_ConsLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_PeakCost_El_ConsLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_PeakCost_Heat_ConsLabel As System.Windows.Forms.Label
+    Friend WithEvents PowerLabel_223 As System.Windows.Forms.Label
+    Friend WithEvents PowerLabel_222 As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_PeakCost_Cool_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents IndataMenu_PeakCost_El_Int_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents IndataMenu_PeakCost_El_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PowerLabel_221 As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_PeakCost_Heat_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents IndataMenu_Cost_Cool_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Cost_El_Int_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Cost_El_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Cost_Heat_RateLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Cost_Cool_ConsLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Cost_El_Int_ConsLabel As System.Windows.Forms.Label
+    Friend WithEvents IndataMenu_Cost_El_ConsLabel As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,4 @@
+Partial Public Class STform
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,63 @@
+Partial Class STform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PropertyValue_AdvancedSettings_Ok_Button As System.Windows.Forms.Button
+    Friend WithEvents GrowingCoef_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents GrowingCoef_Label As System.Windows.Forms.Label
+    Friend WithEvents Required_rate_of_return_Label As System.Windows.Forms.Label
+    Friend WithEvents Required_rate_of_return_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents HelpToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents AboutToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Net_Capitalization_Factor__TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Net_Capitalization_Factor_Label As System.Windows.Forms.Label
+    Friend WithEvents AllThreeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents Building_value_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Building_value_Label As System.Windows.Forms.Label
+    Friend WithEvents Building_value_Sort_Label As System.Windows.Forms.Label
+    Friend WithEvents Data_Grid As System.Windows.Forms.DataGridView
+    Friend WithEvents Currency_Panel As System.Windows.Forms.Panel
+    Friend WithEvents Spicial_TextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents Spicial_Label12 As System.Windows.Forms.Label
+    Friend WithEvents Spicial_TextBox11 As System.Windows.Forms.TextBox
+    Friend WithEvents Spicial_Label11 As System.Windows.Forms.Label
+    Friend WithEvents Spicial_CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Spicial_TextBox2 As System.Windows.Forms.TextBox
+    Friend WithEvents Spicial_Label2 As System.Windows.Forms.Label
+    Friend WithEvents Spicial_TextBox1 As System.Windows.Forms.TextBox
+    Friend WithEvents Spicial_Label1 As System.Windows.Forms.Label
+    Friend WithEvents Spicial_CheckBox1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Spicial_Label As System.Windows.Forms.Label
+    Friend WithEvents Currency_cancel As System.Windows.Forms.Button
+    Friend WithEvents Currency_ok As System.Windows.Forms.Button
+    Friend WithEvents Currency_TextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Currency_Label As System.Windows.Forms.Label
+    Friend WithEvents Data_Grid_Break As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn26 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn27 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn28 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn30 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents FirstPanel As System.Windows.Forms.Panel
+    Friend WithEvents UpdateGraph_CheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents Export_DataSheet_Excel As System.Windows.Forms.Button
+    Friend WithEvents Regret_Button As System.Windows.Forms.Button
+    Friend WithEvents AddRow_Button As System.Windows.Forms.Button
+    Friend WithEvents Down_Button As System.Windows.Forms.Button
+    Friend WithEvents Up_Button As System.Windows.Forms.Button
+    Friend WithEvents Multiplikator_Panel As System.Windows.Forms.Panel
+    Friend WithEvents Multiplikator_Value_8 As System.Windows.Forms.RadioButton
+    Friend WithEvents Multiplikator_Value_7 As System.Windows.Forms.RadioButton
+    Friend WithEvents Multiplikator_Value_6 As System.Windows.Forms.RadioButton
+
+End Class
