@@ -3,7 +3,6 @@ using System.Windows.Forms;
 using System.Drawing.Drawing2D;
 using System.Data.OleDb;
 using System.Security.Cryptography;
-using std;  
 
 namespace VALVIREX {
 	/// <summary>
@@ -184,11 +183,11 @@ namespace VALVIREX {
         //--------------------------------------------------------
         //--------------------------------------------------------
         //--------------------------------------------------------
-        public unsafe void Read(am* SavingFile) {
+        public unsafe void Read(void* SavingFile) {
 			
         }
         //--------------------------------------------------------
-        public unsafe void Save(an* SavingFile) {
+        public unsafe void Save(void* SavingFile) {
 			
         }
         //--------------------------------------------------------

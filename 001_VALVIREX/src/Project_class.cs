@@ -139,10 +139,10 @@ namespace VALVIREX
 		public string Calced_LCC;
 		public int Type;
 
-		public ValueType[] FixPlace;
-		public ValueType[] FixPlaceNr;
-		public ValueType[] Enabled;
-		public ValueType[] MeasureNo;
+		public bool[] FixPlace;
+		public int[] FixPlaceNr;
+		public bool[] Enabled;
+		public int[] MeasureNo;
 
 		public string[] MeasureName;
 		public Saving[] Saving_Total;
@@ -159,10 +159,10 @@ namespace VALVIREX
 		public CostValue[] Saving_Aux_PowerCost_After; //Power cost after
 
 		public CostValue[] Investment;
-		public ValueType[] LifeTime;
-		public ValueType[] Text_dx;
-		public ValueType[] Text_dy;
-		public ValueType[] Text_dxdy_auto;
+		public double[] LifeTime;
+		public double[] Text_dx;
+		public double[] Text_dy;
+		public bool[] Text_dxdy_auto;
 
 		public ResultClass[] Result;
 		public LCC_Class[] LCC;
@@ -192,6 +192,15 @@ namespace VALVIREX
 		/// SetNumber. SetSp and SetIndex run last because they touch every slot.
 		/// </summary>
 		public Project_class()
+		{
+			Reset();
+		}
+
+		/// <summary>
+		/// Restores the defaults of a new project; every per-measure slot is made anew, so slot 998
+		/// holds no deleted measure afterwards.
+		/// </summary>
+		public void Reset()
 		{
 			int Dim_nr;
 
@@ -315,10 +324,10 @@ namespace VALVIREX
 			// Dim_nr is reused as the highest index, so the arrays are sized Dim_nr + 1.
 			Dim_nr = 1000;
 
-			FixPlace = new ValueType[Dim_nr + 1];
-			FixPlaceNr = new ValueType[Dim_nr + 1];
-			Enabled = new ValueType[Dim_nr + 1];
-			MeasureNo = new ValueType[Dim_nr + 1];
+			FixPlace = new bool[Dim_nr + 1];
+			FixPlaceNr = new int[Dim_nr + 1];
+			Enabled = new bool[Dim_nr + 1];
+			MeasureNo = new int[Dim_nr + 1];
 			MeasureName = new string[Dim_nr + 1];
 			Saving_Total = new Saving[Dim_nr + 1];
 			Saving_Total_Power = new Saving[Dim_nr + 1];
@@ -333,10 +342,10 @@ namespace VALVIREX
 			Saving_Aux_PowerCost = new CostValue[Dim_nr + 1];
 			Saving_Aux_PowerCost_After = new CostValue[Dim_nr + 1];
 			Investment = new CostValue[Dim_nr + 1];
-			LifeTime = new ValueType[Dim_nr + 1];
-			Text_dx = new ValueType[Dim_nr + 1];
-			Text_dy = new ValueType[Dim_nr + 1];
-			Text_dxdy_auto = new ValueType[Dim_nr + 1];
+			LifeTime = new double[Dim_nr + 1];
+			Text_dx = new double[Dim_nr + 1];
+			Text_dy = new double[Dim_nr + 1];
+			Text_dxdy_auto = new bool[Dim_nr + 1];
 
 			Result = new ResultClass[Dim_nr + 1];
 			LCC = new LCC_Class[Dim_nr + 1];
@@ -749,9 +758,25 @@ namespace VALVIREX
 			SetPriceInt();
 		}
 
+		// PLACEHOLDER ([files], [report])
+		public void SaveData(string FileName) { }
+		public void ReadData(string FileName) { }
+		public bool SaveReportData(string FileName) { return false; }
+		public bool ReadReportData(string FileName) { return false; }
+
+		/// <summary>
+		/// Like SetPrice, the entered price divided by 1000 becomes each saving's PowerPrice.
+		/// </summary>
 		public void SetPowerPrice(double Price_Heat_, double Price_El_, double Price_Water_, double Price_Cool_)
 		{
-
+			for (int i = 0; i <= 1000; i++)
+			{
+				Saving_Heat[i].PowerPrice = Price_Heat_ / 1000.0;
+				Saving_El[i].PowerPrice = Price_El_ / 1000.0;
+				Saving_El_Int[i].PowerPrice = Price_El_ / 1000.0;
+				Saving_Water[i].PowerPrice = Price_Water_ / 1000.0;
+				Saving_Cool[i].PowerPrice = Price_Cool_ / 1000.0;
+			}
 		}
 
 		/// <summary>
@@ -3142,29 +3167,28 @@ namespace VALVIREX
 		}
 
 		/// <summary>
-		/// Enabled and the other ValueType arrays hold boxed values, so swapping the boxes swaps
-		/// the values.
+		/// Swaps the two values of Enabled or another per-measure array.
 		/// </summary>
-		public void SwitchBool(ValueType[] Array, int No_1, int No_2)
+		public void SwitchBool(bool[] Array, int No_1, int No_2)
 		{
-			ValueType X = null;
+			bool X;
 			X = Array[No_1];
 			Array[No_1] = Array[No_2];
 			Array[No_2] = X;
 		}
 
-		public void SwitchInt(ValueType[] Array, int No_1, int No_2)
+		public void SwitchInt(int[] Array, int No_1, int No_2)
 		{
-			ValueType X = null;
+			int X;
 			X = Array[No_1];
 			Array[No_1] = Array[No_2];
 			Array[No_2] = X;
 
 		}
 
-		public void SwitchDouble(ValueType[] Array, int No_1, int No_2)
+		public void SwitchDouble(double[] Array, int No_1, int No_2)
 		{
-			ValueType X = null;
+			double X;
 			X = Array[No_1];
 			Array[No_1] = Array[No_2];
 			Array[No_2] = X;
@@ -3250,6 +3274,31 @@ namespace VALVIREX
 				NoMeasures = NoMeasures - 1;
 
 			}
+		}
+
+		/// <summary>
+		/// Brings the measure held in slot 998 back to the place it was deleted from; false when
+		/// there is none.
+		/// </summary>
+		public bool ReDeleteMeasure()
+		{
+			if (!ReDeleteMeasure_Possible())
+			{
+				return false;
+			}
+			int Place = Math.Min(MeasureNo[998], NoMeasures + 1);
+			NoMeasures = NoMeasures + 1;
+			SwitchMeasure(998, NoMeasures);
+			for (int i = NoMeasures; i > Place; i--)
+			{
+				SwitchMeasure(i - 1, i);
+			}
+			for (int i = 1; i <= NoMeasures; i++)
+			{
+				MeasureNo[i] = i;
+			}
+			MeasureNo[998] = 0;
+			return true;
 		}
 
 		/// <summary>

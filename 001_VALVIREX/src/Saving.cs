@@ -3,7 +3,6 @@ using System.Windows.Forms;
 using System.Drawing.Drawing2D;
 using System.Data.OleDb;
 using System.Security.Cryptography;
-using std;
 
 namespace VALVIREX {
 	/// <summary>

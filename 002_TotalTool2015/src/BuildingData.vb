@@ -464,10 +464,10 @@ Public Class BuildingData
         '
         'Temporary
         '
-        Dim CP As VALVIREX.CostValue = GP.Saving_Water(0).Cost()
-        Dim CPA As VALVIREX.CostValue = GP.Saving_Water(0).Cost_After()
-        Dim EP As VALVIREX.EnergyValue = GP.Saving_Water(0).Energy()
-        Dim EPA As VALVIREX.EnergyValue = GP.Saving_Water(0).Energy_After()
+        Dim CP As VALVIREX.CostValue = GP.Saving_Water(0).Cost
+        Dim CPA As VALVIREX.CostValue = GP.Saving_Water(0).Cost_After
+        Dim EP As VALVIREX.EnergyValue = GP.Saving_Water(0).Energy
+        Dim EPA As VALVIREX.EnergyValue = GP.Saving_Water(0).Energy_After
 
         GP.SetNumber(GP.NoMeasures)
         STForm.Enabled = True       'Låser upp CSS-planverk så ändringar kan göras i CSS-planverket

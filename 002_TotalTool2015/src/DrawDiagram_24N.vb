@@ -298,4 +298,9 @@ Module DrawDiagram_24N
 #End Region
 
 
+    ''' <summary>
+    ''' PLACEHOLDER: the total-concept graph ([graphs]).
+    ''' </summary>
+    Public Sub DrawDiag_24N(ByVal PB As PictureBox, ByVal Mode As Integer, ByVal BackColor As Color)
+    End Sub
 End Module

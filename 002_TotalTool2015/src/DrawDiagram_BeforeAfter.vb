@@ -104,4 +104,7 @@ Module DrawDiagram_BeforeAfter
     Friend Height_C(54) As Unit_Class
     Private StaplesIndex(1001) As Integer
     Private NoOfStaples As Integer
+    Public Sub DrawDiag_BeforeAfter(ByVal PB As PictureBox, ByVal Mode As Integer, ByVal BackColor As Color)
+        ' PLACEHOLDER ([graphs])
+    End Sub
 End Module

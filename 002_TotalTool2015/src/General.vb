@@ -296,7 +296,7 @@ Module General
             Case "SPLITELENABLED"
                 GP.SplitElEnabled = EuroVal_Boolean(Value)
             Case "WATERENABLED"
-                GP.CoolEnabled = EuroVal_Boolean(Value)
+                GP.WaterEnabled = EuroVal_Boolean(Value)
             Case "ENERGY_AS_INPUT"
                 GP.Energy_As_Input = EuroVal_Boolean(Value)
 
@@ -338,7 +338,7 @@ Module General
         FilStream.Write("<POWERENABLED>" & GP.PowerEnabled.ToString & "</>" & vbCrLf)
         FilStream.Write("<COOLENABLED>" & GP.CoolEnabled.ToString & "</>" & vbCrLf)
         FilStream.Write("<SPLITELENABLED>" & GP.SplitElEnabled.ToString & "</>" & vbCrLf)
-        FilStream.Write("<WATERENABLED>" & GP.CoolEnabled.ToString & "</>" & vbCrLf)
+        FilStream.Write("<WATERENABLED>" & GP.WaterEnabled.ToString & "</>" & vbCrLf)
         FilStream.Write("<ENERGY_AS_INPUT>" & GP.Energy_As_Input.ToString & "</>" & vbCrLf)
 
 

@@ -239,7 +239,7 @@ Partial Public Class Indata_Form
             Multiplikator_E_Value_8.Visible = False
         End If
         Multiplikator_E_Cancel.Visible = True
-        Select Case P.InvestmentCost_SortIndex
+        Select Case GP.SpecialMulti.Sort_Investment_Index
             Case Is = 1
                 Multiplikator_E_Value_1.Checked = True
             Case Is = 2
@@ -289,7 +289,7 @@ Partial Public Class Indata_Form
         ' index to write.
         Multiplikator_Mode = Mode
 
-        Select Case P.InvestmentCost_SortIndex
+        Select Case GP.SpecialMulti.Sort_Investment_Index
             Case Is = 0
                 Multiplikator_Value_0.Checked = True
             Case Is = 1
@@ -315,13 +315,13 @@ Partial Public Class Indata_Form
                 Multiplikator_Label.Text = "Sort for saving"
         End Select
 
-        ' The option labels are rebuilt from P.Currency each time, so a changed currency shows up
+        ' The option labels are rebuilt from GP.Currency each time, so a changed currency shows up
         ' on the next opening.
-        Multiplikator_Value_0.Text = P.Currency
-        Multiplikator_Value_1.Text = "k" & P.Currency
-        Multiplikator_Value_2.Text = "M" & P.Currency
-        Multiplikator_Value_3.Text = P.Currency & " / m²"
-        Multiplikator_Value_4.Text = "k" & P.Currency & " / m²"
+        Multiplikator_Value_0.Text = GP.Currency
+        Multiplikator_Value_1.Text = "k" & GP.Currency
+        Multiplikator_Value_2.Text = "M" & GP.Currency
+        Multiplikator_Value_3.Text = GP.Currency & " / m²"
+        Multiplikator_Value_4.Text = "k" & GP.Currency & " / m²"
     End Sub
 
     ''' <summary>
@@ -330,25 +330,25 @@ Partial Public Class Indata_Form
     ''' </summary>
     Private Sub Multiplikator_Ok_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Multiplikator_Ok.Click
         If Multiplikator_Mode = 1 Then
-            If Multiplikator_Value_0.Checked Then P.InvestmentCost_SortIndex = 0
-            If Multiplikator_Value_1.Checked Then P.InvestmentCost_SortIndex = 1
-            If Multiplikator_Value_2.Checked Then P.InvestmentCost_SortIndex = 2
-            If Multiplikator_Value_3.Checked Then P.InvestmentCost_SortIndex = 3
-            If Multiplikator_Value_4.Checked Then P.InvestmentCost_SortIndex = 4
-            If Multiplikator_Value_5.Checked Then P.InvestmentCost_SortIndex = 5
-            If Multiplikator_Value_6.Checked Then P.InvestmentCost_SortIndex = 6
-            If Multiplikator_Value_7.Checked Then P.InvestmentCost_SortIndex = 7
-            If Multiplikator_Value_8.Checked Then P.InvestmentCost_SortIndex = 8
+            If Multiplikator_Value_0.Checked Then GP.SpecialMulti.Sort_Investment_Index = 0
+            If Multiplikator_Value_1.Checked Then GP.SpecialMulti.Sort_Investment_Index = 1
+            If Multiplikator_Value_2.Checked Then GP.SpecialMulti.Sort_Investment_Index = 2
+            If Multiplikator_Value_3.Checked Then GP.SpecialMulti.Sort_Investment_Index = 3
+            If Multiplikator_Value_4.Checked Then GP.SpecialMulti.Sort_Investment_Index = 4
+            If Multiplikator_Value_5.Checked Then GP.SpecialMulti.Sort_Investment_Index = 5
+            If Multiplikator_Value_6.Checked Then GP.SpecialMulti.Sort_Investment_Index = 6
+            If Multiplikator_Value_7.Checked Then GP.SpecialMulti.Sort_Investment_Index = 7
+            If Multiplikator_Value_8.Checked Then GP.SpecialMulti.Sort_Investment_Index = 8
         Else
-            If Multiplikator_Value_0.Checked Then P.SavingCost_SortIndex = 0
-            If Multiplikator_Value_1.Checked Then P.SavingCost_SortIndex = 1
-            If Multiplikator_Value_2.Checked Then P.SavingCost_SortIndex = 2
-            If Multiplikator_Value_3.Checked Then P.SavingCost_SortIndex = 3
-            If Multiplikator_Value_4.Checked Then P.SavingCost_SortIndex = 4
-            If Multiplikator_Value_5.Checked Then P.SavingCost_SortIndex = 5
-            If Multiplikator_Value_6.Checked Then P.SavingCost_SortIndex = 6
-            If Multiplikator_Value_7.Checked Then P.SavingCost_SortIndex = 7
-            If Multiplikator_Value_8.Checked Then P.SavingCost_SortIndex = 8
+            If Multiplikator_Value_0.Checked Then GP.SpecialMulti.Sort_Savingcost_Index = 0
+            If Multiplikator_Value_1.Checked Then GP.SpecialMulti.Sort_Savingcost_Index = 1
+            If Multiplikator_Value_2.Checked Then GP.SpecialMulti.Sort_Savingcost_Index = 2
+            If Multiplikator_Value_3.Checked Then GP.SpecialMulti.Sort_Savingcost_Index = 3
+            If Multiplikator_Value_4.Checked Then GP.SpecialMulti.Sort_Savingcost_Index = 4
+            If Multiplikator_Value_5.Checked Then GP.SpecialMulti.Sort_Savingcost_Index = 5
+            If Multiplikator_Value_6.Checked Then GP.SpecialMulti.Sort_Savingcost_Index = 6
+            If Multiplikator_Value_7.Checked Then GP.SpecialMulti.Sort_Savingcost_Index = 7
+            If Multiplikator_Value_8.Checked Then GP.SpecialMulti.Sort_Savingcost_Index = 8
         End If
         ' Flags unsaved changes and redraws the headers before the panel closes.
         ChangedData = True
@@ -487,5 +487,89 @@ Partial Public Class Indata_Form
 
     Private Sub EnergyToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles EnergyToolStripMenuItem1.Click
         Select_Multiplikator_E(1)
+    End Sub
+
+    ''' <summary>
+    ''' Mode only picks the caption: 1 for energy, 2 for cost. Any other value leaves the label
+    ''' unchanged.
+    ''' </summary>
+    Public Sub Select_Multiplikator_E(ByVal Mode As Integer)
+        If GP.SpecialMulti.Enabled_1 Then
+            Multiplikator_E_Value_5.Visible = True
+            Multiplikator_E_Value_5.Text = GP.SpecialMulti.Name_1 & "Wh" & " (" & GP.SpecialMulti.Value_1 & ")"
+            Multiplikator_E_Value_6.Visible = True
+            Multiplikator_E_Value_6.Text = GP.SpecialMulti.Name_1 & "Wh/m²" & " (" & GP.SpecialMulti.Value_1 & ")"
+        Else
+            Multiplikator_E_Value_5.Visible = False
+            Multiplikator_E_Value_6.Visible = False
+            ' Turning off the first special multiplier also turns off the second, so the second
+            ' can only be active while the first is; the checkbox handlers on the settings panel
+            ' keep the same rule.
+            GP.SpecialMulti.Enabled_2 = False
+        End If
+        If GP.SpecialMulti.Enabled_2 Then
+            Multiplikator_E_Value_7.Visible = True
+            Multiplikator_E_Value_7.Text = GP.SpecialMulti.Name_2 & "Wh" & " (" & GP.SpecialMulti.Value_2 & ")"
+            Multiplikator_E_Value_8.Visible = True
+            Multiplikator_E_Value_8.Text = GP.SpecialMulti.Name_2 & "Wh/m²" & " (" & GP.SpecialMulti.Value_2 & ")"
+        Else
+            Multiplikator_E_Value_7.Visible = False
+            Multiplikator_E_Value_8.Visible = False
+        End If
+        ' Cancel is hidden only when the stored index points at a disabled special unit. The panel
+        ' then falls back to option 1 (kWh), and Ok has to be pressed so the stored index is
+        ' rewritten.
+        Multiplikator_E_Cancel.Visible = True
+        ' Only indices 1 to 8 open the panel. Any other value, 0 included, shows the message and
+        ' returns before the panel is made visible.
+        Select Case GP.SpecialMulti.Sort_Energy_Index
+            Case 1
+                Multiplikator_E_Value_1.Checked = True
+            Case 2
+                Multiplikator_E_Value_2.Checked = True
+            Case 3
+                Multiplikator_E_Value_3.Checked = True
+            Case 4
+                Multiplikator_E_Value_4.Checked = True
+            Case 5
+                If GP.SpecialMulti.Enabled_1 Then
+                    Multiplikator_E_Value_5.Checked = True
+                Else
+                    Multiplikator_E_Value_1.Checked = True
+                    Multiplikator_E_Cancel.Visible = False
+                End If
+            Case 6
+                If GP.SpecialMulti.Enabled_1 Then
+                    Multiplikator_E_Value_6.Checked = True
+                Else
+                    Multiplikator_E_Value_1.Checked = True
+                    Multiplikator_E_Cancel.Visible = False
+                End If
+            Case 7
+                If GP.SpecialMulti.Enabled_2 Then
+                    Multiplikator_E_Value_7.Checked = True
+                Else
+                    Multiplikator_E_Value_1.Checked = True
+                    Multiplikator_E_Cancel.Visible = False
+                End If
+            Case 8
+                If GP.SpecialMulti.Enabled_2 Then
+                    Multiplikator_E_Value_8.Checked = True
+                Else
+                    Multiplikator_E_Value_1.Checked = True
+                    Multiplikator_E_Cancel.Visible = False
+                End If
+            Case Else
+                MsgBox("Wrong index in set investment sort!")
+                Exit Sub
+        End Select
+
+        Multiplikator_E_Panel.Visible = True
+        Select Case Mode
+            Case 1
+                Multiplikator_Label.Text = "Sort for energy"
+            Case 2
+                Multiplikator_Label.Text = "Sort for cost"
+        End Select
     End Sub
 End Class

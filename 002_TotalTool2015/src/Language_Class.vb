@@ -171,7 +171,7 @@ Public Class Language_Class
                 Parts_1(PartsNoOf_1) = New Language_1_Class
                 Parts_1(PartsNoOf_1).ReadFile(Me, LCase(part1))
                 Key1 = Parts_1(PartsNoOf_1).TextKeys(1)
-                Page1 = Parts_1(PartsNoOf_1).Part(1)
+                Page1 = Parts_1(PartsNoOf_1).TextBas(1)
 
                 part1 = GetTag()
             Loop
@@ -194,7 +194,7 @@ Public Class Language_Class
                 Parts_2(PartsNoOf_2) = New Language_1_Class
                 Parts_2(PartsNoOf_2).ReadFile(Me, LCase(part1))
                 Key1 = Parts_2(PartsNoOf_2).TextKeys(1)
-                Page1 = Parts_2(PartsNoOf_2).Part(1)
+                Page1 = Parts_2(PartsNoOf_2).TextBas(1)
 
                 part1 = GetTag()
             Loop
@@ -223,9 +223,9 @@ Public Class Language_Class
                             End If
                         Next
                         Key1 = Parts_1(Index).TextKeys(1)
-                        Page1 = Parts_1(Index).Part(1)
+                        Page1 = Parts_1(Index).TextBas(1)
                         'add key if not in English
-                        If Found = False Then Parts_1(Index).AddNew(Parts_2(x0).TextKeys(x2), Parts_2(x0).Part(x2))
+                        If Found = False Then Parts_1(Index).AddNew(Parts_2(x0).TextKeys(x2), Parts_2(x0).TextBas(x2))
                     Next x2
                     'Add Data to English
                     Parts_2(x0).Copy(Parts_1(Index))
@@ -238,7 +238,7 @@ Public Class Language_Class
             For y1 = 1 To PartsNoOf_2
                 fe.Write("<" + Parts_2(y1).Name + ">" + vbNewLine)
                 For y2 = 1 To Parts_2(y1).TextNoOf
-                    fe.Write("<" + Parts_2(y1).TextKeys(y2) + ">" + Parts_2(y1).Part(y2) + "</" + ">" + vbNewLine)
+                    fe.Write("<" + Parts_2(y1).TextKeys(y2) + ">" + Parts_2(y1).TextBas(y2) + "</" + ">" + vbNewLine)
                 Next y2
                 fe.Write("</object>" + vbNewLine)
                 ' Write a break section.

@@ -266,7 +266,7 @@ Public Class LibraryForm
                             SameAs(k) = i & "-" & j & "-" & h
                             k += 1
                             If CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).SubCategoriesNrOf > 0 Then
-                                For l = 0 To CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).SubCategoriesNrOf - 1
+                                For l As Integer = 0 To CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).SubCategoriesNrOf - 1
                                     Categori_Panel_1_SameAs_ComboBox.Items.Add(CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).Namn & " - " & CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).SubCategories(l).Namn)
                                     SameAs(k) = i & "-" & j & "-" & h & "-" & l
                                     k += 1

@@ -129,7 +129,7 @@ Partial Public Class MeasurEdit_Form
         ' The prompt shows the 1-based measure number. Only Yes (6) deletes it.
         Dim So As Integer = MsgBox(L.Text(Me, "Do you want to delete row no") & " " & ActualRowToEdit, vbYesNo, L.Text(Me, "Ta bort"))
         If So = 6 Then
-            GP.DeleteMeasureNo(ActualRowToEdit)
+            GP.DeleteMeasure(ActualRowToEdit)
             STform.DrawData()
             Me.Close()
         End If

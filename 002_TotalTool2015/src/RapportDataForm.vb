@@ -452,4 +452,7 @@ Public Class RapportDataForm
             Button3_Click(sender, e)
         End If
     End Sub
+    Public Sub ToWord()
+        ' PLACEHOLDER ([report])
+    End Sub
 End Class

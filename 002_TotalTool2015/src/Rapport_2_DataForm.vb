@@ -860,4 +860,7 @@ Public Class Rapport_2_DataForm
     Private Sub BBR_VE_TextChanged(sender As Object, e As EventArgs) Handles BBR_VE.TextChanged
         Call print_sum_electricity()
     End Sub
+    Public Sub ToWord()
+        ' PLACEHOLDER ([report])
+    End Sub
 End Class

@@ -396,4 +396,19 @@ Partial Public Class STform
 
 #End Region
 
+
+    ''' <summary>
+    ''' Breaks Text into at most MaxRows lines, each no wider than Width in Font, at its spaces.
+    ''' </summary>
+    Public Function SplitTextInRows(ByVal Text As String, ByVal Width As Double, ByVal MaxRows As Integer, ByVal Font As Font) As String
+        Dim Rows As New List(Of String)
+        For Each Word In Split(Trim(Text), " ")
+            If Rows.Count > 0 AndAlso (Rows.Count = MaxRows Or TextRenderer.MeasureText(Rows(Rows.Count - 1) & " " & Word, Font).Width <= Width) Then
+                Rows(Rows.Count - 1) &= " " & Word
+            Else
+                Rows.Add(Word)
+            End If
+        Next
+        Return Join(Rows.ToArray, vbCrLf)
+    End Function
 End Class

@@ -517,9 +517,9 @@ Partial Public Class STform
         Dim TextPosition_Temp As System.Drawing.Point = New Point
         Showdemandrentline_CheckBox.Checked = GO.DemandRentDraw
         RentFont_Temp = StoredFont(RentLines.Font, 1)
-        RentFontColor_Temp = Color.FromArgb(RentLines.Font.Color)
+        RentFontColor_Temp = System.Drawing.Color.FromArgb(RentLines.Font.Color)
         RentLines_Font_Label.ForeColor = RentFontColor_Temp
-        RentLines_LineType_ComboBox.BackColor = Color.Ivory
+        RentLines_LineType_ComboBox.BackColor = System.Drawing.Color.Ivory
         RentLines_LineType_ComboBox.Enabled = True
         RentLines_LineType_ComboBox.Visible = True
         RentLines_LineType_ComboBox.FlatStyle = FlatStyle.Standard

@@ -467,7 +467,7 @@ Partial Public Class STform
     End Sub
 
     Private Sub NationalSettingsToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles NationalSettingsToolStripMenuItem.Click
-        NationalSettings.Show()
+        NationalSettingsToolStripMenuItem_Click(sender, e)
     End Sub
 
     Private Sub prn_PrintPage(sender As System.Object, e As System.Drawing.Printing.PrintPageEventArgs)

@@ -360,11 +360,11 @@ Partial Public Class STform
             ' blank.
             Select Case Me.DiagramType
                 Case 1
-                    DrawDiagram_24N.DrawDiag_24N(TempPictureBox, 2, Color.White)
+                    DrawDiagram_24N.DrawDiag_24N(TempPictureBox, 2, System.Drawing.Color.White)
                 Case 2
-                    DrawDiagram_BeforeAfter.DrawDiag_BeforeAfter(TempPictureBox, 2, Color.White)
+                    DrawDiagram_BeforeAfter.DrawDiag_BeforeAfter(TempPictureBox, 2, System.Drawing.Color.White)
                 Case 3
-                    DrawDiagram_BeforeAfter.DrawDiag_BeforeAfter(TempPictureBox, 2, Color.White)
+                    DrawDiagram_BeforeAfter.DrawDiag_BeforeAfter(TempPictureBox, 2, System.Drawing.Color.White)
             End Select
             ' The diagram is drawn into a picture box that is never shown, then copied to the
             ' bitmap.
@@ -392,7 +392,7 @@ Partial Public Class STform
         Dim shoose As Integer
         shoose = MsgBox(L.Text(Me, "Do you want to delete measure no") & " " & ActualRowToEdit, MsgBoxStyle.YesNo, L.Text(Me, "Delete"))
         If shoose = MsgBoxResult.Yes Then
-            GP.DeleteMeasureNo(ActualRowToEdit)
+            GP.DeleteMeasure(ActualRowToEdit)
             DrawData()
         End If
         ' Runs whether or not the user confirmed the deletion. It keeps ActualRowToEdit within the

@@ -381,7 +381,7 @@ Partial Class STform
         Me.Controls.Add(Me.Multiplikator_Panel)
         Me.Controls.Add(Me.Data_Grid_Break)
         Me.Controls.Add(Me.Data_Grid)
-        Me.Controls.Add(Me.Belok_PictureBox)
+        Me.Controls.Add(Me.Norvevio_PictureBox)
         Me.Controls.Add(Me.MenuStrip1)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MainMenuStrip = Me.MenuStrip1
@@ -422,7 +422,7 @@ Partial Class STform
         Me.PrintGraph_Panel.ResumeLayout(False)
         CType(Me.EU_Picture, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.PB, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.Belok_PictureBox, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.Norvevio_PictureBox, System.ComponentModel.ISupportInitialize).EndInit()
         Me.NewMeasure_Panel.ResumeLayout(False)
         Me.NewMeasure_Panel.PerformLayout()
         Me.ExtraLinePanel.ResumeLayout(False)

@@ -47,7 +47,7 @@ Partial Public Class STform
 
 
         httpclient = New Net.WebClient
-        AddHandler httpclient.DownloadFileCompleted, AddressOf httpclient_downloadcompleted
+        AddHandler httpclient.DownloadFileCompleted, AddressOf Downloaded
         httpclient.DownloadFileAsync(New Uri("https://www.totaltool-updates.example/totaltool_2_setup.exe"), S & "\totaltool_2_setup.exe")
 
 
@@ -346,7 +346,7 @@ Partial Public Class STform
             .UseColumnTextForButtonValue = True
             .AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
             .FlatStyle = FlatStyle.Standard
-            .CellTemplate.Style.BackColor = Color.Honeydew
+            .CellTemplate.Style.BackColor = System.Drawing.Color.Honeydew
             .DisplayIndex = 17
             .SortMode = DataGridViewColumnSortMode.NotSortable
 
@@ -487,7 +487,7 @@ Partial Public Class STform
             .UseColumnTextForButtonValue = True
             .AutoSizeMode = DataGridViewAutoSizeColumnMode.DisplayedCells
             .FlatStyle = FlatStyle.Standard
-            .CellTemplate.Style.BackColor = Color.Honeydew
+            .CellTemplate.Style.BackColor = System.Drawing.Color.Honeydew
             .DisplayIndex = 17
             .SortMode = DataGridViewColumnSortMode.NotSortable
 
@@ -555,7 +555,7 @@ Partial Public Class STform
     End Sub
 
     Public Sub STform_Resize_Do()
-        Dim Factor As New SizeF, Location As New Point
+        Dim Factor As New SizeF, Location As New System.Drawing.Point
 
         Select Case Style
             Case 0

@@ -213,7 +213,7 @@ Partial Public Class STform
     End Sub
     Private Sub CopyToolStripMenuItem_Click(sender As Object, e As EventArgs)
         Dim atextt As String
-        DrawDiagram_24N.DrawDiag_24N(PB, 2, Color.AntiqueWhite)
+        DrawDiagram_24N.DrawDiag_24N(PB, 2, System.Drawing.Color.AntiqueWhite)
         atextt = L.UText(Me, "Cliboard contains : ")
         ' The message lists which formats the clipboard holds after drawing, so the user can see
         ' what a paste will offer.
@@ -286,12 +286,12 @@ Partial Public Class STform
             RentLines_DataGridView.Rows(i - 1).Cells(2).Value = RentLines.Line(i).Enable
             RentLines_DataGridView.Rows(i - 1).Cells(3).Value = RentLines.Line(i).DrawText
             RentLines_DataGridView.Rows(i - 1).Cells(4).Value = RentLines.Line(i).Demand
-            RentLines_DataGridView.Rows(i - 1).Cells(5).Style.BackColor = Color.FromArgb(RentLines.Line(i).Color)
+            RentLines_DataGridView.Rows(i - 1).Cells(5).Style.BackColor = System.Drawing.Color.FromArgb(RentLines.Line(i).Color)
             RentLines_DataGridView.Rows(i - 1).Cells(6).Value = RentLines.Line(i).Label_dX
             RentLines_DataGridView.Rows(i - 1).Cells(7).Value = RentLines.Line(i).Label_dY
         Next i
         RentLines_Font_Label.Text = RentLines.Font.FontName & " , " & L.Text(Me, "size") & " :" & RentLines.Font.Size
-        RentLines_Font_Label.ForeColor = Color.FromArgb(RentLines.Font.Color)
+        RentLines_Font_Label.ForeColor = System.Drawing.Color.FromArgb(RentLines.Font.Color)
     End Sub
 
     Private Sub RentLines_Ok_Button_Click(sender As Object, e As EventArgs) Handles RentLines_Ok_Button.Click

@@ -302,7 +302,7 @@ Partial Public Class STform
 
             CurvCorrection_Temp_ActIndex = Curve_Uniqe_ComboBox.SelectedIndex + 1
             'mark background
-            Curve_Panel.BackColor = Color.Khaki
+            Curve_Panel.BackColor = System.Drawing.Color.Khaki
             Curve_Label.Text = L.UText(Me, "Uniqe settings for") & " " & GP.MeasureName(CurvCorrection_Temp_ActIndex)
             CurvCorrection_Temp(CurvCorrection_Temp_ActIndex) = GP.Curvetype.Correction_Temp(CurvCorrection_Temp_ActIndex)
 
@@ -443,7 +443,7 @@ Partial Public Class STform
             Header_Adjustment_X_TextBox.Text = "0"
             Header_Adjustment_Y_TextBox.Text = "0"
 
-            Header_FontColor_Temp = Color.FromArgb(GP.View.Header.Stdfont.Color)
+            Header_FontColor_Temp = System.Drawing.Color.FromArgb(GP.View.Header.Stdfont.Color)
 
             Header_Font_Ex_Label.ForeColor = Header_FontColor_Temp
             Header_Font_Ex_Label.Text = Header_Font_Temp.Name & " , " & L.Text(Me, "size") & " :" & Header_Font_Temp.Size
@@ -462,7 +462,7 @@ Partial Public Class STform
             Scale_Investment_Font_Temp = StoredFont(GP.View.Investment.Stdfont, 1)
             Scale_Investment_Adjustment_X_TextBox.Text = "0"
             Scale_Investment_Adjustment_Y_TextBox.Text = "0"
-            Scale_Investment_FontColor_Temp = Color.FromArgb(GP.View.Investment.Stdfont.Color)
+            Scale_Investment_FontColor_Temp = System.Drawing.Color.FromArgb(GP.View.Investment.Stdfont.Color)
 
             Scale_Investment_Font_Ex_Label.ForeColor = Scale_Investment_FontColor_Temp
             Scale_Investment_Font_Ex_Label.Text = Scale_Investment_Font_Temp.Name & " , " & L.Text(Me, "size") & " :" & Scale_Investment_Font_Temp.Size
@@ -480,7 +480,7 @@ Partial Public Class STform
             Scale_Saving_Font_Temp = StoredFont(GP.View.Saving.Stdfont, 1)
             Scale_Saving_Adjustment_X_TextBox.Text = "0"
             Scale_Saving_Adjustment_Y_TextBox.Text = "0"
-            Scale_Saving_FontColor_Temp = Color.FromArgb(GP.View.Saving.Stdfont.Color)
+            Scale_Saving_FontColor_Temp = System.Drawing.Color.FromArgb(GP.View.Saving.Stdfont.Color)
 
             Scale_Saving_Font_Ex_Label.ForeColor = Scale_Saving_FontColor_Temp
             Scale_Saving_Font_Ex_Label.Text = Scale_Saving_Font_Temp.Name & " , " & L.Text(Me, "size") & " :" & Scale_Saving_Font_Temp.Size
