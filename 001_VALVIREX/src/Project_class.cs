@@ -562,6 +562,8 @@ namespace VALVIREX
 			this.Saving_Cool[ToItem].Copy(Saving_Cool[FromItem]);
 			this.Saving_Aux_Cost[ToItem].SetFrom(Saving_Aux_Cost[FromItem]);
 			this.Saving_Aux_Cost_After[ToItem].SetFrom(Saving_Aux_Cost_After[FromItem]);
+			this.Saving_Aux_PowerCost[ToItem].SetFrom(Saving_Aux_PowerCost[FromItem]);
+			this.Saving_Aux_PowerCost_After[ToItem].SetFrom(Saving_Aux_PowerCost_After[FromItem]);
 
 			this.Investment[ToItem].SetFrom(Investment[FromItem]);
 			this.LifeTime[ToItem] = LifeTime[FromItem];
@@ -844,6 +846,8 @@ namespace VALVIREX
 
 			Saving_Aux_Cost[No].ClearResult();
 			Saving_Aux_Cost_After[No].ClearResult();
+			Saving_Aux_PowerCost[No].ClearResult();
+			Saving_Aux_PowerCost_After[No].ClearResult();
 
 			Saving_Total[No].ClearResult();
 			Saving_Total_Energy[No].ClearResult();
@@ -973,11 +977,11 @@ namespace VALVIREX
 						}
 						else
 						{
-							if (PowerPrice[4] < LevelAfter)
+							if (LevelAfter <= PowerPrice[4])
 							{
 								res = (LevelBefore - PowerPrice[5]) * PowerPrice[3];
 								res = res + (PowerPrice[5] - PowerPrice[4]) * PowerPrice[2];
-								res = res + (Saving - LevelBefore - PowerPrice[4]) * PowerPrice[1];
+								res = res + (PowerPrice[4] - LevelAfter) * PowerPrice[1];
 							}
 							else
 							{
@@ -1044,11 +1048,11 @@ namespace VALVIREX
 						{
 							if (PowerPrice[4] < LevelAfter)
 							{
-								res = PowerPrice[3] - PowerPrice[1];
+								res = PowerPrice[3] - PowerPrice[2];
 							}
 							else
 							{
-								res = PowerPrice[3] - PowerPrice[2];
+								res = PowerPrice[3] - PowerPrice[1];
 							}
 						}
 					}
@@ -2769,8 +2773,8 @@ namespace VALVIREX
 				}
 				else
 				{
-					Saving_El[Start].PowerCost.Result = 0;
-					Saving_El_Int[Start].PowerCost.Result = 0;
+					Saving_El[Start].PowerCost_After.Result = 0;
+					Saving_El_Int[Start].PowerCost_After.Result = 0;
 
 				}
 			}
@@ -3980,7 +3984,7 @@ namespace VALVIREX
 					GetSortOfPower_ = "W/m²";
 					break;
 				case 4:
-					GetSortOfPower_ = "kh/m²";
+					GetSortOfPower_ = "kW/m²";
 					break;
 				case 5:
 					GetSortOfPower_ = SpecialMulti.Name_1 + "W";
@@ -3995,7 +3999,7 @@ namespace VALVIREX
 					GetSortOfPower_ = SpecialMulti.Name_2 + "W/m²";
 					break;
 				case 9:
-					GetSortOfPower_ = "Mh/m²";
+					GetSortOfPower_ = "MW/m²";
 					break;
 				case 10:
 					GetSortOfPower_ = "GW";
