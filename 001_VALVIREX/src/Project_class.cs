@@ -759,8 +759,347 @@ namespace VALVIREX
 		}
 
 		// PLACEHOLDER ([files], [report])
-		public void SaveData(string FileName) { }
-		public void ReadData(string FileName) { }
+		/// <summary>
+		/// Writes the project as the program's other text files are written, one
+		/// "&lt;Tag&gt;value&lt;/&gt;" line per input, the name first as &lt;Project&gt; (where
+		/// General.GetInfoFromProjectFile_Tag looks for it). Numbers are written with a point
+		/// whatever the machine's decimal sign. What SetNumber recomputes is not written.
+		/// </summary>
+		public void SaveData(string FileName)
+		{
+			ReadTags = null;
+			using (SavingFile = new System.IO.StreamWriter(FileName))
+			{
+				AllTags();
+			}
+		}
+
+		/// <summary>
+		/// Starts from a new project, so an input that the file lacks keeps its default. The
+		/// results are left for SetNumber.
+		/// </summary>
+		public void ReadData(string FileName)
+		{
+			ReadTags = new System.Collections.Generic.Dictionary<string, string>(StringComparer.OrdinalIgnoreCase);
+			foreach (string Line in System.IO.File.ReadAllLines(FileName))
+			{
+				int End = Line.IndexOf('>');
+				if (Line.StartsWith("<") && Line.EndsWith("</>") && End + 4 <= Line.Length)
+				{
+					ReadTags[Line.Substring(1, End - 1)] = Line.Substring(End + 1, Line.Length - End - 4);
+				}
+			}
+			Reset();
+			AllTags();
+		}
+
+		private System.IO.StreamWriter SavingFile;
+		private System.Collections.Generic.Dictionary<string, string> ReadTags;
+
+		/// <summary>
+		/// Saving (ReadTags null), writes Value under Key and returns it; reading, returns the
+		/// value read under Key, or Value when the file has none. So AllTags serves both ways.
+		/// </summary>
+		private string Tag(string Key, string Value)
+		{
+			if (ReadTags == null)
+			{
+				SavingFile.Write("<" + Key + ">" + Value + "</>\r\n");
+			}
+			else if (ReadTags.ContainsKey(Key))
+			{
+				return ReadTags[Key];
+			}
+			return Value;
+		}
+
+		private double Tag(string Key, double Value)
+		{
+			string Text = Tag(Key, Value.ToString("R", System.Globalization.CultureInfo.InvariantCulture));
+			return ReadTags == null ? Value : double.Parse(Text, System.Globalization.CultureInfo.InvariantCulture);
+		}
+
+		private int Tag(string Key, int Value)
+		{
+			return (int)Tag(Key, (double)Value);
+		}
+
+		private bool Tag(string Key, bool Value)
+		{
+			return Tag(Key, Value.ToString()) == bool.TrueString;
+		}
+
+		private void Tag(string Key, FontClass X)
+		{
+			X.FontName = Tag(Key + "_FontName", X.FontName);
+			X.Size = Tag(Key + "_Size", X.Size);
+			X.Bold = Tag(Key + "_Bold", X.Bold);
+			X.Italic = Tag(Key + "_Italic", X.Italic);
+			X.Underline = Tag(Key + "_Underline", X.Underline);
+			X.Strikeout = Tag(Key + "_Strikeout", X.Strikeout);
+			X.Color = Tag(Key + "_Color", X.Color);
+		}
+
+		/// <summary>
+		/// The text is kept as entered, since the table shows it and the graphs read it.
+		/// </summary>
+		private void Tag(string Key, CostValue X)
+		{
+			X.Result = Tag(Key, X.Result);
+			X.Text = Tag(Key + "_Text", X.Text);
+		}
+
+		private void Tag(string Key, EnergyValue X)
+		{
+			X.Result = Tag(Key, X.Result);
+			X.Text = Tag(Key + "_Text", X.Text);
+		}
+
+		private void Tag(string Key, Saving X)
+		{
+			X.InputType = Tag(Key + "_InputType", X.InputType);
+			X.PowerInputType = Tag(Key + "_PowerInputType", X.PowerInputType);
+			X.Index = Tag(Key + "_Index", X.Index);
+			X.PowerIndex = Tag(Key + "_PowerIndex", X.PowerIndex);
+			X.Price = Tag(Key + "_Price", X.Price);
+			X.PowerPrice = Tag(Key + "_PowerPrice", X.PowerPrice);
+			Tag(Key + "_Cost", X.Cost);
+			Tag(Key + "_Energy", X.Energy);
+			Tag(Key + "_Cost_After", X.Cost_After);
+			Tag(Key + "_Energy_After", X.Energy_After);
+			Tag(Key + "_PowerCost", X.PowerCost);
+			Tag(Key + "_Power", X.Power);
+			Tag(Key + "_PowerCost_After", X.PowerCost_After);
+			Tag(Key + "_Power_After", X.Power_After);
+		}
+
+		private void Tag(string Key, Special_Multiplicator_class X)
+		{
+			X.Sort_Savingcost = Tag(Key + "_Sort_Savingcost", X.Sort_Savingcost);
+			X.Sort_Savingcost_Index = Tag(Key + "_Sort_Savingcost_Index", X.Sort_Savingcost_Index);
+			X.Sort_Energy = Tag(Key + "_Sort_Energy", X.Sort_Energy);
+			X.Sort_Energy_Index = Tag(Key + "_Sort_Energy_Index", X.Sort_Energy_Index);
+			X.Sort_Investment = Tag(Key + "_Sort_Investment", X.Sort_Investment);
+			X.Sort_Investment_Index = Tag(Key + "_Sort_Investment_Index", X.Sort_Investment_Index);
+			X.Sort_Powercost = Tag(Key + "_Sort_Powercost", X.Sort_Powercost);
+			X.Sort_Powercost_Index = Tag(Key + "_Sort_Powercost_Index", X.Sort_Powercost_Index);
+			X.Sort_Power = Tag(Key + "_Sort_Power", X.Sort_Power);
+			X.Sort_Power_Index = Tag(Key + "_Sort_Power_Index", X.Sort_Power_Index);
+			X.Sort_Water = Tag(Key + "_Sort_Water", X.Sort_Water);
+			X.Sort_Water_Index = Tag(Key + "_Sort_Water_Index", X.Sort_Water_Index);
+			X.Enabled_1 = Tag(Key + "_Enabled_1", X.Enabled_1);
+			X.Name_1 = Tag(Key + "_Name_1", X.Name_1);
+			X.Value_1 = Tag(Key + "_Value_1", X.Value_1);
+			X.Enabled_2 = Tag(Key + "_Enabled_2", X.Enabled_2);
+			X.Name_2 = Tag(Key + "_Name_2", X.Name_2);
+			X.Value_2 = Tag(Key + "_Value_2", X.Value_2);
+			X.Calc_Time = Tag(Key + "_Calc_Time", X.Calc_Time);
+			X.Calc_Rent = Tag(Key + "_Calc_Rent", X.Calc_Rent);
+			X.AreaOfBuilding = Tag(Key + "_AreaOfBuilding", X.AreaOfBuilding);
+		}
+
+		private void Tag(string Key, SubViewClass X)
+		{
+			X.Standard = Tag(Key + "_Standard", X.Standard);
+			Tag(Key + "_font", X.font);
+			X.X = Tag(Key + "_X", X.X);
+			X.Y = Tag(Key + "_Y", X.Y);
+			X.AutoScale = Tag(Key + "_AutoScale", X.AutoScale);
+			X.ShowEnergy = Tag(Key + "_ShowEnergy", X.ShowEnergy);
+			X.ClearNotEnabled = Tag(Key + "_ClearNotEnabled", X.ClearNotEnabled);
+			X.ScaleMax = Tag(Key + "_ScaleMax", X.ScaleMax);
+			X.ScaleGrid1 = Tag(Key + "_ScaleGrid1", X.ScaleGrid1);
+			X.ScaleGrid2 = Tag(Key + "_ScaleGrid2", X.ScaleGrid2);
+		}
+
+		private void Tag(string Key, CorrectionType X)
+		{
+			X.Activated = Tag(Key + "_Activated", X.Activated);
+			X.Enabled = Tag(Key + "_Enabled", X.Enabled);
+			X.WriteName = Tag(Key + "_WriteName", X.WriteName);
+			X.WriteNo = Tag(Key + "_WriteNo", X.WriteNo);
+			X.WriteRent = Tag(Key + "_WriteRent", X.WriteRent);
+			X.FontColor = Tag(Key + "_FontColor", X.FontColor);
+			Tag(Key + "_Font", X.Font);
+			X.LineType = Tag(Key + "_LineType", X.LineType);
+			X.LineColor = Tag(Key + "_LineColor", X.LineColor);
+			X.LineWidth = Tag(Key + "_LineWidth", X.LineWidth);
+			X.PointType = Tag(Key + "_PointType", X.PointType);
+			X.PointSize = Tag(Key + "_PointSize", X.PointSize);
+			X.PointColor = Tag(Key + "_PointColor", X.PointColor);
+			X.PointLineWidth = Tag(Key + "_PointLineWidth", X.PointLineWidth);
+			X.PointLineColor = Tag(Key + "_PointLineColor", X.PointLineColor);
+			X.dX = Tag(Key + "_dX", X.dX);
+			X.dY = Tag(Key + "_dY", X.dY);
+		}
+
+		private void Tag(string Key, Extraline X)
+		{
+			X.Width = Tag(Key + "_Width", X.Width);
+			X.Type = Tag(Key + "_Type", X.Type);
+			X.Snap = Tag(Key + "_Snap", X.Snap);
+			X.Color = Tag(Key + "_Color", X.Color);
+			X.Enable = Tag(Key + "_Enable", X.Enable);
+			X.Fullline = Tag(Key + "_Fullline", X.Fullline);
+			X.Investment = Tag(Key + "_Investment", X.Investment);
+			X.Saving = Tag(Key + "_Saving", X.Saving);
+			X.Value = Tag(Key + "_Value", X.Value);
+		}
+
+		/// <summary>
+		/// The one list of a project file's tags, for SaveData and ReadData alike. The counts come
+		/// before the lines and measures that they count.
+		/// </summary>
+		private void AllTags()
+		{
+			Name = Tag("Project", Name);
+			Currency = Tag("Currency", Currency);
+			TIME_0 = Tag("TIME_0", TIME_0);
+			TIME_1 = Tag("TIME_1", TIME_1);
+			TIME_2 = Tag("TIME_2", TIME_2);
+
+			DemandRentAuto = Tag("DemandRentAuto", DemandRentAuto);
+			BuildingValue = Tag("BuildingValue", BuildingValue);
+			Rental_increase = Tag("Rental_increase", Rental_increase);
+			DemandRent = Tag("DemandRent", DemandRent);
+			InflationRate = Tag("InflationRate", InflationRate);
+			EnergyPriceIncrease = Tag("EnergyPriceIncrease", EnergyPriceIncrease);
+			HeatPriceIncrease = Tag("HeatPriceIncrease", HeatPriceIncrease);
+			ElPriceIncrease = Tag("ElPriceIncrease", ElPriceIncrease);
+			CoolPriceIncrease = Tag("CoolPriceIncrease", CoolPriceIncrease);
+			WaterPriceIncrease = Tag("WaterPriceIncrease", WaterPriceIncrease);
+			CostPriceIncrease = Tag("CostPriceIncrease", CostPriceIncrease);
+
+			CoolEnabled = Tag("CoolEnabled", CoolEnabled);
+			PowerEnabled = Tag("PowerEnabled", PowerEnabled);
+			WaterEnabled = Tag("WaterEnabled", WaterEnabled);
+			SplitElEnabled = Tag("SplitElEnabled", SplitElEnabled);
+			Energy_As_Input = Tag("Energy_As_Input", Energy_As_Input);
+
+			Price_Heat = Tag("Price_Heat", Price_Heat);
+			Price_Water = Tag("Price_Water", Price_Water);
+			Price_El = Tag("Price_El", Price_El);
+			Price_Cool = Tag("Price_Cool", Price_Cool);
+			PowerPrice_Compexity = Tag("PowerPrice_Compexity", PowerPrice_Compexity);
+			PowerPrice_System = Tag("PowerPrice_System", PowerPrice_System);
+			for (int i = 0; i <= 5; i++)
+			{
+				PowerPrice_Heat[i] = Tag("PowerPrice_Heat_" + i, PowerPrice_Heat[i]);
+				PowerPrice_Water[i] = Tag("PowerPrice_Water_" + i, PowerPrice_Water[i]);
+				PowerPrice_El[i] = Tag("PowerPrice_El_" + i, PowerPrice_El[i]);
+				PowerPrice_Cool[i] = Tag("PowerPrice_Cool_" + i, PowerPrice_Cool[i]);
+			}
+
+			Property_Three = Tag("Property_Three", Property_Three);
+			BeforeAfter_Three = Tag("BeforeAfter_Three", BeforeAfter_Three);
+			CurveToTexLine = Tag("CurveToTexLine", CurveToTexLine);
+			TextInAlineDist = Tag("TextInAlineDist", TextInAlineDist);
+			TextInAlineDist_Factor = Tag("TextInAlineDist_Factor", TextInAlineDist_Factor);
+			ScaleOf_PropertyValue.IndexMode = Tag("ScaleOf_PropertyValue_IndexMode", ScaleOf_PropertyValue.IndexMode);
+			ScaleOf_BeforeAfter.Cost.IndexMode = Tag("ScaleOf_BeforeAfter_Cost_IndexMode", ScaleOf_BeforeAfter.Cost.IndexMode);
+			ScaleOf_BeforeAfter.Energy.IndexMode = Tag("ScaleOf_BeforeAfter_Energy_IndexMode", ScaleOf_BeforeAfter.Energy.IndexMode);
+
+			FileNameOnGraph = (byte)Tag("FileNameOnGraph", FileNameOnGraph);
+			FullFileNameOnGraph = (byte)Tag("FullFileNameOnGraph", FullFileNameOnGraph);
+			FileNameOnGraph_X_1 = Tag("FileNameOnGraph_X_1", FileNameOnGraph_X_1);
+			FileNameOnGraph_X_2 = Tag("FileNameOnGraph_X_2", FileNameOnGraph_X_2);
+			FileNameOnGraph_X_3 = Tag("FileNameOnGraph_X_3", FileNameOnGraph_X_3);
+			FileNameOnGraph_Y_1 = Tag("FileNameOnGraph_Y_1", FileNameOnGraph_Y_1);
+			FileNameOnGraph_Y_2 = Tag("FileNameOnGraph_Y_2", FileNameOnGraph_Y_2);
+			FileNameOnGraph_Y_3 = Tag("FileNameOnGraph_Y_3", FileNameOnGraph_Y_3);
+			DateOnGraph = (byte)Tag("DateOnGraph", DateOnGraph);
+			DateOnGraph_X_1 = Tag("DateOnGraph_X_1", DateOnGraph_X_1);
+			DateOnGraph_X_2 = Tag("DateOnGraph_X_2", DateOnGraph_X_2);
+			DateOnGraph_X_3 = Tag("DateOnGraph_X_3", DateOnGraph_X_3);
+			DateOnGraph_Y_1 = Tag("DateOnGraph_Y_1", DateOnGraph_Y_1);
+			DateOnGraph_Y_2 = Tag("DateOnGraph_Y_2", DateOnGraph_Y_2);
+			DateOnGraph_Y_3 = Tag("DateOnGraph_Y_3", DateOnGraph_Y_3);
+			TextOnGraph = (byte)Tag("TextOnGraph", TextOnGraph);
+			TextOnGraph_Text = Tag("TextOnGraph_Text", TextOnGraph_Text);
+			TextOnGraph_X_1 = Tag("TextOnGraph_X_1", TextOnGraph_X_1);
+			TextOnGraph_X_2 = Tag("TextOnGraph_X_2", TextOnGraph_X_2);
+			TextOnGraph_X_3 = Tag("TextOnGraph_X_3", TextOnGraph_X_3);
+			TextOnGraph_Y_1 = Tag("TextOnGraph_Y_1", TextOnGraph_Y_1);
+			TextOnGraph_Y_2 = Tag("TextOnGraph_Y_2", TextOnGraph_Y_2);
+			TextOnGraph_Y_3 = Tag("TextOnGraph_Y_3", TextOnGraph_Y_3);
+
+			Tag("SpecialMulti", SpecialMulti);
+			Tag("SpecialMulti_Water", SpecialMulti_Water);
+
+			Tag("View_Header", View.Header);
+			Tag("View_Saving", View.Saving);
+			Tag("View_Investment", View.Investment);
+			Tag("View_BeforeAfter", View.BeforeAfter);
+			Tag("View_BeforeAfterCost", View.BeforeAfterCost);
+			Tag("View_BeforeAfterCat", View.BeforeAfterCat);
+			Tag("View_Property", View.Property);
+			Tag("View_PropertyCat", View.PropertyCat);
+
+			Tag("Curvetype_Std", Curvetype.Std);
+			Tag("Extraline_1", Extraline_1);
+			Tag("Extraline_2", Extraline_2);
+
+			Finance.Method = Tag("Finance_Method", Finance.Method);
+			Finance.Required_rate_of_return = Tag("Finance_Required_rate_of_return", Finance.Required_rate_of_return);
+			Finance.Operating_Net_GrowingCoef = Tag("Finance_Operating_Net_GrowingCoef", Finance.Operating_Net_GrowingCoef);
+			Finance.Net_Capitalization_Factor = Tag("Finance_Net_Capitalization_Factor", Finance.Net_Capitalization_Factor);
+			Finance.WACC.Capital_Equity = Tag("WACC_Capital_Equity", Finance.WACC.Capital_Equity);
+			Finance.WACC.Capital_Dept = Tag("WACC_Capital_Dept", Finance.WACC.Capital_Dept);
+			Finance.WACC.CostOf_Equity = Tag("WACC_CostOf_Equity", Finance.WACC.CostOf_Equity);
+			Finance.WACC.CostOf_Dept = Tag("WACC_CostOf_Dept", Finance.WACC.CostOf_Dept);
+			Finance.WACC.Taxes = Tag("WACC_Taxes", Finance.WACC.Taxes);
+
+			RentLinesStored R = StoredRenteLines;
+			Tag("RentLines_Font", R.Font);
+			R.Style = Tag("RentLines_Style", R.Style);
+			R.No = Tag("RentLines_No", R.No);
+			R.DemandRent = Tag("RentLines_DemandRent", R.DemandRent);
+			R.MaxX = Tag("RentLines_MaxX", R.MaxX);
+			R.MaxY = Tag("RentLines_MaxY", R.MaxY);
+			R.Show_LabelCorrection = Tag("RentLines_Show_LabelCorrection", R.Show_LabelCorrection);
+			R.NoOfRentLines = Tag("RentLines_NoOfRentLines", R.NoOfRentLines);
+			for (int i = 0; i <= R.NoOfRentLines; i++)
+			{
+				string Key = "RentLine_" + i;
+				R.Line[i].No = Tag(Key + "_No", R.Line[i].No);
+				R.Line[i].Width = Tag(Key + "_Width", R.Line[i].Width);
+				R.Line[i].Enable = Tag(Key + "_Enable", R.Line[i].Enable);
+				R.Line[i].Demand = Tag(Key + "_Demand", R.Line[i].Demand);
+				R.Line[i].DrawText = Tag(Key + "_DrawText", R.Line[i].DrawText);
+				R.Line[i].Color = Tag(Key + "_Color", R.Line[i].Color);
+				R.Line[i].Rent = Tag(Key + "_Rent", R.Line[i].Rent);
+				R.Line[i].Label_dX = Tag(Key + "_Label_dX", R.Line[i].Label_dX);
+				R.Line[i].Label_dY = Tag(Key + "_Label_dY", R.Line[i].Label_dY);
+			}
+
+			// Slot 0 holds the present state; 1..NoMeasures the measures.
+			NoMeasures = Tag("NoMeasures", NoMeasures);
+			NoMeasures_Part = Tag("NoMeasures_Part", NoMeasures_Part);
+			for (int i = 0; i <= NoMeasures; i++)
+			{
+				MeasureName[i] = Tag("MeasureName_" + i, MeasureName[i]);
+				MeasureNo[i] = Tag("MeasureNo_" + i, MeasureNo[i]);
+				Enabled[i] = Tag("Enabled_" + i, Enabled[i]);
+				FixPlace[i] = Tag("FixPlace_" + i, FixPlace[i]);
+				FixPlaceNr[i] = Tag("FixPlaceNr_" + i, FixPlaceNr[i]);
+				LifeTime[i] = Tag("LifeTime_" + i, LifeTime[i]);
+				LCC[i].MaintenancePart = Tag("MaintenancePart_" + i, LCC[i].MaintenancePart);
+				Text_dx[i] = Tag("Text_dx_" + i, Text_dx[i]);
+				Text_dy[i] = Tag("Text_dy_" + i, Text_dy[i]);
+				Text_dxdy_auto[i] = Tag("Text_dxdy_auto_" + i, Text_dxdy_auto[i]);
+				Tag("Investment_" + i, Investment[i]);
+				Tag("Saving_Heat_" + i, Saving_Heat[i]);
+				Tag("Saving_El_" + i, Saving_El[i]);
+				Tag("Saving_El_Int_" + i, Saving_El_Int[i]);
+				Tag("Saving_Water_" + i, Saving_Water[i]);
+				Tag("Saving_Cool_" + i, Saving_Cool[i]);
+				Tag("Saving_Aux_Cost_" + i, Saving_Aux_Cost[i]);
+				Tag("Saving_Aux_Cost_After_" + i, Saving_Aux_Cost_After[i]);
+				Tag("Saving_Aux_PowerCost_" + i, Saving_Aux_PowerCost[i]);
+				Tag("Saving_Aux_PowerCost_After_" + i, Saving_Aux_PowerCost_After[i]);
+				Tag("Curvetype_" + i, Curvetype.Correction[i]);
+			}
+		}
 		public bool SaveReportData(string FileName) { return false; }
 		public bool ReadReportData(string FileName) { return false; }
 

@@ -137,6 +137,7 @@ namespace VALVIREX
 		{
 			this.Style = Source.Style;
 			this.No = Source.No;
+			this.DemandRent = Source.DemandRent;
 			this.MaxX = Source.MaxX;
 			this.MaxY = Source.MaxY;
 			this.NoOfRentLines = Source.NoOfRentLines;
