@@ -533,7 +533,7 @@ Module General
             S = TekstV
             k = InStr(S, vbTab)
             I = 1
-            Do While k > 0 And I < 13
+            Do While k > 0 And I < 12
                 Sa(I) = Left(S, k - 1)
                 S = Mid(S, k + 1)
                 k = InStr(S, vbTab)
@@ -656,8 +656,10 @@ Module General
             Case "KrPerKwh_V"
                 ' Prices are divided by 1000, so 0.8 in the file becomes 0.0008.
                 GP.Price_Heat = Val(Replace(S(2), ",", ".")) / 1000
+                GP.SetPriceInt()
             Case "KrPerKwh_El"
                 GP.Price_El = Val(Replace(S(2), ",", ".")) / 1000
+                GP.SetPriceInt()
             Case "TotStart_V"
                 GP.Saving_Heat(0).Set_AfterEnergyValueFromText(Replace(Replace(S(2), ",", "."), ",", MDP))
             Case "TotStart_E"

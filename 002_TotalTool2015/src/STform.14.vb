@@ -173,7 +173,8 @@ Partial Public Class STform
                 Nr = sp(1)
                 file_type = sp(2)
                 D = sp(3)
-                Dim s1 As String = Sin.ReadLine
+                Dim s1 As String = Sin.ReadLine 'the column titles written by the export
+                s1 = Sin.ReadLine
                 'now to read the building information
                 Dim sp2() As String = s1.Split(vbTab)
                 GP.BuildingValue = EuroVal_dbl(sp2(2))
