@@ -761,8 +761,62 @@ namespace VALVIREX
 		// PLACEHOLDER ([files], [report])
 		public void SaveData(string FileName) { }
 		public void ReadData(string FileName) { }
-		public bool SaveReportData(string FileName) { return false; }
-		public bool ReadReportData(string FileName) { return false; }
+		/// <summary>
+		/// A report file holds the line "&lt;report-text&gt;", which File &gt; Load refuses, then one
+		/// "&lt;field&gt;value&lt;/&gt;" line for each of report's fields, in Report.CopyOf's order.
+		/// </summary>
+		static readonly string[] ReportFields = { "property", "propertyowner", "konsults", "buildyear", "typical_using", "description", "indoorclimate", "airquality", "sound_light", "districtheat", "ventilation", "cooling", "groundheat", "controlling", "specenergy_All", "specenergy_FE", "specenergy_HE", "specenergy_HEL", "specenergy_VE", "specenergy_CO", "description_spec", "description_end", "picture_1", "picture_2", "version", "Building_construction_1", "Building_construction_2", "Heating_system", "HVAC_system", "Equipment", "Other_system", "Energy_use" };
+
+		/// <summary>
+		/// Line breaks in a value are written as "$LB$", as the report form's UnCondinatio does, so
+		/// each value stays on its line. False when the file cannot be written.
+		/// </summary>
+		public bool SaveReportData(string FileName)
+		{
+			try
+			{
+				using (System.IO.StreamWriter Writer = new System.IO.StreamWriter(FileName))
+				{
+					Writer.Write("<report-text>\r\n");
+					foreach (string Field in ReportFields)
+					{
+						string Value = (string)typeof(Report).GetField(Field).GetValue(report) ?? "";
+						Value = Value.Replace("\r\n", "$LB$").Replace("\r", "$LB$").Replace("\n", "$LB$");
+						Writer.Write("<" + Field + ">" + Value + "</>\r\n");
+					}
+				}
+				return true;
+			}
+			catch (Exception)
+			{
+				return false;
+			}
+		}
+
+		/// <summary>
+		/// False, with report unchanged, for a file that cannot be read or holds no "&lt;report-text&gt;".
+		/// Fields the file does not name keep their values; the form's Condinatio expands "$LB$".
+		/// </summary>
+		public bool ReadReportData(string FileName)
+		{
+			string Text;
+			try
+			{
+				Text = System.IO.File.ReadAllText(FileName);
+			}
+			catch (Exception)
+			{
+				return false;
+			}
+			if (!Text.Contains("<report-text>")) return false;
+			foreach (string Line in Text.Split(new string[] { "\r\n", "\n" }, StringSplitOptions.None))
+			{
+				int End = Line.IndexOf('>');
+				if (!Line.StartsWith("<") || End < 0 || !Line.EndsWith("</>") || Array.IndexOf(ReportFields, Line.Substring(1, End - 1)) < 0) continue;
+				typeof(Report).GetField(Line.Substring(1, End - 1)).SetValue(report, Line.Substring(End + 1, Line.Length - End - 4));
+			}
+			return true;
+		}
 
 		/// <summary>
 		/// Like SetPrice, the entered price divided by 1000 becomes each saving's PowerPrice.

@@ -452,7 +452,13 @@ Public Class RapportDataForm
             Button3_Click(sender, e)
         End If
     End Sub
+    ''' <summary>
+    ''' Rapport_2_DataForm writes the document, from GP.report as this form leaves it.
+    ''' </summary>
     Public Sub ToWord()
-        ' PLACEHOLDER ([report])
+        SetData()
+        Rapport_2_DataForm.Show()
+        Rapport_2_DataForm.GetData()
+        Rapport_2_DataForm.ToWord()
     End Sub
 End Class

@@ -26,7 +26,6 @@ Public Class Rapport_2_DataForm
     Public FormLanguage As String = ""
 
     Private Declare Function GetScrollRange Lib "user32" (ByVal hWnd As IntPtr, ByVal nBar As Integer, ByRef lpMinPos As Integer, ByRef lpMaxPos As Integer) As Boolean
-    Private Declare Function GetWindowLong Lib "user32" Alias "GetWindowLongA" (ByVal hWnd As IntPtr, ByVal nIndex As Integer) As Integer
     Private Declare Function GetScrollInfo Lib "user32" (ByVal hWnd As IntPtr, ByVal nBar As Integer, ByRef nInout As SCROLLINFO) As Boolean
     Private Declare Function GetScrollPos Lib "user32" (ByVal hWnd As IntPtr, ByVal nBar As Integer) As Integer
     Private Declare Function SetScrollPos Lib "user32" (ByVal hWnd As IntPtr, ByVal nBar As Integer, ByVal nPos As Integer, ByVal bRedraw As Boolean) As Integer
@@ -69,7 +68,7 @@ Public Class Rapport_2_DataForm
 
         ' Image.FromFile throws if this bitmap is missing from the program directory. Setting the
         ' image replaces the clipboard contents.
-        Dim myImage = Image.FromFile(program_directory & "\NORVEVIO_27_GREY.bmp")
+        Dim myImage = Image.FromFile(System.IO.Path.Combine(program_directory, "NORVEVIO_27_GREY.bmp"))
         Clipboard.SetImage(myImage)
 
         Dim font_1 As Font
@@ -860,7 +859,118 @@ Public Class Rapport_2_DataForm
     Private Sub BBR_VE_TextChanged(sender As Object, e As EventArgs) Handles BBR_VE.TextChanged
         Call print_sum_electricity()
     End Sub
+    ''' <summary>
+    ''' Writes the report into a Word document: the title rows and the two photos, the texts of
+    ''' the tabs, the energy figures, the measures with the figures of the main table, and the
+    ''' graphs as pictures. It is saved in the user's documents, as PDF when P.PDF, and
+    ''' Active_Panel then tells where.
+    ''' </summary>
     Public Sub ToWord()
-        ' PLACEHOLDER ([report])
+        Dim BreadFont As String = "Times New Roman"
+        Dim BreadFontSize As Integer = 10
+        Dim objWord As Object
+        Dim objDoc As Object
+        Dim Para As Object
+        Dim Rows As String
+
+        Call SetData()
+        ' CreateText puts the logo on the clipboard for the top of the document.
+        Call CreateText()
+        objWord = CreateObject("Word.Application")
+        objDoc = objWord.Documents.Add
+        Para = objDoc.Paragraphs(1)
+        Para.Range.Paste()
+
+        Para = Head1(Para, L.UText(Me, "Totalconcept stage 1") & " - " & L.UText(Me, "Selection of energy-saving measures"))
+        Rows = L.UText(Me, "Property") & ":" & vbTab & Fastighet.Text & vbLf & L.UText(Me, "Property owner") & ":" & vbTab & Fastighetsägare.Text & vbLf & L.UText(Me, "Konsultant") & ":" & vbTab & Konsulter.Text
+        Rows = Rows & vbLf & byggår_L.Text & ":" & vbTab & byggår.Text & vbLf & Verksamhet_L.Text & ":" & vbTab & verksamhet.Text & vbLf & AreaOfBuilding_Label.Text & ":" & vbTab & NoDec(AreaOfBuilding.Text)
+        Para = WriteBlock(objDoc, Para, Rows, BreadFont, BreadFontSize)
+        Para = WritePicture(objDoc, Para, FileName_1_TextBox.Text)
+        Para = WritePicture(objDoc, Para, FileName_2_TextBox.Text)
+
+        CleanParagraph(objDoc)
+        Para = Head1(Para, L.UText(Me, "Present state"))
+        Para = WriteAll(objDoc, Para, TabPage_01.Text, Building_1.Text & vbLf & Building_2.Text, BreadFont, BreadFontSize)
+        Para = WriteAll(objDoc, Para, TabPage_05.Text, Building_construction_1.Text, BreadFont, BreadFontSize)
+        Para = WriteAll(objDoc, Para, TabPage_04.Text, Indoor_Climat_1.Text & vbLf & Indoor_Climat_2.Text, BreadFont, BreadFontSize)
+        Para = WriteAll(objDoc, Para, TabPage_06.Text, Heating_system_1.Text, BreadFont, BreadFontSize)
+        Para = WriteAll(objDoc, Para, TabPage_07.Text, Ventilation_system_1.Text, BreadFont, BreadFontSize)
+        Para = WriteAll(objDoc, Para, TabPage_08.Text, HVAC_system_1.Text, BreadFont, BreadFontSize)
+        Para = WriteAll(objDoc, Para, TabPage_09.Text, Lighting_1.Text, BreadFont, BreadFontSize)
+        Para = WriteAll(objDoc, Para, TabPage_10.Text, Equipment_1.Text, BreadFont, BreadFontSize)
+        Para = WriteAll(objDoc, Para, TabPage_11.Text, Control_system_1.Text, BreadFont, BreadFontSize)
+        Para = WriteAll(objDoc, Para, TabPage_12.Text, Other_system_1.Text, BreadFont, BreadFontSize)
+        Para = WriteAll(objDoc, Para, TabPage_13.Text, Energy_use_1.Text, BreadFont, BreadFontSize)
+        Para = Head2(Para, Label4.Text & " " & NoDec(BBR_ALL.Text))
+        Call print_sum_electricity()
+        Rows = Label5.Text & vbTab & NoDec(BBR_FE.Text) & vbLf & Label22.Text & vbTab & NoDec(BBR_HEL.Text) & vbLf & Label3.Text & vbTab & NoDec(BBR_HE.Text) & vbLf & Label8.Text & vbTab & NoDec(BBR_CO.Text)
+        Rows = Rows & vbLf & Label6.Text & " " & Label1.Text & vbTab & NoDec(BBR_VE.Text) & vbLf & Label7.Text
+        Para = WriteBlock(objDoc, Para, Rows, BreadFont, BreadFontSize)
+
+        CleanParagraph(objDoc)
+        Para = Head1(Para, TabPage_14.Text)
+        ' The measures in the columns of the main table, headers first.
+        Rows = Measures_1.Text & vbLf
+        For i = 0 To GP.NoMeasures
+            For k = 0 To CI.SelectedColumnListPointerNr - 1
+                Dim SEL = CI.ColumnList(CI.SelectedColumnListPointer(k))
+                Rows = Rows & If(i = 0, Trim(SEL.Text), STform.GetColumnvalue(SEL, i, k)) & vbTab
+            Next
+            Rows = Rows & vbLf
+        Next
+        Para = WriteBlock(objDoc, Para, Rows, BreadFont, BreadFontSize)
+        Para = WriteAll(objDoc, Para, TabPage_15.Text, Results_Diagram_1.Text, BreadFont, BreadFontSize)
+        Para = WritePicture(objDoc, Para, GraphFile(1))
+        Para = WritePicture(objDoc, Para, GraphFile(2))
+        CleanParagraph(objDoc)
+
+        DocSaveFile = System.IO.Path.Combine(My.Computer.FileSystem.SpecialDirectories.MyDocuments, L.Text(Me, "Report"))
+        If P.PDF Then
+            DocSaveFile = DocSaveFile & ".pdf"
+            objDoc.SaveAs(DocSaveFile, Word.WdSaveFormat.wdFormatPDF)
+        ElseIf P.Word2007 Then
+            DocSaveFile = DocSaveFile & ".docx"
+            objDoc.SaveAs(DocSaveFile, Word.WdSaveFormat.wdFormatDocumentDefault)
+        Else
+            DocSaveFile = DocSaveFile & ".doc"
+            objDoc.SaveAs(DocSaveFile, Word.WdSaveFormat.wdFormatDocument)
+        End If
+        objDoc.Close()
+        objWord.Quit()
+
+        IText.Text = L.UText(Me, "Document are created") & vbNewLine & DocSaveFile
+        Active_Panel.Visible = True
+        Active_Panel.BringToFront()
     End Sub
+
+    ''' <summary>
+    ''' Adds a paragraph after Before holding the picture of FileName, when that file exists.
+    ''' </summary>
+    Private Function WritePicture(ByVal objDoc As Object, ByVal Before As Object, ByVal FileName As String) As Object
+        If Not System.IO.File.Exists(FileName) Then Return Before
+        Dim NewPara As Object = Before.Range.Paragraphs.Add
+        objDoc.InlineShapes.AddPicture(FileName:=FileName, LinkToFile:=False, SaveWithDocument:=True, Range:=NewPara.Range)
+        NewPara.Range.InsertParagraphAfter()
+        Return NewPara
+    End Function
+
+    ''' <summary>
+    ''' Draws graph 1 (total concept) or 2 (before and after) as the program's Copy does, into a
+    ''' picture box that is never shown, and saves it as a picture in the temp folder.
+    ''' </summary>
+    Private Function GraphFile(ByVal DiagramType As Integer) As String
+        Dim TempPictureBox As New PictureBox
+        TempPictureBox.Width = STform.GeneralWidth
+        TempPictureBox.Height = STform.GeneralHeight
+        If DiagramType = 1 Then
+            DrawDiagram_24N.DrawDiag_24N(TempPictureBox, 2, System.Drawing.Color.White)
+        Else
+            DrawDiagram_BeforeAfter.DrawDiag_BeforeAfter(TempPictureBox, 2, System.Drawing.Color.White)
+        End If
+        Dim TempBitmap As New System.Drawing.Bitmap(TempPictureBox.Width, TempPictureBox.Height)
+        TempPictureBox.DrawToBitmap(TempBitmap, New Rectangle(0, 0, TempBitmap.Width, TempBitmap.Height))
+        GraphFile = System.IO.Path.Combine(System.IO.Path.GetTempPath(), "TotalTool_graph_" & DiagramType & ".png")
+        TempBitmap.Save(GraphFile, System.Drawing.Imaging.ImageFormat.Png)
+        TempBitmap.Dispose()
+    End Function
 End Class
