@@ -3031,14 +3031,13 @@ namespace VALVIREX
 				Finance.Operating_Net = Rent;
 				double Help;
 				Help = Finance.Dividend_Yield_Method();
-				// The finance figures are stored divided by 1000.
-				Result[No].Dividend_Yield = Help / 1000;
+				Result[No].Dividend_Yield = Help;
 
 				Help = Finance.Net_Capitalization_Method();
-				Result[No].Net_Capitalization = Help / 1000;
+				Result[No].Net_Capitalization = Help;
 
 				Help = Finance.Cash_Flow_Method();
-				Result[No].Cashflow = Help / 1000;
+				Result[No].Cashflow = Help;
 
 			}
 			// With NoMeasures 0 this copies the zeros just set for slot 0.

@@ -93,7 +93,7 @@ Module DrawDiagram_24N
     End Function
     ''' <summary>
     ''' Walks the enabled measures in order, keeping running totals. It interpolates linearly inside
-    ''' the measure where the cumulative investment first exceeds GP.Extraline_1.Value. Example:
+    ''' the measure where the cumulative investment first exceeds Investment. Example:
     ''' investments 100 and 200 with savings 10 and 30 give running totals 100/10 and 300/40, so a
     ''' line at 200 gives 10 + 30 * (1 - 100/200) = 25. If the line reaches the total investment,
     ''' the result stays 0.
@@ -118,17 +118,17 @@ Module DrawDiagram_24N
                 WorkIB = WorkIB + EuroVal_dbl(GP.Investment(A).Text) : WorkBS = WorkBS + EuroVal_dbl(GP.Saving_Total(A).Cost.Text)
                 ' The comparison is strict, so a line exactly at a running total counts that
                 ' measure as fully covered and moves on to the next.
-                If GP.Extraline_1.Value < WorkIB Then
+                If Investment < WorkIB Then
                     ' Zero means no enabled measure lies fully below the line, so interpolation
                     ' starts from the origin. A line at 50 gives 10 * 50/100 = 5.
                     If GraphsSPARBefore = 0 Then
-                        Procent = GP.Extraline_1.Value / WorkIB
+                        Procent = Investment / WorkIB
                         GetSavingFromInvestment = WorkBS * Procent
                         Exit For
                     Else
                         ' B2 is positive here because the line lies at or above KompInvLast and
                         ' below WorkIB.
-                        B1 = WorkIB - GP.Extraline_1.Value
+                        B1 = WorkIB - Investment
                         B2 = WorkIB - KompInvLast
                         B3 = WorkBS - KompBSLast
                         Procent = B1 / B2
@@ -165,13 +165,13 @@ Module DrawDiagram_24N
         For A = 1 To GP.NoMeasures
             If GP.Enabled(A) Then
                 WorkIB = WorkIB + EuroVal_dbl(GP.Investment(A).Text) : WorkBS = WorkBS + EuroVal_dbl(GP.Saving_Total(A).Cost.Text)
-                If GP.Extraline_1.Value < WorkBS Then
+                If Saving < WorkBS Then
                     If GraphsSPARBefore = 0 Then
-                        Procent = GP.Extraline_1.Value / WorkBS
+                        Procent = Saving / WorkBS
                         GetInvestmentFromSaving = WorkIB * Procent
                         Exit For
                     Else
-                        B1 = WorkBS - GP.Extraline_1.Value
+                        B1 = WorkBS - Saving
                         B2 = WorkBS - KompBSLast
                         B3 = WorkIB - KompInvLast
                         Procent = B1 / B2
@@ -299,8 +299,254 @@ Module DrawDiagram_24N
 
 
     ''' <summary>
-    ''' PLACEHOLDER: the total-concept graph ([graphs]).
+    ''' Finds where the curve crosses the rent line of Rent (percent, less the price increases of
+    ''' RentLines.CorrRent as SetRentLines takes them off): inside the first enabled measure whose
+    ''' running investment passes the running present value of the savings at that rent. Without a
+    ''' crossing the point is the curve's end.
+    ''' </summary>
+    Private Sub GetPointFromRent(ByVal Rent As Double, ByRef Investment As Double, ByRef Saving As Double)
+        Dim A As Integer, Last As Integer, D As Double, LastD As Double, IB As Double, PV As Double, T As Double
+        Dim Corr As Double = RentLines.CorrRent(GP)
+        For A = 1 To GP.NoMeasures
+            If GP.Enabled(A) Then
+                IB = IB + GP.Investment(A).Result
+                PV = PV + GP.Saving_Total(A).Cost.Result * GP.EQU.NowFactor(Rent - Corr, GP.LifeTime(A))
+                D = IB - PV
+                If D > 0 Then
+                    T = -LastD / (D - LastD)
+                    Investment = GetTotalInvestment(Last) + T * (GetTotalInvestment(A) - GetTotalInvestment(Last))
+                    Saving = GetTotalSaving(Last) + T * (GetTotalSaving(A) - GetTotalSaving(Last))
+                    Exit Sub
+                End If
+                Last = A : LastD = D
+            End If
+        Next A
+        Investment = GetTotalInvestment(GP.NoMeasures) : Saving = GetTotalSaving(GP.NoMeasures)
+    End Sub
+
+    ''' <summary>
+    ''' World units per pixel, across and down, as PB_MouseDown computes them.
+    ''' </summary>
+    Friend Const WX As Single = 115, WY As Single = 120
+
+    ''' <summary>
+    ''' A new image of PB's size, and in G its Graphics in world coordinates: pixel * 115 - width * 10
+    ''' across and pixel * 120 - height * 10 down, as PB_MouseDown computes them. The diagram's area
+    ''' is 0..Global_Scal_X by 0..Global_Scal_Y; the margins around it hold the texts.
+    ''' </summary>
+    Friend Function NewDrawing(ByVal PB As PictureBox, ByVal BackColor As Color, ByRef G As Graphics) As Bitmap
+        Dim Bmp As New Bitmap(PB.Width, PB.Height)
+        Global_Scal_X = PB.Width * 100
+        Global_Scal_Y = PB.Height * 100
+        G = Graphics.FromImage(Bmp)
+        G.Clear(BackColor)
+        G.SmoothingMode = Drawing2D.SmoothingMode.AntiAlias
+        GO.SetScale(G, PB.Width, PB.Height, -10 * PB.Width, 105 * PB.Width, -10 * PB.Height, 110 * PB.Height)
+        Return Bmp
+    End Function
+
+    ''' <summary>
+    ''' Shows the finished image in PB and frees the one it replaces.
+    ''' </summary>
+    Friend Sub ShowDrawing(ByVal PB As PictureBox, ByVal Bmp As Bitmap, ByVal G As Graphics)
+        Dim Old As Image = PB.Image
+        G.Dispose()
+        PB.Image = Bmp
+        If Old IsNot Nothing Then Old.Dispose()
+    End Sub
+
+    ''' <summary>
+    ''' A pen Width pixels wide in an ARGB colour, with line type 0 to 4 (solid, dash, dot, dash dot,
+    ''' dash dot dot) as the panels list them.
+    ''' </summary>
+    Friend Function WPen(ByVal Color As Integer, ByVal Width As Double, ByVal Type As Integer) As Pen
+        Dim Pen As New Pen(System.Drawing.Color.FromArgb(Color), CSng(Width * WX))
+        If Type > 0 And Type < 5 Then Pen.DashStyle = Type
+        Return Pen
+    End Function
+
+    ''' <summary>
+    ''' Writes Text in a stored font (VALVIREX.FontClass) and an ARGB colour at X, Y (world), less
+    ''' the parts AX and AY of its width and height (0.5 centres it, 1 puts its right or lower edge
+    ''' there), and gives back the rectangle it takes.
+    ''' </summary>
+    Friend Function WText(ByVal G As Graphics, ByVal Text As String, ByVal Font As Object, ByVal Color As Integer, ByVal X As Double, ByVal Y As Double, Optional ByVal AX As Single = 0, Optional ByVal AY As Single = 0) As RectangleF
+        Dim F As Font = StoredFont(Font, WX)
+        Dim S As SizeF = G.MeasureString(Text, F)
+        Dim R As New RectangleF(CSng(X - S.Width * AX), CSng(Y - S.Height * AY), S.Width, S.Height)
+        G.DrawString(Text, F, New SolidBrush(System.Drawing.Color.FromArgb(Color)), R.Location)
+        Return R
+    End Function
+
+    ''' <summary>
+    ''' Draws a scale from View: its axis, fine grid lines every ScaleGrid2 and grid lines with their
+    ''' values every ScaleGrid1 up to ScaleMax, and Title, in View's font and colour moved by its
+    ''' adjustment X, Y (pixels). Across, the values go under the diagram and Title at its right end;
+    ''' else the values go left of it and Title over it.
+    ''' </summary>
+    Friend Sub DrawScale(ByVal G As Graphics, ByVal View As VALVIREX.SubViewClass, ByVal Title As String, ByVal Across As Boolean)
+        Dim V As Double, Grid As Double, Pass As Integer, R As RectangleF, X As Single, Y As Single
+        Dim SW As Single = Global_Scal_X, SH As Single = Global_Scal_Y, DX As Single = View.X * WX, DY As Single = View.Y * WY
+        For Pass = 2 To 1 Step -1
+            Grid = If(Pass = 1, View.ScaleGrid1, View.ScaleGrid2)
+            If Grid > 0 Then
+                For V = 0 To View.ScaleMax * 1.000001 Step Grid
+                    X = CSng(V / View.ScaleMax * SW)
+                    Y = CSng((1 - V / View.ScaleMax) * SH)
+                    If Across Then
+                        G.DrawLine(If(Pass = 1, Pens.Silver, Pens.Gainsboro), X, 0, X, SH)
+                        If Pass = 1 Then R = WText(G, Strings.Format(V, "0.###"), View.font, View.font.Color, X + DX, SH + 3 * WY + DY, 0.5, 0)
+                    Else
+                        G.DrawLine(If(Pass = 1, Pens.Silver, Pens.Gainsboro), 0, Y, SW, Y)
+                        If Pass = 1 Then WText(G, Strings.Format(V, "0.###"), View.font, View.font.Color, DX - 5 * WX, Y + DY, 1, 0.5)
+                    End If
+                Next V
+            End If
+        Next Pass
+        If Across Then
+            G.DrawLine(Pens.Black, 0, SH, SW, SH)
+            WText(G, Title, View.font, View.font.Color, SW + DX, SH + 3 * WY + R.Height + DY, 1, 0)
+        Else
+            G.DrawLine(Pens.Black, 0, 0, 0, SH)
+            WText(G, Title, View.font, View.font.Color, DX, DY - 3 * WY, 0, 1)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Writes the header centred over the diagram in GP.View.Header's font, colour and adjustment
+    ''' (pixels) and, where the project asks for them, its file name at the lower left, the date of
+    ''' its last change (GP.TIME_1) at the lower right and its text at the upper left, each moved by
+    ''' its own offset (pixels) for diagram No: 1 total concept, 2 before and after, 3 property value.
+    ''' </summary>
+    Friend Sub DrawGraphTexts(ByVal G As Graphics, ByVal Header As String, ByVal No As Integer)
+        Dim F As VALVIREX.FontClass = GP.View.Investment.font
+        Dim Left As Double = 3 * WX - Global_Scal_X / 10, Top As Double = 3 * WY - Global_Scal_Y / 10, Bottom As Double = Global_Scal_Y * 1.1 - 3 * WY
+        WText(G, Header, GP.View.Header.font, GP.View.Header.font.Color, Global_Scal_X / 2 + GP.View.Header.X * WX, Top + GP.View.Header.Y * WY, 0.5, 0)
+        If GP.FileNameOnGraph <> 0 Then WText(G, If(GP.FullFileNameOnGraph <> 0, STform.ActualFile, IO.Path.GetFileName(STform.ActualFile)), F, F.Color, Left + Choose(No, GP.FileNameOnGraph_X_1, GP.FileNameOnGraph_X_2, GP.FileNameOnGraph_X_3) * WX, Bottom + Choose(No, GP.FileNameOnGraph_Y_1, GP.FileNameOnGraph_Y_2, GP.FileNameOnGraph_Y_3) * WY, 0, 1)
+        If GP.DateOnGraph <> 0 Then WText(G, GP.TIME_1, F, F.Color, Global_Scal_X * 1.05 - 3 * WX + Choose(No, GP.DateOnGraph_X_1, GP.DateOnGraph_X_2, GP.DateOnGraph_X_3) * WX, Bottom + Choose(No, GP.DateOnGraph_Y_1, GP.DateOnGraph_Y_2, GP.DateOnGraph_Y_3) * WY, 1, 1)
+        If GP.TextOnGraph <> 0 Then WText(G, GP.TextOnGraph_Text, F, F.Color, Left + Choose(No, GP.TextOnGraph_X_1, GP.TextOnGraph_X_2, GP.TextOnGraph_X_3) * WX, Top + Choose(No, GP.TextOnGraph_Y_1, GP.TextOnGraph_Y_2, GP.TextOnGraph_Y_3) * WY)
+    End Sub
+
+    ''' <summary>
+    ''' Draws the total-concept graph in PB: the enabled measures in their order as a curve of
+    ''' cumulative investment (GP.View.Investment's scale) against cumulative yearly saving
+    ''' (GP.View.Saving's scale), each segment, point and label in the measure's own
+    ''' GP.Curvetype.Correction where that is activated, else in the standard; under it the rent
+    ''' lines of RentLines (line 0 the demand rent line at GP.DemandRent, when RentLines.DemandRent)
+    ''' and the extra lines GP.Extraline_1 and _2. A label lies right of and under its point, or in a
+    ''' column at the upper left when GP.TextInAlineDist, moved by GP.Text_dx/Text_dy of the standard
+    ''' (0) and of the measure; drawn in STform.PB, its rectangle goes to STform.TextMeasures for
+    ''' dragging. Mode (1 from the print page, 2 elsewhere) draws alike.
     ''' </summary>
     Public Sub DrawDiag_24N(ByVal PB As PictureBox, ByVal Mode As Integer, ByVal BackColor As Color)
+        Dim G As Graphics, Bmp As Bitmap, A As Integer, K As Integer, N As Integer, C As VALVIREX.CorrectionType
+        Dim Pt(1000) As Point, Last As Point, Q1 As Point, Q2 As Point, R As RectangleF, Text As String
+        Dim X As Double, Y As Double, PW As Single, PH As Single, NextY As Single
+        If DrawDiag_24N_IsBusy Then Exit Sub
+        DrawDiag_24N_IsBusy = True
+        Try
+            If PB Is STform.PB Then Array.Clear(STform.TextMeasures, 0, STform.TextMeasures.Length)
+            GO.GetMax_Total_Diagram(GP)
+            Bmp = NewDrawing(PB, BackColor, G)
+            DrawScale(G, GP.View.Investment, L.UText(STform, "Investment") & " " & GetSort_with_BRACKET(3, GP.SpecialMulti.Sort_Investment_Index), True)
+            DrawScale(G, GP.View.Saving, L.UText(STform, "Saving") & " " & GetSortPerYear_with_BRACKET(1, GP.SpecialMulti.Sort_Savingcost_Index), False)
+            DrawGraphTexts(G, STform.GeneralHeader(1), 1)
+
+            ' The rent lines end at the scales' maxima. A demand line is drawn solid and twice as
+            ' wide; a line ending at the right edge (LastPoint modes 1 and 3) is labelled right of
+            ' its end, one ending at the top over it.
+            RentLines.MaxX = GP.View.Investment.ScaleMax
+            RentLines.MaxY = GP.View.Saving.ScaleMax
+            RentLines.Line(0).Rent = GP.DemandRent
+            For A = 1 To GP.NoMeasures
+                If GP.Enabled(A) Then N = N + 1
+            Next A
+            If RentLines.SetRentLines(GP) Then
+                For A = If(RentLines.DemandRent, 0, 1) To RentLines.NoOfRentLines
+                    With RentLines.Line(A)
+                        If .Enable Then
+                            Dim Pts(N) As PointF
+                            For K = 0 To N
+                                Pts(K) = New PointF(SX(.Part(K).X), SY(.Part(K).Y))
+                            Next K
+                            G.DrawLines(WPen(.Color, .Width * If(A = 0 Or .Demand, 2, 1), If(A = 0 Or .Demand, 0, RentLines.Style)), Pts)
+                            If .DrawText Then
+                                X = SX(RentLines.LastPoint(A).X)
+                                Y = SY(RentLines.LastPoint(A).Y)
+                                If RentLines.Show_LabelCorrection Then X = X + .Label_dX * WX : Y = Y - .Label_dY * WY
+                                Text = If(A = 0, L.UText(STform, "Demand rent") & " ", "") & .Rent & " %"
+                                If RentLines.LastPoint(A).Mode Mod 2 = 1 Then
+                                    WText(G, Text, RentLines.Font, RentLines.Font.Color, X + 3 * WX, Y, 0, 0.5)
+                                Else
+                                    WText(G, Text, RentLines.Font, RentLines.Font.Color, X, Y - 2 * WY, 0.5, 1)
+                                End If
+                            End If
+                        End If
+                    End With
+                Next A
+            End If
+
+            ' An extra line goes from its point on the curve (Snap 1 a measure, 2 an investment, 3
+            ' a saving, 4 a rent) down to the investment axis and across to the saving axis, or
+            ' over the whole diagram when Fullline.
+            For Each EL As VALVIREX.Extraline In {GP.Extraline_1, GP.Extraline_2}
+                If EL.Enable Then
+                    Select Case EL.Snap
+                        Case 1 : X = GetTotalInvestment(EL.Value) : Y = GetTotalSaving(EL.Value)
+                        Case 2 : X = EL.Value : Y = GetSavingFromInvestment(EL.Value)
+                        Case 3 : X = GetInvestmentFromSaving(EL.Value) : Y = EL.Value
+                        Case Else : GetPointFromRent(EL.Value, X, Y)
+                    End Select
+                    If EL.Investment Then G.DrawLine(WPen(EL.Color, EL.Width, EL.Type), CSng(SX(X)), CSng(Global_Scal_Y), CSng(SX(X)), If(EL.Fullline, 0, CSng(SY(Y))))
+                    If EL.Saving Then G.DrawLine(WPen(EL.Color, EL.Width, EL.Type), 0, CSng(SY(Y)), If(EL.Fullline, CSng(Global_Scal_X), CSng(SX(X))), CSng(SY(Y)))
+                End If
+            Next
+
+            ' The curve, segment by segment from the origin.
+            Last = New Point(0, Global_Scal_Y)
+            For A = 1 To GP.NoMeasures
+                If GP.Enabled(A) Then
+                    C = If(GP.Curvetype.Correction(A).Activated, GP.Curvetype.Correction(A), GP.Curvetype.Std)
+                    Pt(A) = New Point(SX(GetTotalInvestment(A)), SY(GetTotalSaving(A)))
+                    If C.Enabled Then G.DrawLine(WPen(C.LineColor, C.LineWidth, C.LineType), Last, Pt(A))
+                    Last = Pt(A)
+                End If
+            Next A
+
+            ' The points and their labels: number, name and accumulated rent as the style asks.
+            NextY = 5 * WY
+            For A = 1 To GP.NoMeasures
+                C = If(GP.Curvetype.Correction(A).Activated, GP.Curvetype.Correction(A), GP.Curvetype.Std)
+                If GP.Enabled(A) And C.Enabled Then
+                    PW = C.PointSize * WX : PH = C.PointSize * WY
+                    G.FillEllipse(New SolidBrush(Color.FromArgb(C.PointColor)), Pt(A).X - PW / 2, Pt(A).Y - PH / 2, PW, PH)
+                    G.DrawEllipse(WPen(C.PointLineColor, C.PointLineWidth, 0), Pt(A).X - PW / 2, Pt(A).Y - PH / 2, PW, PH)
+                    Text = Trim(If(C.WriteNo, GP.MeasureNo(A) & " ", "") & If(C.WriteName, GP.MeasureName(A) & " ", "") & If(C.WriteRent, Strings.Format(GP.Result(A).Rent_Acc.Result + GP.Result(A).Rent_Increase.Result, "0.0") & " %", ""))
+                    If Text <> "" Then
+                        If GP.TextInAlineDist Then
+                            X = 5 * WX : Y = NextY
+                        Else
+                            X = Pt(A).X + PW / 2 + 2 * WX : Y = Pt(A).Y + PH / 2 + 2 * WY
+                        End If
+                        R = WText(G, Text, C.Font, C.FontColor, X + SXD(GP.Text_dx(0) + GP.Text_dx(A)), Y - SYD(GP.Text_dy(0) + GP.Text_dy(A)))
+                        NextY = Y + R.Height * (1 + GP.TextInAlineDist_Factor)
+                        If GP.CurveToTexLine Then
+                            Q1 = GetShortestPoint(New Point(R.Left, R.Top), New Point(R.Right, R.Top), Pt(A))
+                            Q2 = GetShortestPoint(New Point(R.Left, R.Bottom), New Point(R.Right, R.Bottom), Pt(A))
+                            G.DrawLine(WPen(C.LineColor, 0, 0), Pt(A), If(Abs(Q1.Y - Pt(A).Y) < Abs(Q2.Y - Pt(A).Y), Q1, Q2))
+                        End If
+                        If PB Is STform.PB Then
+                            STform.TextMeasures(A).X1 = R.Left : STform.TextMeasures(A).Y1 = R.Top
+                            STform.TextMeasures(A).X2 = R.Right : STform.TextMeasures(A).Y2 = R.Bottom
+                        End If
+                    End If
+                End If
+            Next A
+            ShowDrawing(PB, Bmp, G)
+        Catch ex As Exception
+            STform.Show_Error(True, ex.Message)
+        Finally
+            DrawDiag_24N_IsBusy = False
+        End Try
     End Sub
 End Module

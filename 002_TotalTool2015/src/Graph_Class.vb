@@ -159,10 +159,10 @@ Public Class Graph_Option_Class
     End Function
     Public Sub GetMax_BeforeAfter_Diagram(ByVal GP As Project_class, ByVal EnergyType As Integer, ByVal Part As Integer)
         Dim Value As Double
-        '
+        ' The highest staple is the largest of the after-values and the present one (slot 0).
         If EnergyType = 1 Then ' kWh
             If GP.View.BeforeAfter.AutoScale = True Then
-                Value = GetValueOfSort_BFAFEnergy(GP.Saving_Total_Max.Energy_After)
+                Value = GetValueOfSort_BFAFEnergy(Math.Max(GP.Saving_Total_Max.Energy_After, GP.Saving_Total(0).Energy_After_Value))
                 SetScales(Value, GP.View.BeforeAfter.ScaleMax, _
                           GP.View.BeforeAfter.ScaleGrid1, GP.View.BeforeAfter.ScaleGrid2)
             End If
@@ -171,7 +171,7 @@ Public Class Graph_Option_Class
                 GP.View.BeforeAfterCost.ScaleMax = 10
                 GP.View.BeforeAfterCost.ScaleGrid1 = 10
                 GP.View.BeforeAfterCost.ScaleGrid2 = 10
-                Value = GetValueOfSort_BFAFCost(GP.Saving_Total_Max.Cost_After)
+                Value = GetValueOfSort_BFAFCost(Math.Max(GP.Saving_Total_Max.Cost_After, GP.Saving_Total(0).Cost_After_Value))
                 SetScales(Value, GP.View.BeforeAfterCost.ScaleMax, _
                           GP.View.BeforeAfterCost.ScaleGrid1, GP.View.BeforeAfterCost.ScaleGrid2)
             End If

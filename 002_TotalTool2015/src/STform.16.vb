@@ -301,8 +301,10 @@ Partial Class STform
         For I = 0 To GP.NoMeasures
             TextMoving(I) = False
             If TextMeasures(I).Inside(CInt(X), CInt(Y)) Then
-                TextMoving_dxy(0, 0) = X
-                TextMoving_dxy(0, 1) = Y
+                ' The start is taken back by the label's present offset, so that a label dragged
+                ' before moves on from where it lies.
+                TextMoving_dxy(0, 0) = X - GP.Text_dx(I) / SX_Inv(1)
+                TextMoving_dxy(0, 1) = Y + GP.Text_dy(I) / SYD_Inv(1)
                 TextMoving_Tot = I
                 TextMoving(I) = True
                 Exit For
