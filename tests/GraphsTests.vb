@@ -94,7 +94,10 @@ Public Class GraphsTests
                 Mouse(F, "OnMouseDown", P)
                 Mouse(F, "OnMouseMove", P + New Size(20, -10))
                 Mouse(F, "OnMouseUp", P + New Size(40, -30))
-                Assert.InRange(F.TextMeasures(1).X1 - Start.X1, 39 * 115, 41 * 115)
+                ' A second drag moves the label on from where the first left it.
+                Mouse(F, "OnMouseDown", P + New Size(40, -30))
+                Mouse(F, "OnMouseUp", P + New Size(60, -30))
+                Assert.InRange(F.TextMeasures(1).X1 - Start.X1, 59 * 115, 61 * 115)
                 Assert.InRange(F.TextMeasures(1).Y1 - Start.Y1, -31 * 120, -29 * 120)
                 Assert.True(F.ResetTextpositionsToolStripMenuItem.Visible)
                 F.ResetTextpositionsToolStripMenuItem.PerformClick()
