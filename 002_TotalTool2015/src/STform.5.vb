@@ -377,6 +377,8 @@ Partial Public Class STform
 
 
         UpAndRunning = True
+        ' Mono raises no Activated for the first showing, so the first graph is asked for here.
+        DiagramTimer.Enabled = True
 
     End Sub
 
