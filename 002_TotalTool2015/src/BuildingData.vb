@@ -429,7 +429,7 @@ Public Class BuildingData
         'Sparar värden och area (ut plot och GP)
         '-------------
         'Fastighetsvärde
-        GP.BuildingValue = CInt(EuroVal(PropertyValue_TextBox.Text)) * 1000000.0    ' Visar M räknas om från
+        GP.BuildingValue = EuroVal_dbl(PropertyValue_TextBox.Text) * 1000000.0    ' Visar M räknas om från
         ' The area is saved as a whole number through CInt.
         GP.AreaOfBuilding_Set(CInt(EuroVal(Building_area_TextBox.Text)))
 
@@ -470,6 +470,8 @@ Public Class BuildingData
         Dim EPA As VALVIREX.EnergyValue = GP.Saving_Water(0).Energy_After
 
         GP.SetNumber(GP.NoMeasures)
+        STForm.DrawData()
+        STForm.DiagramTimer.Enabled = True
         STForm.Enabled = True       'Låser upp CSS-planverk så ändringar kan göras i CSS-planverket
 
         ' Closing also raises FormClosed, which enables STForm again.

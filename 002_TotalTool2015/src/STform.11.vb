@@ -406,6 +406,7 @@ Partial Public Class STform
         End If
 
         PrintHeader()
+        DrawData()
 
         ChangedData = True
         Currency_Panel.Visible = False

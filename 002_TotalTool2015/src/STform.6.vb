@@ -159,7 +159,7 @@ Partial Public Class STform
             StoreNewFont(Header_Font_Temp, GP.View.Header.font)
             GP.View.Header.font.Color = Header_FontColor_Temp.ToArgb
             GP.View.Header.X = EuroVal_dbl(Header_Adjustment_X_TextBox.Text)
-            GP.View.Header.Y = EuroVal_dbl(Header_Adjustment_X_TextBox.Text)
+            GP.View.Header.Y = EuroVal_dbl(Header_Adjustment_Y_TextBox.Text)
         End If
         ' INVESTMENT
         StoreingObject_Investment.Standard = Scale_Investment_Standard_CheckBox.Checked
@@ -169,7 +169,7 @@ Partial Public Class STform
             StoreNewFont(Scale_Investment_Font_Temp, StoreingObject_Investment.font)
             StoreingObject_Investment.font.Color = Scale_Investment_FontColor_Temp.ToArgb
             StoreingObject_Investment.X = EuroVal_dbl(Scale_Investment_Adjustment_X_TextBox.Text)
-            StoreingObject_Investment.Y = EuroVal_dbl(Scale_Investment_Adjustment_X_TextBox.Text)
+            StoreingObject_Investment.Y = EuroVal_dbl(Scale_Investment_Adjustment_Y_TextBox.Text)
         End If
         ' SAVING 
         StoreingObject_Saving.Standard = Scale_Saving_Standard_CheckBox.Checked
@@ -179,7 +179,7 @@ Partial Public Class STform
             StoreNewFont(Scale_Saving_Font_Temp, StoreingObject_Saving.font)
             StoreingObject_Saving.font.Color = Scale_Saving_FontColor_Temp.ToArgb
             StoreingObject_Saving.X = EuroVal_dbl(Scale_Saving_Adjustment_X_TextBox.Text)
-            StoreingObject_Saving.Y = EuroVal_dbl(Scale_Saving_Adjustment_X_TextBox.Text)
+            StoreingObject_Saving.Y = EuroVal_dbl(Scale_Saving_Adjustment_Y_TextBox.Text)
         End If
         ' SCALE
         StoreingObject_Investment.AutoScale = Scale_Investment_CheckBox.Checked

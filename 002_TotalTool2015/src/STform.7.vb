@@ -363,7 +363,8 @@ Partial Public Class STform
     ''' <summary>
     ''' Walks the visible top-level menu items left to right, adding up their widths, and stops at
     ''' the first first-level dropdown item whose Name matches MenuItem.Name. Items are matched by
-    ''' name only, so names must be unique across menus. Deeper submenus are not searched.
+    ''' name only, so names must be unique across menus. An item of such an item's own submenu
+    ''' (File > Graphic settings > Curve) is found at that first-level item.
     ''' </summary>
     Function GetPlaceOfMenu(ByVal Form As Form, ByVal MenuItem As ToolStripMenuItem, ByVal Dropdown As Boolean) As Point
         Dim NextCol As Double = 0
@@ -387,7 +388,7 @@ Partial Public Class STform
                         If ms.HasDropDownItems Then
                             For Each item As Object In ms.DropDownItems
                                 Height += item.Height
-                                If item.Name = MenuItem.Name Then
+                                If item.Name = MenuItem.Name OrElse (TypeOf item Is ToolStripMenuItem AndAlso item.DropDownItems.Contains(MenuItem)) Then
                                     GoTo Found
 
                                 End If
@@ -424,6 +425,8 @@ Found:
     Sub DrawMenuCurve()
         Curve_CheckBox.Checked = CurvCorrection_Temp(CurvCorrection_Temp_ActIndex).Enabled
         Curve_Label_CheckBox.Checked = CurvCorrection_Temp(CurvCorrection_Temp_ActIndex).WriteName
+        Curve_Rent_CheckBox.Checked = CurvCorrection_Temp(CurvCorrection_Temp_ActIndex).WriteRent
+        Curve_No_CheckBox.Checked = CurvCorrection_Temp(CurvCorrection_Temp_ActIndex).WriteNo
         Curve_ActFont_Label.Text = CurvCorrection_Temp(CurvCorrection_Temp_ActIndex).Font.FontName & " " & L.Text(Me, "size") & ":" & CurvCorrection_Temp(CurvCorrection_Temp_ActIndex).Font.Size
         Curve_ActFont_Label.ForeColor = Drawing.Color.FromArgb(CurvCorrection_Temp(CurvCorrection_Temp_ActIndex).FontColor)
         ' The items must be added before SelectedIndex is set. LineType must be 0–4, matching this
