@@ -530,4 +530,136 @@ Partial Public Class Indata_Form
 
     End Sub
 
+
+    ''' <summary>
+    ''' Settings > General settings: loads the current settings into the panel, so Cancel leaves GP
+    ''' unchanged.
+    ''' </summary>
+    Private Sub SavingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SavingToolStripMenuItem.Click
+        General_Rent_TextBox.Text = GP.SpecialMulti.Calc_Rent
+        General_Period_TextBox.Text = GP.SpecialMulti.Calc_Time
+        General_InfaltionRate_TextBox.Text = GP.InflationRate
+        General_DemandRent_TextBox.Text = GP.DemandRent
+        General_DemandRent_CheckBox.Checked = GP.DemandRentAuto
+        Rental_increase_TextBox.Text = GP.EnergyPriceIncrease
+        PropertyValue_TextBox.Text = GP.BuildingValue / 1000000
+        Type_Of_Indata_RadioButton_1.Checked = GP.Energy_As_Input
+        Type_Of_Indata_RadioButton_2.Checked = Not GP.Energy_As_Input
+        Price_Heat_TextBox.Text = GP.Price_Heat * 1000
+        Price_El_TextBox.Text = GP.Price_El * 1000
+        Price_Cool_TextBox.Text = GP.Price_Cool * 1000
+        General_CheckBox_1.Checked = GP.CoolEnabled
+        General_CheckBox_1_CheckedChanged(sender, e)
+        General_Panel.Location = SettingLocation
+        General_Panel.Visible = True
+    End Sub
+
+    ''' <summary>
+    ''' The district cool price is asked for only while district cool is enabled.
+    ''' </summary>
+    Private Sub General_CheckBox_1_CheckedChanged(sender As Object, e As EventArgs) Handles General_CheckBox_1.CheckedChanged
+        Price_Cool_Label.Visible = General_CheckBox_1.Checked
+        Price_Cool_TextBox.Visible = General_CheckBox_1.Checked
+        Price_Cool_Sort_Label.Visible = General_CheckBox_1.Checked
+    End Sub
+
+    ''' <summary>
+    ''' While the check box is ticked the demand rent is the calculation rent.
+    ''' </summary>
+    Private Sub General_DemandRent_CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles General_DemandRent_CheckBox.CheckedChanged
+        General_Rent_TextBox_TextChanged(sender, e)
+    End Sub
+
+    Private Sub General_Rent_TextBox_TextChanged(sender As Object, e As EventArgs) Handles General_Rent_TextBox.TextChanged
+        If General_DemandRent_CheckBox.Checked Then General_DemandRent_TextBox.Text = General_Rent_TextBox.Text
+    End Sub
+
+    ''' <summary>
+    ''' Saves the panel in GP and recalculates, as EconomyData's Ok does. Text that is not a number
+    ''' counts as 0.
+    ''' </summary>
+    Private Sub General__Ok_Click(sender As Object, e As EventArgs) Handles General__Ok.Click
+        ChangedData = True
+        GP.SpecialMulti.Calc_Rent = EuroVal_dbl(General_Rent_TextBox.Text)
+        GP.SpecialMulti.Calc_Time = EuroVal_dbl(General_Period_TextBox.Text)
+        GP.InflationRate = EuroVal_dbl(General_InfaltionRate_TextBox.Text)
+        GP.DemandRentAuto = General_DemandRent_CheckBox.Checked
+        GP.DemandRent = EuroVal_dbl(General_DemandRent_TextBox.Text)
+        GP.EnergyPriceIncrease = EuroVal_dbl(Rental_increase_TextBox.Text)
+        GP.BuildingValue = EuroVal_dbl(PropertyValue_TextBox.Text) * 1000000.0
+        GP.Energy_As_Input = Type_Of_Indata_RadioButton_1.Checked
+        GP.CoolEnabled = General_CheckBox_1.Checked
+        GP.SetPrice(EuroVal_dbl(Price_Heat_TextBox.Text), EuroVal_dbl(Price_El_TextBox.Text), GP.Price_Water * 1000, EuroVal_dbl(Price_Cool_TextBox.Text))
+        GP.SetNumber(GP.NoMeasures)
+        PrintHeader()
+        DrawData()
+        General_Panel.Visible = False
+    End Sub
+
+    Private Sub General_Cancel_Click(sender As Object, e As EventArgs) Handles General_Cancel.Click
+        General_Panel.Visible = False
+    End Sub
+
+    Private Sub Spicial_CheckBox1_CheckedChanged(sender As Object, e As EventArgs) Handles Spicial_CheckBox1.CheckedChanged, Spicial_CheckBox2.CheckedChanged
+        Spicial_CheckBox1.Enabled = Not (Spicial_CheckBox2.Checked)
+        Spicial_CheckBox2.Enabled = Spicial_CheckBox1.Checked
+    End Sub
+
+    Private Sub Multiplikator_E_Ok_Click(sender As Object, e As EventArgs) Handles Multiplikator_E_Ok.Click
+        If Multiplikator_E_Value_1.Checked Then GP.SpecialMulti.Sort_Energy_Index = 1
+        If Multiplikator_E_Value_2.Checked Then GP.SpecialMulti.Sort_Energy_Index = 2
+        If Multiplikator_E_Value_3.Checked Then GP.SpecialMulti.Sort_Energy_Index = 3
+        If Multiplikator_E_Value_4.Checked Then GP.SpecialMulti.Sort_Energy_Index = 4
+        If Multiplikator_E_Value_5.Checked Then GP.SpecialMulti.Sort_Energy_Index = 5
+        If Multiplikator_E_Value_6.Checked Then GP.SpecialMulti.Sort_Energy_Index = 6
+        If Multiplikator_E_Value_7.Checked Then GP.SpecialMulti.Sort_Energy_Index = 7
+        If Multiplikator_E_Value_8.Checked Then GP.SpecialMulti.Sort_Energy_Index = 8
+        ChangedData = True
+        GP.Set_Text()
+        PrintHeader()
+        DrawData()
+        Multiplikator_E_Panel.Visible = False
+    End Sub
+
+    Private Sub Multiplikator_E_Cancel_Click(sender As Object, e As EventArgs) Handles Multiplikator_E_Cancel.Click
+        Multiplikator_E_Panel.Visible = False
+    End Sub
+
+    ''' <summary>
+    ''' A drag fires many width events; the timer makes SetReadOnlyColumns run once after it ticks.
+    ''' </summary>
+    Private Sub Data_Grid_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles Data_Grid.ColumnWidthChanged
+        ColumnWidthChanged_Timer.Enabled = True
+    End Sub
+
+    Private Sub ColumnWidthChanged_Timer_Tick(sender As Object, e As EventArgs) Handles ColumnWidthChanged_Timer.Tick
+        SetReadOnlyColumns()
+        ColumnWidthChanged_Timer.Enabled = False
+    End Sub
+
+    Private Sub UpdateGraph_CheckBox_CheckedChanged(sender As Object, e As EventArgs) Handles UpdateGraph_CheckBox.CheckedChanged
+        If UpdateGraph_CheckBox.Checked Then STform.DiagramTimer.Enabled = True
+    End Sub
+
+    Private Sub EndToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles EndToolStripMenuItem.Click
+        Global_End()
+    End Sub
+
+    Private Sub LoadFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LoadFileToolStripMenuItem.Click
+        STform.LoadToolStripMenuItem_Click(sender, e)
+        PrintHeader()
+        DrawData()
+    End Sub
+
+    Private Sub SaveAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveAsToolStripMenuItem.Click
+        STform.SaveAsToolStripMenuItem_Click(sender, e)
+    End Sub
+
+    Private Sub SaveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
+        STform.SaveToolStripMenuItem_Click(sender, e)
+    End Sub
+
+    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
+        STform.PrintToolStripMenuItem_Click(sender, e)
+    End Sub
 End Class

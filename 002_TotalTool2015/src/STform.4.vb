@@ -24,7 +24,7 @@ Partial Public Class STform
     ''' is enabled last, so nothing it triggers can run before the page is shown and a repaint has
     ''' been requested.
     ''' </summary>
-    Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintReportToolStripMenuItem.Click
+    Friend Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintReportToolStripMenuItem.Click
         PrintingPage.Show()
         PrintingPage.PB.Invalidate()
         PrintTimer.Enabled = True

@@ -495,7 +495,7 @@ Partial Public Class STform
     ''' The whole file is read as text once, only to check for the report-template marker. Such
     ''' files, and files that cannot be read, stop the load before GP.ReadData.
     ''' </summary>
-    Private Sub LoadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LoadToolStripMenuItem.Click
+    Friend Sub LoadToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles LoadToolStripMenuItem.Click
         'Load input    
         Dim a As Integer
         a = OpenFileDialog.ShowDialog()
@@ -591,7 +591,7 @@ Partial Public Class STform
     ''' 1 is the value of DialogResult.OK. The rent lines are exported into GP before SaveData so
     ''' the file holds the current lines. ChangedData is cleared only after a save.
     ''' </summary>
-    Private Sub SaveAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveAsToolStripMenuItem.Click
+    Friend Sub SaveAsToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveAsToolStripMenuItem.Click
         Dim a As Integer
         a = SaveFileDialog.ShowDialog()
         If a = 1 Then
@@ -610,7 +610,7 @@ Partial Public Class STform
     ''' With no current file this acts as Save As. Otherwise it saves to ActualFile without a dialog
     ''' and leaves the title unchanged.
     ''' </summary>
-    Private Sub SaveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
+    Friend Sub SaveToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SaveToolStripMenuItem.Click
         If (ActualFile = "") Then
             Dim a As Integer
             a = SaveFileDialog.ShowDialog()
