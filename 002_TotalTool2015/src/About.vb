@@ -53,13 +53,13 @@ Public Class About
             Update_Button.Visible = True
             DownloadInfo_Label.Visible = True
             DownloadInfo_Label.Text = L.Text(Me, "Download instruction")
-            ' The taller form uncovers the download text and the button placed at y 719.
-            Me.Height = 105 + 697
+            ' The taller form uncovers the download text and the button; their places follow the form's scaling.
+            Me.ClientSize = New Size(Me.ClientSize.Width, Update_Button.Bottom + 22)
         Else
             LatestVersionText.Text = "This is the latest version"
             Update_Button.Visible = False
             DownloadInfo_Label.Visible = False
-            Me.Height = 665
+            Me.ClientSize = New Size(Me.ClientSize.Width, LatestVersionText.Bottom + 9)
         End If
 
     End Sub

@@ -88,6 +88,11 @@ Partial Public Class STform
 
         Energy_As_Input = True
         GP.Currency = "Euro"
+        ' The example's energy kinds, unless the settings file gives others.
+        GP.CoolEnabled = False
+        GP.PowerEnabled = False
+        GP.SplitElEnabled = True
+        GP.WaterEnabled = False
 
         S = AppPartName & "\" & "Totaltool_2.ini"
 
@@ -229,7 +234,13 @@ Partial Public Class STform
         ChangedData = False
 
         GP.DecimalSeparator = DecimalSeparator
+        ' Reset clears what the settings file gave: the currency, the multipliers and the energy kinds are kept.
+        Dim Currency_ As String = GP.Currency
+        Dim SpecialMulti_ As Special_Multiplicator_class = GP.SpecialMulti
+        Dim Kinds() As Boolean = {GP.CoolEnabled, GP.PowerEnabled, GP.SplitElEnabled, GP.WaterEnabled}
         GP.Reset()
+        GP.Currency = Currency_
+        GP.SpecialMulti = SpecialMulti_
         GP.AreaOfBuilding_Set(8500.0)
         GP.Energy_As_Input = False
         GP.SetPrice(0.6, 0.9, 25, 0.7)
@@ -277,10 +288,10 @@ Partial Public Class STform
         GP.Saving_Cool(2).Set_PowerValueFromText("4")
         GP.Saving_Water(2).Set_PowerValueFromText("2")
 
-        GP.CoolEnabled = False
-        GP.PowerEnabled = False
-        GP.SplitElEnabled = True
-        GP.WaterEnabled = False
+        GP.CoolEnabled = Kinds(0)
+        GP.PowerEnabled = Kinds(1)
+        GP.SplitElEnabled = Kinds(2)
+        GP.WaterEnabled = Kinds(3)
         '--------
 
         GP.PowerPrice_System = 0
