@@ -234,13 +234,11 @@ Partial Public Class STform
         ChangedData = False
 
         GP.DecimalSeparator = DecimalSeparator
-        ' Reset clears what the settings file gave: the currency, the multipliers and the energy kinds are kept.
-        Dim Currency_ As String = GP.Currency
-        Dim SpecialMulti_ As Special_Multiplicator_class = GP.SpecialMulti
+        ' Reset clears what the settings file gave: SetGP puts the currency and the multipliers
+        ' back, and the energy kinds are kept.
         Dim Kinds() As Boolean = {GP.CoolEnabled, GP.PowerEnabled, GP.SplitElEnabled, GP.WaterEnabled}
         GP.Reset()
-        GP.Currency = Currency_
-        GP.SpecialMulti = SpecialMulti_
+        SetGP()
         GP.AreaOfBuilding_Set(8500.0)
         GP.Energy_As_Input = False
         GP.SetPrice(0.6, 0.9, 25, 0.7)

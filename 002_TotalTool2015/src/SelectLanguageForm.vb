@@ -27,7 +27,8 @@ Public Class SelectLanguageForm
 
     Private Sub SelectLanguageForm_FormClosed(sender As Object, e As FormClosedEventArgs) Handles Me.FormClosed
         Language = CStr(Language_ComboBox.SelectedItem)
-        GP.Currency = If(Language = "Svenska", "kr", "euro")
+        Currency = If(Language = "Svenska", "kr", "euro")
+        GP.Currency = Currency
         STform.Pause = False
     End Sub
 End Class
