@@ -41,10 +41,12 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
         Public Sub Print(ByVal printForm As Form, ByVal printFormOption As PrintOption)
             Dim area As Rectangle = printForm.ClientRectangle
             Dim image As New Bitmap(Math.Max(1, area.Width), Math.Max(1, area.Height))
-            printForm.DrawToBitmap(image, New Rectangle(0, 0, image.Width, image.Height))
+            DrawControl(printForm, image, Point.Empty)
             Using document As New PrintDocument
                 document.DocumentName = DocumentName
                 document.PrinterSettings = PrinterSettings
+                ' Paper, margins and orientation are set through PrinterSettings.DefaultPageSettings.
+                document.DefaultPageSettings = PrinterSettings.DefaultPageSettings
                 If PrintAction = PrintAction.PrintToFile Then
                     document.PrinterSettings.PrintToFile = True
                     document.PrinterSettings.PrintFileName = PrintFileName
@@ -64,6 +66,18 @@ Namespace Microsoft.VisualBasic.PowerPacks.Printing
                 End If
             End Using
             image.Dispose()
+        End Sub
+
+        ''' <summary>
+        ''' Mono's DrawToBitmap paints only the control itself, so its visible children are drawn
+        ''' after it, one by one, from the bottom of the z-order up.
+        ''' </summary>
+        Private Sub DrawControl(ByVal control As Control, ByVal image As Bitmap, ByVal origin As Point)
+            control.DrawToBitmap(image, New Rectangle(origin, control.Size))
+            For i As Integer = control.Controls.Count - 1 To 0 Step -1
+                Dim child As Control = control.Controls(i)
+                If child.Visible Then DrawControl(child, image, New Point(origin.X + child.Left, origin.Y + child.Top))
+            Next
         End Sub
     End Class
 End Namespace

@@ -48,6 +48,7 @@ Partial Class ResultTableForm
         '
         'DG
         '
+        Me.DG.AllowUserToAddRows = False
         Me.DG.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
         Me.DG.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Nr, Me.MeasureName, Me.Heat, Me.El, Me.El_Int, Me.ElTotal, Me.Cool, Me.Aux, Me.Water, Me.Total, Me.Total_Cost})
         Me.DG.Location = New System.Drawing.Point(12, 69)

@@ -566,10 +566,10 @@ Public Class ResultTableForm
         Dim strCols As String = ""
         ' At least one visible column is needed, because the loop reads HeaderText before it
         ' checks for Nothing.
-        Dim col As DataGridViewColumn = dgv.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+        Dim col As DataGridViewColumn = FirstVisibleColumn(dgv.Columns)
         Do
             strCols = strCols & col.HeaderText & vbTab
-            col = dgv.Columns.GetNextColumn(col, DataGridViewElementStates.Visible, DataGridViewElementStates.None)
+            col = NextVisibleColumn(dgv.Columns, col)
         Loop While col IsNot Nothing
         ' This removes the tab after the last field so each line ends cleanly.
         strCols = strCols.Substring(0, strCols.Length - 1)
@@ -577,14 +577,14 @@ Public Class ResultTableForm
 
         'Get the text of the cells.
         For Each row As DataGridViewRow In dgv.Rows
-            col = dgv.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            col = FirstVisibleColumn(dgv.Columns)
             Do
                 ' Empty cells become empty fields, which keeps the columns aligned.
                 If Not (row.Cells(col.Index).Value Is Nothing) Then
                     strCols = strCols & row.Cells(col.Index).Value.ToString
                 End If
                 strCols = strCols & vbTab
-                col = dgv.Columns.GetNextColumn(col, DataGridViewElementStates.Visible, DataGridViewElementStates.None)
+                col = NextVisibleColumn(dgv.Columns, col)
             Loop While col IsNot Nothing
             strCols = strCols.Substring(0, strCols.Length - 1)
             strCols = strCols & Environment.NewLine

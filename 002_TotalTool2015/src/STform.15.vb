@@ -39,9 +39,9 @@ Partial Public Class STform
         For Page As Integer = TBL_StartPage To TBL.NrOfPage
             ' Loopa första förekomsten av sidan
             For Block As Integer = TBL_StartBlock To TBL.NrOfBlock
-                ' Rows run below TBLDim_Y(Block), which counts rows. Columns run up to and
-                ' including TBLDim_X(Block), which is the last column index.
-                For Row As Integer = TBL_StartRow To TBL.TBLDim_Y(Block) - 1
+                ' Row 0 is the header, so rows run up to and including TBLDim_Y(Block), the last
+                ' row index. Columns run up to and including TBLDim_X(Block), the last column index.
+                For Row As Integer = TBL_StartRow To TBL.TBLDim_Y(Block)
                     ' PageIndex(Page, 1) and PageIndex(Page, 2) give the block and row where a
                     ' page begins. Reaching that cell saves the position, ends this page and asks
                     ' for another, so the next PrintPage call continues from exactly that cell.
@@ -270,7 +270,7 @@ Partial Public Class STform
         strbackup2 = ""
         strbackup3 = ""
 
-        DGVColumn = dgv.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+        DGVColumn = FirstVisibleColumn(dgv.Columns)
         CountCol = 0
         Do
             ' Only visible columns with a tooltip give header text. The first tooltip line goes to
@@ -296,7 +296,7 @@ Partial Public Class STform
             Else
                 F(CountCol) = 0
             End If
-            DGVColumn = dgv.Columns.GetNextColumn(DGVColumn, DataGridViewElementStates.Visible, DataGridViewElementStates.None)
+            DGVColumn = NextVisibleColumn(dgv.Columns, DGVColumn)
             CountCol = 1
         Loop While Not DGVColumn Is Nothing
         ' Drops the trailing tab. This needs at least one visible column with a tooltip; with none
@@ -308,7 +308,7 @@ Partial Public Class STform
         strbackup1 &= System.Environment.NewLine
 
         For Each DataRow As DataGridViewRow In dgv.Rows
-            DGVColumn = dgv.Columns.GetFirstColumn(DataGridViewElementStates.Visible)
+            DGVColumn = FirstVisibleColumn(dgv.Columns)
             CountCol = 0
             Do
                 If DGVColumn.ToolTipText <> "" Then
@@ -319,7 +319,7 @@ Partial Public Class STform
                 End If
                 ' Every visible column adds a tab, whether or not it has a tooltip.
                 strbackup1 &= vbTab
-                DGVColumn = dgv.Columns.GetNextColumn(DGVColumn, DataGridViewElementStates.Visible, DataGridViewElementStates.None)
+                DGVColumn = NextVisibleColumn(dgv.Columns, DGVColumn)
                 CountCol = 1
             Loop While Not DGVColumn Is Nothing
             strbackup1 = strbackup1.Substring(0, strbackup1.Length - 1)

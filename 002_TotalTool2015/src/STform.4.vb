@@ -25,8 +25,8 @@ Partial Public Class STform
     ''' been requested.
     ''' </summary>
     Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs)
-        PrintingPage.Show()
-        PrintingPage.PB.Invalidate()
+        GraphPrint.Show()
+        GraphPrint.PB.Invalidate()
         PrintTimer.Enabled = True
     End Sub
 

@@ -236,7 +236,7 @@ Partial Public Class STform
         PrintTimer.Enabled = False
         PrintForm.PrintAction = System.Drawing.Printing.PrintAction.PrintToPreview
         ' ClientAreaOnly prints the form's client area without its title bar and border.
-        PrintForm.Print(PrintingPage, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.ClientAreaOnly)
+        PrintForm.Print(GraphPrint, Microsoft.VisualBasic.PowerPacks.Printing.PrintForm.PrintOption.ClientAreaOnly)
     End Sub
     Sub Printing()
         Dim filePath As String

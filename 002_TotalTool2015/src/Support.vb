@@ -255,3 +255,19 @@ Public Class TablesqrClass1
         Me.Text = Source.Text
     End Sub
 End Class
+''' <summary>
+''' Mono's DataGridViewColumnCollection.GetFirstColumn and GetNextColumn always return Nothing (and
+''' its column State always holds Visible). These give the visible columns in the grid's order.
+''' </summary>
+Module ColumnOrder
+    Function FirstVisibleColumn(ByVal Columns As DataGridViewColumnCollection) As DataGridViewColumn
+        Return NextVisibleColumn(Columns, Nothing)
+    End Function
+
+    Function NextVisibleColumn(ByVal Columns As DataGridViewColumnCollection, ByVal Start As DataGridViewColumn) As DataGridViewColumn
+        For Each Col As DataGridViewColumn In Columns
+            If Col.Visible And (Start Is Nothing OrElse Col.Index > Start.Index) Then Return Col
+        Next
+        Return Nothing
+    End Function
+End Module
