@@ -3,37 +3,6 @@ Imports System.Threading
 
 Public Class FilesTests
     ''' <summary>
-    ''' File > Save as after its dialog (STform.SaveAsToolStripMenuItem_Click).
-    ''' </summary>
-    Private Sub Save(ByVal FileName As String)
-        General.RentLines.Export(GP.StoredRenteLines)
-        GP.SaveData(FileName)
-    End Sub
-
-    ''' <summary>
-    ''' File > Load after its dialog and checks (STform.LoadToolStripMenuItem_Click).
-    ''' </summary>
-    Private Sub Load(ByVal F As STform, ByVal FileName As String)
-        GP.ReadData(FileName)
-        General.RentLines.Import(GP.StoredRenteLines)
-        Recalc(F)
-    End Sub
-
-    ''' <summary>
-    ''' What File > Load (and the start) does with the prices and measures before drawing.
-    ''' </summary>
-    Private Sub Recalc(ByVal F As STform)
-        GP.SetPriceInt()
-        For i = 1 To GP.NoMeasures
-            For Each S In {GP.Saving_Heat(i), GP.Saving_El(i), GP.Saving_El_Int(i), GP.Saving_Cool(i), GP.Saving_Water(i)}
-                If GP.Energy_As_Input Then S.Set_EnergyBlank() Else S.Set_CostBlank()
-            Next
-            GP.Result(i).Rent_Measure.Result = GP.CalculateRent_Index(i)
-        Next
-        F.Fresh_up()
-    End Sub
-
-    ''' <summary>
     ''' SetNumber's results for each measure and both sums, with inputs that it does not read.
     ''' </summary>
     Private Function Results() As List(Of Object)
@@ -51,11 +20,11 @@ Public Class FilesTests
         Run(Sub()
                 Dim F = MainForm()
                 Dim Original = Path.GetTempFileName()
-                Save(Original)
+                SaveProject(Original)
                 Try
                     Job(F)
                 Finally
-                    Load(F, Original)
+                    LoadProject(F, Original)
                     File.Delete(Original)
                 End Try
             End Sub)
@@ -77,13 +46,13 @@ Public Class FilesTests
                       General.RentLines.DemandRent = False
                       Recalc(F)
                       Dim Before = Results()
-                      Save(FileName)
+                      SaveProject(FileName)
                       Assert.Equal("Hus A", GetInfoFromProjectFile_Tag(FileName, "<Project>"))
 
                       F.Nr_OfNewMeasure.Text = "3"
                       F.NewMeasure_OkButton.PerformClick()
                       General.RentLines.Reset()
-                      Load(F, FileName)
+                      LoadProject(F, FileName)
                       Assert.Equal(Before, Results())
                       Assert.Equal(7, GP.NoMeasures)
                       File.Delete(FileName)
@@ -100,9 +69,9 @@ Public Class FilesTests
                           GP.SetPrice(612.5, 900, 25, 700)
                           Recalc(F)
                           Dim Before = Results()
-                          Save(FileName)
+                          SaveProject(FileName)
                           Thread.CurrentThread.CurrentCulture = New CultureInfo("en-US")
-                          Load(F, FileName)
+                          LoadProject(F, FileName)
                           Assert.Equal(Before, Results())
                       Finally
                           Thread.CurrentThread.CurrentCulture = Culture

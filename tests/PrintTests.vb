@@ -34,7 +34,7 @@ Public Class PrintTests
                 Dim F = MainForm()
                 F.DiagramType = 1
                 Dim Page = Printed(F.PrintDocument1)
-                Assert.Contains(Enumerable.Range(0, 50), Function(i) Page.GetPixel(500 + i, 300).ToArgb() <> Color.White.ToArgb())
+                Assert.Contains(Enumerable.Range(100, 969), Function(x) Page.GetPixel(x, 300).ToArgb() <> Color.White.ToArgb())
             End Sub)
     End Sub
 

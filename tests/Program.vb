@@ -33,6 +33,8 @@ Public Module Program
         Dim Failure As Exception = Nothing
         Host.Invoke(Sub()
                         Try
+                            ' Each test starts from the example project.
+                            If TotalTool_2015.My.MyProject.Forms.STform.Visible Then LoadProject(TotalTool_2015.My.MyProject.Forms.STform, Example)
                             Action()
                         Catch ex As Exception
                             Failure = ex
@@ -41,19 +43,54 @@ Public Module Program
         If Failure IsNot Nothing Then Throw New Exception(Failure.Message, Failure)
     End Sub
 
+    Private ReadOnly Example As String = Path.GetTempFileName()
+
     ''' <summary>
     ''' STform as My.Application starts it, with a settings file in English, showing the example
     ''' project. Later calls give the same window back.
     ''' </summary>
     Public Function MainForm() As STform
-        If Not TotalTool_2015.My.MyProject.Forms.STform.Visible Then
+        Dim F = TotalTool_2015.My.MyProject.Forms.STform
+        If Not F.Visible Then
             Directory.CreateDirectory(Path.GetDirectoryName(IniFile))
             If Not File.Exists(IniFile) Then File.WriteAllText(IniFile, "<LANGUAGE>English</>" & vbCrLf & "<CURRENCY>euro</>" & vbCrLf)
-            TotalTool_2015.My.MyProject.Forms.STform.Show()
+            F.Show()
             Pump()
+            SaveProject(Example)
         End If
-        Return TotalTool_2015.My.MyProject.Forms.STform
+        Return F
     End Function
+
+    ''' <summary>
+    ''' File > Save as after its dialog (STform.SaveAsToolStripMenuItem_Click).
+    ''' </summary>
+    Public Sub SaveProject(ByVal FileName As String)
+        General.RentLines.Export(GP.StoredRenteLines)
+        GP.SaveData(FileName)
+    End Sub
+
+    ''' <summary>
+    ''' File > Load after its dialog and checks (STform.LoadToolStripMenuItem_Click).
+    ''' </summary>
+    Public Sub LoadProject(ByVal F As STform, ByVal FileName As String)
+        GP.ReadData(FileName)
+        General.RentLines.Import(GP.StoredRenteLines)
+        Recalc(F)
+    End Sub
+
+    ''' <summary>
+    ''' What File > Load (and the start) does with the prices and measures before drawing.
+    ''' </summary>
+    Public Sub Recalc(ByVal F As STform)
+        GP.SetPriceInt()
+        For i = 1 To GP.NoMeasures
+            For Each S In {GP.Saving_Heat(i), GP.Saving_El(i), GP.Saving_El_Int(i), GP.Saving_Cool(i), GP.Saving_Water(i)}
+                If GP.Energy_As_Input Then S.Set_EnergyBlank() Else S.Set_CostBlank()
+            Next
+            GP.Result(i).Rent_Measure.Result = GP.CalculateRent_Index(i)
+        Next
+        F.Fresh_up()
+    End Sub
 
     ''' <summary>
     ''' Lets the forms' timers and queued events run.
