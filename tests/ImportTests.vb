@@ -4,7 +4,7 @@ Public Class ImportTests
     ''' <summary>
     ''' Clicks a File > Import/Export item and answers its file dialog (Mono's own) with FileName.
     ''' </summary>
-    Private Sub ClickWithFile(ByVal Item As ToolStripMenuItem, ByVal Dialog As FileDialog, ByVal FileName As String)
+    Friend Shared Sub ClickWithFile(ByVal Item As ToolStripMenuItem, ByVal Dialog As FileDialog, ByVal FileName As String)
         Dim Field = Function(Name As String) GetType(FileDialog).GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Dialog)
         Dim T As New Timer With {.Interval = 100}
         AddHandler T.Tick, Sub()

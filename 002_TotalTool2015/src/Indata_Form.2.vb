@@ -662,4 +662,16 @@ Partial Public Class Indata_Form
     Private Sub PrintToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PrintToolStripMenuItem.Click
         STform.PrintToolStripMenuItem_Click(sender, e)
     End Sub
+
+    Private Sub Up_Button_Click(sender As Object, e As EventArgs) Handles Up_Button.Click
+        Up_Button_Do(Data_Grid, AddressOf DrawData)
+    End Sub
+
+    Private Sub Down_Button_Click(sender As Object, e As EventArgs) Handles Down_Button.Click
+        Down_Button_Do(Data_Grid, AddressOf DrawData)
+    End Sub
+
+    Private Sub AddRow_Button_Click(sender As Object, e As EventArgs) Handles AddRow_Button.Click
+        AddRow_Button_Do(Me, AddressOf DrawData)
+    End Sub
 End Class

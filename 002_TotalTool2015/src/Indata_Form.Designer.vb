@@ -554,7 +554,7 @@ Partial Class Indata_Form
         '
         Me.Multiplikator_Panel.BackColor = System.Drawing.Color.Lavender
         Me.Multiplikator_Panel.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
-        Me.Multiplikator_Panel.Controls.Add(Me.General_Panel)
+        Me.Controls.Add(Me.General_Panel)
         Me.Multiplikator_Panel.Controls.Add(Me.Multiplikator_Value_8)
         Me.Multiplikator_Panel.Controls.Add(Me.Multiplikator_Value_7)
         Me.Multiplikator_Panel.Controls.Add(Me.Multiplikator_Value_6)
