@@ -2508,8 +2508,9 @@ namespace VALVIREX
 			Water_Value = 0;
 			Cool_Value = 0;
 
-			// The price-increase weights come from the enabled measures 1..No.
-			for (a = 1; a <= No; a++)
+			// The price-increase weights come from the enabled measures 1..No; for the total slot
+			// 1000 only up to NoMeasures, so slot 998 (the deleted measure) is not weighed in.
+			for (a = 1; a <= Math.Min(No, NoMeasures); a++)
 			{
 				if ((bool)Enabled[a] == true)
 				{

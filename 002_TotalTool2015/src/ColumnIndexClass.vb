@@ -230,13 +230,6 @@ Public Class ColumIndexsClass
         End Select
 
         'Spaltenname festlegen
-        GP.SpecialMulti.Sort_Energy_Index = 2
-        GP.SpecialMulti.Sort_Energy = "MWh"
-        GP.SpecialMulti.Sort_Energy = "MWh"
-        GP.SpecialMulti.Sort_Savingcost_Index = 1
-        GP.SpecialMulti.Sort_Savingcost = "k" & GP.Currency
-        GP.SpecialMulti.Sort_Investment_Index = 1
-        GP.SpecialMulti.Sort_Investment = "k" & GP.Currency
 
         GP.SpecialMulti.Sort_Powercost_Index = 1
         GP.SpecialMulti.Sort_Powercost = "k" & GP.Currency

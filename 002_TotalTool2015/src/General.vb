@@ -786,11 +786,11 @@ Module General
         End Select
     End Sub
     ''' <summary>
-    ''' Only the exact lower-case text "false" gives False. "False", "" or any other text gives
-    ''' True.
+    ''' Only the text "false", in any case (a cell's False reads "False"), gives False. "" or any
+    ''' other text gives True.
     ''' </summary>
     Function BoolCH(ByVal Text As String) As Boolean
-        If Text = "false" Then
+        If LCase(Text) = "false" Then
             Return False
         Else
             Return True

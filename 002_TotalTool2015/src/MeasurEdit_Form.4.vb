@@ -21,13 +21,13 @@ Partial Public Class MeasurEdit_Form
             Changedata_CheckBox.Checked = True
         End If
     End Sub
-    Private Sub IndataMenu_PeakCost_Aux_TextBox_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndataMenu_PeakCost_Cool_TextBox.GotFocus
+    Private Sub IndataMenu_PeakCost_Aux_TextBox_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndataMenu_PeakCost_Aux_TextBox.GotFocus
         ActFocus = "IndataMenu_PeakCost_Aux_TextBox"
     End Sub
-    Private Sub IndataMenu_PeakCost_Aux_TextBox_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndataMenu_PeakCost_Cool_TextBox.LostFocus
+    Private Sub IndataMenu_PeakCost_Aux_TextBox_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndataMenu_PeakCost_Aux_TextBox.LostFocus
         ActFocus = "unset"
     End Sub
-    Private Sub IndataMenu_PeakCost_Aux_TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndataMenu_PeakCost_Cool_TextBox.TextChanged
+    Private Sub IndataMenu_PeakCost_Aux_TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndataMenu_PeakCost_Aux_TextBox.TextChanged
         If Val(IndataMenu_PeakCost_Aux_ConsLabel.Text) <> 0 Then
             IndataMenu_PeakCost_Aux_RateLabel.Text = Format(Val(IndataMenu_PeakCost_Aux_TextBox.Text) / Val(IndataMenu_PeakCost_Aux_ConsLabel.Text) * 100, "0.0")
         Else
@@ -115,7 +115,7 @@ Partial Public Class MeasurEdit_Form
     End Sub
     Private Sub IndataMenu_BelowButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndataMenu_BelowButton.Click
         If ActualRowToEdit > GP.NoMeasures Then Exit Sub
-        If STform.CheckChangedData() = False Then Exit Sub
+        If CheckChangedData() = False Then Exit Sub
         STform.ActualRowToEdit += 1
         SetActiveRow()
         MeasurEdit_Form_Do()
@@ -125,7 +125,7 @@ Partial Public Class MeasurEdit_Form
         IndataMenu_DeleteButton_Do()
     End Sub
     Private Sub IndataMenu_DeleteButton_Do()
-        If ActualRowToEdit > STform.Data_Grid.RowCount - 1 Then Exit Sub
+        If ActualRowToEdit > GP.NoMeasures Then Exit Sub
         ' The prompt shows the 1-based measure number. Only Yes (6) deletes it.
         Dim So As Integer = MsgBox(L.Text(Me, "Do you want to delete row no") & " " & ActualRowToEdit, vbYesNo, L.Text(Me, "Ta bort"))
         If So = 6 Then
@@ -142,10 +142,8 @@ Partial Public Class MeasurEdit_Form
         ' Measures are indexed from 1, so with 4 measures the new one gets index 5 and number 5.
         ' The grid is redrawn before the form reloads so that the new row is there.
         GP.NoMeasures += 1
-        ActualRowToEdit = GP.NoMeasures
         GP.MeasureNo(GP.NoMeasures) = GP.NoMeasures
-        STform.DrawData()
-        MeasurEdit_Form_Do()
+        DrawAndEdit(GP.NoMeasures)
     End Sub
     Private Sub IndataMenu_DuplicateButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IndataMenu_DuplicateButton.Click
         ' The count is raised before the copy so that the target index already exists as the new
@@ -155,8 +153,19 @@ Partial Public Class MeasurEdit_Form
         ' Set after CopyMeasure so that the new entry is numbered by its own position and whatever
         ' the copy writes cannot overwrite it.
         GP.MeasureNo(GP.NoMeasures) = GP.NoMeasures
-        ActualRowToEdit = GP.NoMeasures
+        DrawAndEdit(GP.NoMeasures)
+    End Sub
+
+    ''' <summary>
+    ''' Redraws the table and goes on editing measure No. DrawData orders the measures by rent, so
+    ''' the measure is looked up again by its Investment object, which moves with it.
+    ''' </summary>
+    Private Sub DrawAndEdit(ByVal No As Integer)
+        Dim Measure As Object = GP.Investment(No)
         STform.DrawData()
+        For i = 1 To GP.NoMeasures
+            If GP.Investment(i) Is Measure Then STform.ActualRowToEdit = i
+        Next
         MeasurEdit_Form_Do()
     End Sub
 

@@ -94,6 +94,8 @@ Partial Public Class STform
         Dim ValTyp As Integer
         Dim ColRes As Integer
 
+        ' The cells written below come from GP, so Data_Grid_CellValueChanged leaves them alone.
+        TableDrawingStatus = True
         ' All three grids get the same column count so that widths and headers can be copied by
         ' index below.
         TabellWidth()
@@ -188,6 +190,8 @@ Partial Public Class STform
             For k = 0 To General.CI.SelectedColumnListPointerNr - 1 'Spalten
                 SEL = General.CI.ColumnList(General.CI.SelectedColumnListPointer(k))
                 Data_Grid.Rows(i).Cells(k).Value = GetColumnvalue(SEL, i + 1, k)
+                ' A checkbox cell shows and toggles a Boolean; under Mono a text "True" shows unset.
+                If TypeOf Data_Grid.Rows(i).Cells(k) Is DataGridViewCheckBoxCell Then Data_Grid.Rows(i).Cells(k).Value = CBool(Data_Grid.Rows(i).Cells(k).Value)
             Next
             Data_Grid.Rows(i).Cells(Data_Grid.ColumnCount - 1).Value = General.L.UText(Me, "edit")
 
@@ -235,16 +239,13 @@ Partial Public Class STform
             Data_Grid_Summa.Rows.RemoveAt(2)
         End While
 
-        ' Index 1000 asks for the total. Column pointer 37 instead shows the last measure.
+        ' Index 1000 asks for the total, also for column pointer 37: the last measure may be
+        ' disabled, while the total takes the highest enabled one.
         For k = 0 To General.CI.SelectedColumnListPointerNr - 1 'Spalten
             ColRes = General.CI.SelectedColumnListPointer(k)
             SEL = General.CI.ColumnList(ColRes)
             ValTyp = SEL.ValueTyp
-            If ColRes = 37 Then
-                Data_Grid_Summa.Rows(0).Cells(k).Value = GetColumnvalue(SEL, General.GP.NoMeasures, k)
-            Else
-                Data_Grid_Summa.Rows(0).Cells(k).Value = GetColumnvalue(SEL, 1000, k)
-            End If
+            Data_Grid_Summa.Rows(0).Cells(k).Value = GetColumnvalue(SEL, 1000, k)
         Next
         Data_Grid_Summa.Rows(0).Cells(Data_Grid.ColumnCount - 1).Value = ""
 
@@ -254,6 +255,7 @@ Partial Public Class STform
         For k = 1 To Data_Grid.ColumnCount - 1
             Data_Grid.Columns(k).SortMode = DataGridViewColumnSortMode.NotSortable
         Next
+        TableDrawingStatus = False
 
     End Sub
 

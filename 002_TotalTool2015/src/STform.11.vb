@@ -275,7 +275,15 @@ Partial Public Class STform
     End Sub
 
 
+    ''' <summary>
+    ''' A value typed or pasted into a measure row is fed into GP and the results are worked out
+    ''' again; values written while the table is drawn come from GP and are left alone.
+    ''' </summary>
     Private Sub Data_Grid_CellValueChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles Data_Grid.CellValueChanged
+        If TableDrawingStatus Or e.RowIndex < 0 Or e.RowIndex >= GP.NoMeasures Or e.ColumnIndex >= CI.SelectedColumnListPointerNr Then Exit Sub
+        FeedOneNow(e.RowIndex)
+        GP.SetNumber(GP.NoMeasures)
+        DrawData()
     End Sub
 
     Public Sub FeedAllData()
@@ -298,29 +306,41 @@ Partial Public Class STform
 
     ''' <summary>
     ''' Copies grid row No into measure No + 1. Only the energy columns or only the cost columns are
-    ''' read, matching the set that GP.Energy_As_Input makes editable.
+    ''' read, matching the set that GP.Energy_As_Input makes editable. Each value is read from the
+    ''' column that shows it (FeedCell), as the columns are the ones chosen in SelectColumnsForm.
     ''' </summary>
     Public Sub FeedOneNow(ByVal No As Integer)
 
-        GP.MeasureNo(No + 1) = CInt(Val(ChkDecSign(CStr(Data_Grid.Rows(No).Cells(1).Value))))
-        GP.Enabled(No + 1) = BoolCH((Data_Grid.Rows(No).Cells(0).Value))
-        GP.MeasureName(No + 1) = Data_Grid.Rows(No).Cells(2).Value
-        GP.LifeTime(No + 1) = CDbl(EuroVal(ChkDecSign(CStr((Data_Grid.Rows(No).Cells(3).Value)))))
-        GP.Investment(No + 1).SetValueFromText(ChkDecSign(CStr(Data_Grid.Rows(No).Cells(4).Value)))
+        GP.MeasureNo(No + 1) = CInt(Val(ChkDecSign(FeedCell(No, 1))))
+        GP.Enabled(No + 1) = BoolCH(FeedCell(No, 0))
+        GP.MeasureName(No + 1) = FeedCell(No, 2)
+        GP.LifeTime(No + 1) = CDbl(EuroVal(ChkDecSign(FeedCell(No, 4))))
+        GP.Investment(No + 1).SetValueFromText(ChkDecSign(FeedCell(No, 3)))
 
         If GP.Energy_As_Input Then
-            GP.Saving_Heat(No + 1).Set_EnergyValueFromText(ChkDecSign(CStr(Data_Grid.Rows(No).Cells(5).Value)))
-            GP.Saving_El(No + 1).Set_EnergyValueFromText(ChkDecSign(CStr(Data_Grid.Rows(No).Cells(7).Value)))
-            GP.Saving_Cool(No + 1).Set_EnergyValueFromText(ChkDecSign(CStr(Data_Grid.Rows(No).Cells(9).Value)))
+            GP.Saving_Heat(No + 1).Set_EnergyValueFromText(ChkDecSign(FeedCell(No, 5)))
+            GP.Saving_El(No + 1).Set_EnergyValueFromText(ChkDecSign(FeedCell(No, 9)))
+            GP.Saving_Cool(No + 1).Set_EnergyValueFromText(ChkDecSign(FeedCell(No, 13)))
         Else
-            GP.Saving_Heat(No + 1).Set_CostValueFromText(ChkDecSign(CStr(Data_Grid.Rows(No).Cells(6).Value)))
-            GP.Saving_El(No + 1).Set_CostValueFromText(ChkDecSign(CStr(Data_Grid.Rows(No).Cells(8).Value)))
-            GP.Saving_Cool(No + 1).Set_CostValueFromText(ChkDecSign(CStr(Data_Grid.Rows(No).Cells(10).Value)))
+            GP.Saving_Heat(No + 1).Set_CostValueFromText(ChkDecSign(FeedCell(No, 6)))
+            GP.Saving_El(No + 1).Set_CostValueFromText(ChkDecSign(FeedCell(No, 10)))
+            GP.Saving_Cool(No + 1).Set_CostValueFromText(ChkDecSign(FeedCell(No, 14)))
         End If
 
-        GP.Saving_Aux_Cost(No + 1).SetValueFromText(ChkDecSign(CStr(Data_Grid.Rows(No).Cells(11).Value)))
+        GP.Saving_Aux_Cost(No + 1).SetValueFromText(ChkDecSign(FeedCell(No, 17)))
 
     End Sub
+
+    ''' <summary>
+    ''' The text in grid row No of the column that shows CI.ColumnList(Index). A column that is not
+    ''' shown gives the measure's own text, so that value is stored back as it is.
+    ''' </summary>
+    Private Function FeedCell(ByVal No As Integer, ByVal Index As Integer) As String
+        For k = 0 To CI.SelectedColumnListPointerNr - 1
+            If CI.SelectedColumnListPointer(k) = Index Then Return CStr(Data_Grid.Rows(No).Cells(k).Value)
+        Next
+        Return GetColumnvalue(CI.ColumnList(Index), No + 1)
+    End Function
 
     ''' <summary>
     ''' Both "." and "," become DecimalSeparator, so either one is accepted as the decimal mark.

@@ -347,8 +347,8 @@ Partial Public Class STform
     End Sub
 
     ''' <summary>
-    ''' Copies columns 1 to 16 of every row except the last grid row, with header text. Column 0 is
-    ''' left out, and the grid must have at least 17 columns.
+    ''' Copies every measure row with header text, from column 1 to the last data column. Column 0
+    ''' (Enable) and the edit button column are left out.
     ''' </summary>
     Private Sub Export_DataSheet_Excel_Click(sender As Object, e As EventArgs) Handles Export_DataSheet_Excel.Click
         Dim y, x As Integer
@@ -356,8 +356,8 @@ Partial Public Class STform
         Data_Grid.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
 
         Data_Grid.ClearSelection()
-        For y = 0 To Data_Grid.RowCount - 2
-            For x = 1 To 16
+        For y = 0 To Data_Grid.RowCount - 1
+            For x = 1 To Data_Grid.ColumnCount - 2
                 Data_Grid.Rows(y).Cells(x).Selected = True
             Next
         Next

@@ -41,6 +41,8 @@ Partial Public Class STform
     End Sub
 
     Public Sub SetValueOf_UseAdvancedMenuForInput(ByVal Value As Boolean)
+        P.Indata_in_menu = Value
+        UseAdvancedMenuForInputToolStripMenuItem.Checked = Value
         If Value Then
             InputMode_Button.Text = L.UText(Me, "Change to Table")
         Else
@@ -72,6 +74,7 @@ Partial Public Class STform
 
     End Sub
     Public Sub SetValueOf_EnergyAsInput(ByVal Value As Boolean)
+        EnergyAsInputToolStripMenuItem.Checked = Value
         If Value Then
             ChangeSortOfMeasures_Button.Text = L.UText(Me, "Change to Costs as input")
         Else

@@ -437,7 +437,11 @@ Partial Public Class STform
                 GP.Saving_El_Int(i).Set_PowerValueFromText("0")
                 GP.Saving_Cool(i).Set_PowerValueFromText("0")
                 GP.Saving_Water(i).Set_PowerValueFromText("0")
+                ' A measure disabled in the project before would otherwise stay disabled.
+                GP.Enabled(i) = True
             Next
+            ' Nor can a measure deleted from the project before be regretted into this one.
+            GP.MeasureNo(998) = 0
 
             ' Power prices have six slots, 0 to 5, and all of them start at 1.
             For j = 0 To 5

@@ -652,9 +652,14 @@ Loop1:
             End If
             r += 1
         Loop
-        ' Renumbering and read-only marking run once, after the order is final.
+        ' Renumbering and read-only marking run once, after the order is final. The numbers then
+        ' equal the places, which delete and regret take them as.
+        For index = 1 To GP.NoMeasures
+            GP.MeasureNo(index) = index
+        Next
         GP.SetNumber(GP.NoMeasures)
         SetReadOnlyColumns()
+        Regret_Button.Visible = GP.ReDeleteMeasure_Possible
     End Sub
 
     Public Sub DrawRow(ByVal Grid As DataGridView, ByVal No As Integer, ByVal DataIndex As Integer, ByVal Text As String, ByVal LifeTime As String, ByVal Adjust As Integer)
