@@ -249,9 +249,9 @@ Partial Public Class STform
         Next
         Data_Grid_Summa.Rows(0).Cells(Data_Grid.ColumnCount - 1).Value = ""
 
-        ' The last measure row is read-only. Sorting is switched off for every column except
-        ' column 0.
-        Data_Grid.Rows(Data_Grid.RowCount - 1).ReadOnly = True
+        ' The last measure row, when there is one, is read-only. Sorting is switched off for every
+        ' column except column 0.
+        If Data_Grid.RowCount > 0 Then Data_Grid.Rows(Data_Grid.RowCount - 1).ReadOnly = True
         For k = 1 To Data_Grid.ColumnCount - 1
             Data_Grid.Columns(k).SortMode = DataGridViewColumnSortMode.NotSortable
         Next

@@ -381,9 +381,10 @@ Partial Public Class STform
 
 
     Private Sub Delete_measure_button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete_measure_button.Click
-        ' Delete_measure_value is a 1-based row number. Column 1 of that row holds the measure
-        ' number that gets deleted.
-        ActualRowToEdit = Data_Grid.Rows(Delete_measure_value - 1).Cells(1).Value
+        ' Delete_measure_value is the 1-based number of the selected row, which is also the measure
+        ' number (DrawData numbers the measures by place). A row deleted already is left to the
+        ' check in IndataMenu_DeleteButton_Do.
+        ActualRowToEdit = Delete_measure_value
         IndataMenu_DeleteButton_Do()
     End Sub
     Private Sub IndataMenu_DeleteButton_Do()
