@@ -83,10 +83,8 @@ Public Module Program
     ''' </summary>
     Public Sub Recalc(ByVal F As STform)
         GP.SetPriceInt()
+        BlankSavings()
         For i = 1 To GP.NoMeasures
-            For Each S In {GP.Saving_Heat(i), GP.Saving_El(i), GP.Saving_El_Int(i), GP.Saving_Cool(i), GP.Saving_Water(i)}
-                If GP.Energy_As_Input Then S.Set_EnergyBlank() Else S.Set_CostBlank()
-            Next
             GP.Result(i).Rent_Measure.Result = GP.CalculateRent_Index(i)
         Next
         F.Fresh_up()

@@ -282,21 +282,7 @@ Partial Public Class EconomyData
 
         GP.SetPrice(EuroVal_dbl(Price_Heat_TextBox.Text), EuroVal_dbl(Price_El_TextBox.Text), EuroVal_dbl(Price_Water_TextBox.Text), EuroVal_dbl(Price_Cool_TextBox.Text))
         ' As after loading a file: the side that is the input stays and the other follows the price.
-        For i = 1 To GP.NoMeasures
-            If GP.Energy_As_Input Then
-                GP.Saving_Heat(i).Set_EnergyBlank()
-                GP.Saving_El(i).Set_EnergyBlank()
-                GP.Saving_El_Int(i).Set_EnergyBlank()
-                GP.Saving_Cool(i).Set_EnergyBlank()
-                GP.Saving_Water(i).Set_EnergyBlank()
-            Else
-                GP.Saving_Heat(i).Set_CostBlank()
-                GP.Saving_El(i).Set_CostBlank()
-                GP.Saving_El_Int(i).Set_CostBlank()
-                GP.Saving_Cool(i).Set_CostBlank()
-                GP.Saving_Water(i).Set_CostBlank()
-            End If
-        Next i
+        BlankSavings()
 
         PowerPrice_Heat_1 = EuroVal_dbl(PowerPrice_Heat_1_TextBox.Text)
         PowerPrice_Heat_2 = EuroVal_dbl(PowerPrice_Heat_2_TextBox.Text)

@@ -388,6 +388,28 @@ Module General
     Function SortBracket(ByVal TextToPrint As String) As String
         SortBracket = vbCrLf & "[" & TextToPrint & "]"
     End Function
+    ''' <summary>
+    ''' For measures 1 to GP.NoMeasures, all five saving kinds are blanked on the side
+    ''' chosen by GP.Energy_As_Input.
+    ''' </summary>
+    Public Sub BlankSavings()
+        For i = 1 To GP.NoMeasures
+            If GP.Energy_As_Input Then
+                GP.Saving_Heat(i).Set_EnergyBlank()
+                GP.Saving_El(i).Set_EnergyBlank()
+                GP.Saving_El_Int(i).Set_EnergyBlank()
+                GP.Saving_Cool(i).Set_EnergyBlank()
+                GP.Saving_Water(i).Set_EnergyBlank()
+
+            Else
+                GP.Saving_Heat(i).Set_CostBlank()
+                GP.Saving_El(i).Set_CostBlank()
+                GP.Saving_El_Int(i).Set_CostBlank()
+                GP.Saving_Cool(i).Set_CostBlank()
+                GP.Saving_Water(i).Set_CostBlank()
+            End If
+        Next i
+    End Sub
     Public Sub Global_End()
         STform.Close()
     End Sub

@@ -530,24 +530,7 @@ Partial Public Class STform
             ' measure's return is recalculated.
             GP.SetPriceInt()
 
-            ' For measures 1 to GP.NoMeasures, all five saving kinds are blanked on the side
-            ' chosen by GP.Energy_As_Input.
-            For i = 1 To GP.NoMeasures
-                If GP.Energy_As_Input Then
-                    GP.Saving_Heat(i).Set_EnergyBlank()
-                    GP.Saving_El(i).Set_EnergyBlank()
-                    GP.Saving_El_Int(i).Set_EnergyBlank()
-                    GP.Saving_Cool(i).Set_EnergyBlank()
-                    GP.Saving_Water(i).Set_EnergyBlank()
-
-                Else
-                    GP.Saving_Heat(i).Set_CostBlank()
-                    GP.Saving_El(i).Set_CostBlank()
-                    GP.Saving_El_Int(i).Set_CostBlank()
-                    GP.Saving_Cool(i).Set_CostBlank()
-                    GP.Saving_Water(i).Set_CostBlank()
-                End If
-            Next i
+            BlankSavings()
 
             ' The rent lines are imported into the editor before the per-measure returns are
             ' recalculated.
