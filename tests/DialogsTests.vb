@@ -29,6 +29,7 @@ Public Class DialogsTests
             Assert.Equal(Before, Cell())
             Economy(Edit, True)
             Assert.Equal(Price * 2, GP.Price_Heat, 12)
+            Assert.Equal(GP.Saving_Heat(0).Energy_After.Result * Price * 2, GP.Saving_Heat(0).Cost_After.Result, 6)  ' the building's running cost
             Assert.Equal(0.0, GP.SpecialMulti.Calc_Time)      ' not a number: 0, as EuroVal_dbl gives
             Assert.NotEqual(Before, Cell())
             Economy(Sub(D)

@@ -283,6 +283,8 @@ Partial Public Class EconomyData
         GP.SetPrice(EuroVal_dbl(Price_Heat_TextBox.Text), EuroVal_dbl(Price_El_TextBox.Text), EuroVal_dbl(Price_Water_TextBox.Text), EuroVal_dbl(Price_Cool_TextBox.Text))
         ' As after loading a file: the side that is the input stays and the other follows the price.
         BlankSavings()
+        ' The building's present energy stays and its cost follows the price, as in Building's Ok.
+        GP.SetPresentEnergy(GP.Saving_Heat(0).Energy_After.Text, GP.Saving_El(0).Energy_After.Text, GP.Saving_El_Int(0).Energy_After.Text, GP.Saving_Water(0).Energy_After.Text, GP.Saving_Cool(0).Energy_After.Text)
 
         PowerPrice_Heat_1 = EuroVal_dbl(PowerPrice_Heat_1_TextBox.Text)
         PowerPrice_Heat_2 = EuroVal_dbl(PowerPrice_Heat_2_TextBox.Text)

@@ -590,6 +590,7 @@ Partial Public Class Indata_Form
         GP.Energy_As_Input = Type_Of_Indata_RadioButton_1.Checked
         GP.CoolEnabled = General_CheckBox_1.Checked
         GP.SetPrice(EuroVal_dbl(Price_Heat_TextBox.Text), EuroVal_dbl(Price_El_TextBox.Text), GP.Price_Water * 1000, EuroVal_dbl(Price_Cool_TextBox.Text))
+        GP.SetPresentEnergy(GP.Saving_Heat(0).Energy_After.Text, GP.Saving_El(0).Energy_After.Text, GP.Saving_El_Int(0).Energy_After.Text, GP.Saving_Water(0).Energy_After.Text, GP.Saving_Cool(0).Energy_After.Text)
         GP.SetNumber(GP.NoMeasures)
         PrintHeader()
         DrawData()
