@@ -75,6 +75,17 @@ Public Class IndataTests
     End Sub
 
     <Fact>
+    Public Sub ExportPutsTheMeasureRowsOnTheClipboard()
+        OnIndata(Sub(F)
+                     Clipboard.Clear()
+                     F.Export_DataSheet_Excel.PerformClick()
+                     Dim Text = Clipboard.GetText()
+                     Assert.StartsWith(vbTab & "No" & vbTab & "Name", Text)
+                     Assert.Contains(vbTab & "6" & vbTab & "Test_Text_7" & vbTab & "40" & vbTab & "3500" & vbTab, Text)
+                 End Sub)
+    End Sub
+
+    <Fact>
     Public Sub SaveWritesTheProjectFile()
         OnIndata(Sub(F)
                      Dim S = MainForm()

@@ -675,4 +675,8 @@ Partial Public Class Indata_Form
     Private Sub AddRow_Button_Click(sender As Object, e As EventArgs) Handles AddRow_Button.Click
         AddRow_Button_Do(Me, AddressOf DrawData)
     End Sub
+
+    Private Sub Export_DataSheet_Excel_Click(sender As Object, e As EventArgs) Handles Export_DataSheet_Excel.Click
+        Export_DataSheet_Excel_Do(Me, Data_Grid)
+    End Sub
 End Class

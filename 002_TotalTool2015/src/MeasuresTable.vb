@@ -85,4 +85,34 @@ Module MeasuresTable
         GP.SetNumber(GP.NoMeasures)
         DrawData()
     End Sub
+
+    ''' <summary>
+    ''' Copies every measure row with header text, from column 1 to the last data column. Column 0
+    ''' (Enable) and the edit button column are left out.
+    ''' </summary>
+    Sub Export_DataSheet_Excel_Do(ByVal Form As Form, ByVal Data_Grid As DataGridView)
+        Dim y, x As Integer
+
+        Data_Grid.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
+
+        Data_Grid.ClearSelection()
+        For y = 0 To Data_Grid.RowCount - 1
+            For x = 1 To Data_Grid.ColumnCount - 2
+                Data_Grid.Rows(y).Cells(x).Selected = True
+            Next
+        Next
+
+        If Data_Grid.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
+            Try
+                ' Add the selection to the clipboard.
+                Clipboard.SetDataObject(Data_Grid.GetClipboardContent())
+                Beep()
+            Catch ex As System.Runtime.InteropServices.ExternalException
+                MsgBox(L.UText(Form, "The Clipboard could not be accessed. Please try again."))
+            End Try
+        Else
+            MsgBox(L.UText(Form, "Noting was selected"))
+        End If
+        Data_Grid.ClearSelection()
+    End Sub
 End Module

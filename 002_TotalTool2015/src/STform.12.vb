@@ -274,34 +274,8 @@ Partial Public Class STform
         ToolTip.Show(L.UText(Me, "All cells will be copyed, open MS-EXCEL and paste it on sutebly place"), Export_DataSheet_Excel)
     End Sub
 
-    ''' <summary>
-    ''' Copies every measure row with header text, from column 1 to the last data column. Column 0
-    ''' (Enable) and the edit button column are left out.
-    ''' </summary>
     Private Sub Export_DataSheet_Excel_Click(sender As Object, e As EventArgs) Handles Export_DataSheet_Excel.Click
-        Dim y, x As Integer
-
-        Data_Grid.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
-
-        Data_Grid.ClearSelection()
-        For y = 0 To Data_Grid.RowCount - 1
-            For x = 1 To Data_Grid.ColumnCount - 2
-                Data_Grid.Rows(y).Cells(x).Selected = True
-            Next
-        Next
-
-        If Data_Grid.GetCellCount(DataGridViewElementStates.Selected) > 0 Then
-            Try
-                ' Add the selection to the clipboard.
-                Clipboard.SetDataObject(Data_Grid.GetClipboardContent())
-                Beep()
-            Catch ex As System.Runtime.InteropServices.ExternalException
-                MsgBox(L.UText(Me, "The Clipboard could not be accessed. Please try again."))
-            End Try
-        Else
-            MsgBox(L.UText(Me, "Noting was selected"))
-        End If
-        Data_Grid.ClearSelection()
+        Export_DataSheet_Excel_Do(Me, Data_Grid)
     End Sub
 
     ''' <summary>
