@@ -67,6 +67,27 @@ Public Class HelpTests
     End Sub
 
     <Fact>
+    Public Sub SvenskaShowsTheMenusInSwedish()
+        Run(Sub()
+                WebRequest.DefaultWebProxy = InfoProxy(Nothing)
+                Dim F = MainForm()
+                Dim Before = File.ReadAllText(IniFile)
+                Try
+                    ChangedData = False
+                    F.Close()
+                    File.WriteAllText(IniFile, "<LANGUAGE>Svenska</>" & vbCrLf & "<CURRENCY>kr</>" & vbCrLf)
+                    F = MainForm()
+                    Assert.Equal("Arkiv", F.FileToolStripMenuItem.Text)
+                Finally
+                    ChangedData = False
+                    F.Close()
+                    File.WriteAllText(IniFile, Before)
+                    MainForm()
+                End Try
+            End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AboutOffersOnlyANewerVersion()
         Run(Sub()
                 WebRequest.DefaultWebProxy = InfoProxy(Nothing)
