@@ -68,4 +68,17 @@ Public Class PrintTests
                 R.Close()
             End Sub)
     End Sub
+
+    <Fact>
+    Public Sub IndataPrintShowsTheTotalsAndEachProfit()
+        Run(Sub()
+                Dim F = MainForm()
+                F.IndataToolStripMenuItem1.PerformClick()
+                Dim P = TotalTool_2015.My.MyProject.Forms.IndataPrint
+                Dim Sum = P.Data_Grid.Rows(GP.NoMeasures)
+                Assert.Equal({"Sum", "8500.00", "571.10"}, {Sum.Cells(2).Value, Sum.Cells(4).Value, Sum.Cells(12).Value})
+                Assert.Equal({"4.36", "2.37", "3.44", "0.75", "0.49", "0.18"}, Enumerable.Range(0, GP.NoMeasures).Select(Function(i) CStr(P.Data_Grid.Rows(i).Cells(13).Value)))
+                P.Close()
+            End Sub)
+    End Sub
 End Class

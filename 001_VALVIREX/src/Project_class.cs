@@ -3513,7 +3513,6 @@ namespace VALVIREX
 
 				SetOneIndex(Saving_Total[i]);
 
-				Result[i].Profit.IndexMode = 2;
 				Result[i].NowValue_Saving.IndexMode = 2;
 			}
 

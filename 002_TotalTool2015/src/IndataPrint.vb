@@ -49,27 +49,27 @@ Public Class IndataPrint
         Data_Grid.Columns(9).Visible = GP.CoolEnabled  'Cool
         Data_Grid.Columns(10).Visible = GP.CoolEnabled  'Cool
 
-        ' GP index 0 holds the totals over all measures. They go into the row just after the last
+        ' GP index 1000 holds the totals over all measures. They go into the row just after the last
         ' measure. Its Enabled box is set to False so the row does not read as a measure.
         Data_Grid.Rows(GP.NoMeasures).Cells(1).Value = "-"
         Data_Grid.Rows(GP.NoMeasures).Cells(0).Value = False
         Data_Grid.Rows(GP.NoMeasures).Cells(2).Value = L.UText(About, "SUM")
-        Data_Grid.Rows(GP.NoMeasures).Cells(3).Value = Format(GP.LifeTime(0), "")
-        Data_Grid.Rows(GP.NoMeasures).Cells(4).Value = LocalTXT(GP.Investment(0).Text)
-        Data_Grid.Rows(GP.NoMeasures).Cells(5).Value = LocalTXT(GP.Saving_Heat(0).Energy.Text)
-        Data_Grid.Rows(GP.NoMeasures).Cells(6).Value = LocalTXT(GP.Saving_Heat(0).Cost.Text)
-        Data_Grid.Rows(GP.NoMeasures).Cells(7).Value = LocalTXT(GP.Saving_El(0).Energy.Text)
-        Data_Grid.Rows(GP.NoMeasures).Cells(8).Value = LocalTXT(GP.Saving_El(0).Cost.Text)
-        Data_Grid.Rows(GP.NoMeasures).Cells(9).Value = LocalTXT(GP.Saving_Cool(0).Energy.Text)
-        Data_Grid.Rows(GP.NoMeasures).Cells(10).Value = LocalTXT(GP.Saving_Cool(0).Cost.Text)
-        Data_Grid.Rows(GP.NoMeasures).Cells(11).Value = LocalTXT(GP.Saving_Aux_Cost(0).Text)
-        Data_Grid.Rows(GP.NoMeasures).Cells(12).Value = LocalTXT(GP.Saving_Total(0).Cost.Text)
-        Data_Grid.Rows(GP.NoMeasures).Cells(13).Value = LocalTXT(GP.Result(0).Profit.Text)
-        Data_Grid.Rows(GP.NoMeasures).Cells(14).Value = LocalTXT(GP.Result(0).Rent_Measure.Text)
-        Data_Grid.Rows(GP.NoMeasures).Cells(15).Value = LocalTXT(GP.Result(0).Rent_Acc.Text)
+        Data_Grid.Rows(GP.NoMeasures).Cells(3).Value = Format(GP.LifeTime(1000), "")
+        Data_Grid.Rows(GP.NoMeasures).Cells(4).Value = LocalTXT(GP.Investment(1000).Text)
+        Data_Grid.Rows(GP.NoMeasures).Cells(5).Value = LocalTXT(GP.Saving_Heat(1000).Energy.Text)
+        Data_Grid.Rows(GP.NoMeasures).Cells(6).Value = LocalTXT(GP.Saving_Heat(1000).Cost.Text)
+        Data_Grid.Rows(GP.NoMeasures).Cells(7).Value = LocalTXT(GP.Saving_El(1000).Energy.Text)
+        Data_Grid.Rows(GP.NoMeasures).Cells(8).Value = LocalTXT(GP.Saving_El(1000).Cost.Text)
+        Data_Grid.Rows(GP.NoMeasures).Cells(9).Value = LocalTXT(GP.Saving_Cool(1000).Energy.Text)
+        Data_Grid.Rows(GP.NoMeasures).Cells(10).Value = LocalTXT(GP.Saving_Cool(1000).Cost.Text)
+        Data_Grid.Rows(GP.NoMeasures).Cells(11).Value = LocalTXT(GP.Saving_Aux_Cost(1000).Text)
+        Data_Grid.Rows(GP.NoMeasures).Cells(12).Value = LocalTXT(GP.Saving_Total(1000).Cost.Text)
+        Data_Grid.Rows(GP.NoMeasures).Cells(13).Value = "-" ' A sum has no profit or required rent, as in the main table
+        Data_Grid.Rows(GP.NoMeasures).Cells(14).Value = "-"
+        Data_Grid.Rows(GP.NoMeasures).Cells(15).Value = LocalTXT(GP.Result(1000).Rent_Acc.Text)
         ' LCC is a number, not a text field like the other cells. It is rounded to a whole value
         ' first, so 1234.6 becomes "1235".
-        Data_Grid.Rows(GP.NoMeasures).Cells(16).Value = LocalTXT(Format(GP.LCC(0).Total.Result, "0"))
+        Data_Grid.Rows(GP.NoMeasures).Cells(16).Value = LocalTXT(Format(GP.LCC(1000).Total.Result, "0"))
 
         ' GP index 999 holds the sum up to row GP.NoMeasures_Part. It fills the last row, so that
         ' index must be set up before this form loads.
