@@ -35,6 +35,8 @@ Public Class PrintTests
                 F.DiagramType = 1
                 Dim Page = Printed(F.PrintDocument1)
                 Assert.Contains(Enumerable.Range(100, 969), Function(x) Page.GetPixel(x, 300).ToArgb() <> Color.White.ToArgb())
+                ' The whole graph (1000 x 667 hundredths of an inch below y = 100) holds the last measure's red point in its right half.
+                Assert.Contains(Enumerable.Range(500, 500).SelectMany(Function(x) Enumerable.Range(100, 667).Select(Function(y) Page.GetPixel(x, y))), Function(C) C.R > 200 AndAlso C.G < 50 AndAlso C.B < 50)
             End Sub)
     End Sub
 

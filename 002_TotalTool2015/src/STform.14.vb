@@ -454,7 +454,7 @@ Partial Public Class STform
         End Select
 
         pb2.DrawToBitmap(bmp, New Rectangle(0, 0, Width, Heigth))
-        e.Graphics.DrawImage(bmp, 0, 100)
+        e.Graphics.DrawImage(bmp, 0, 100, Width * 100 / bmp.HorizontalResolution, Heigth * 100 / bmp.VerticalResolution)
         bmp.Dispose()
     End Sub
 
