@@ -33,7 +33,7 @@ namespace VALVIREX
 
     public void SetValue(double value)
     {
-      this.Result = Module1.baf(this.Text, this.IndexMode, this.SP);
+      this.Result = value;
     }
 
     /// <summary>

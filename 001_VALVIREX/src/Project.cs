@@ -237,7 +237,7 @@ public class EnergyValue : IDisposable
 
     public void SetValue( double value)
     {
-        Result = Module1.GetValue_(Text, Index, SP);
+        Result = value;
     }
 
     /// <summary>
