@@ -522,8 +522,8 @@ namespace VALVIREX
         num6 += num8;
         num5 += (double) Project.LifeTime[signs_index];
       }
-      // Sum of lifetimes divided by Nr + 1. Lifetimes 10 and 20 with Nr 2 give 10.
-      double num9 = num5 / (double) (Nr + 1);
+      // Sum of lifetimes divided by Nr. Lifetimes 10 and 20 with Nr 2 give 15.
+      double num9 = num5 / (double) Nr;
       double num10;
       if (num6 > 0.0)
       {
