@@ -27,6 +27,8 @@ Public Class LibraryTests
         ' The saving's present value at 5 % over 10 years, 77217.35, over the investment.
         Assert.Equal(0.7721735, P.Result(1).Profit.Result, 5)
         Assert.True(P.LCC(1).Total.Result <> 0)
+        ' A 4-year life in the 10-year period: bought again at 4 and 8, half of that left at year 10.
+        Assert.Equal(50000.0 / 1.05 ^ 10, Example("100", "4", "10").LCC(1).Restvalue.Result, 6)
     End Sub
 
     <Fact>

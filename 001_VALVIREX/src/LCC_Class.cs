@@ -138,7 +138,7 @@ namespace VALVIREX {
 				// When both times match, there is no reinvestment and no residual value. Example
 				// with Calc_Time 30 and LifeTime 12: reinvestments are discounted at years 12 and
 				// 24, and CalcTime ends at 6. The residual share is then (12-6)/12 = 0.5 of
-				// Investment, discounted over 6.
+				// Investment, discounted over 24 + 6 = 30 to the end of the period.
 				if (Math.Abs(SP.Calc_Time-LifeTime)>1e-10) {			//unterscheiden sich
 					Index = 1;			// alle mind einmal zu berechnen
 					if (CalcTime>LifeTime) {		// die NowValues sind zu berechnen
@@ -152,7 +152,7 @@ namespace VALVIREX {
 					Index = Index - 1;
 					if (CalcTime<LifeTime) {	// Restwert ist zu bilden 
 						Ti= Index * LifeTime;
-						Temp = Calc.NowValue_One(1,SP.Calc_Rent,CalcTime);
+						Temp = Calc.NowValue_One(1,SP.Calc_Rent,Ti + CalcTime);
 						Restvalue.Result = (LifeTime- CalcTime) / LifeTime * Investment * Temp;
 					}
 				}
