@@ -46,8 +46,8 @@ namespace VALVIREX
 		public double Result()
 		{
 			double result;
-			// The divisor is ResultRent minus GrowingCoef (default 2.75); e.g. 0.05 - 0.03 = 0.02
-			// turns Total 1000 into 1000/0.02×100 = 5,000,000.
+			// The divisor is ResultRent minus GrowingCoef (default 2.75), both percents; e.g. 5 - 3 = 2
+			// turns Total 1000 into 1000/2×100 = 50,000.
 			double num = WACC.ResultRent() - GrowingCoef;
 			if (Module1.abs(num) > 1E-09)
 			{

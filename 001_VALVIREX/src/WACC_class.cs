@@ -47,8 +47,8 @@ namespace VALVIREX
 
 		public double ResultRent()
 		{
-			// Scales 0.0768 down to 0.000768.
-			double num = Result() / 100.0;
+			// Turns the fraction from Result into percent, e.g. 0.0768 into 7.68.
+			double num = Result() * 100.0;
 			return num;
 		}
 
