@@ -41,31 +41,31 @@ namespace VALVIREX
     /// </summary>
     public double GetValue()
     {
-      double num = Module1.baf(this.Text, this.IndexMode, this.SP);
+      double num = Module1.GetValue_(this.Text, this.IndexMode, this.SP);
       return num;
     }
 
     public void SetValueFromText(string inputText)
     {
       this.Text = inputText;
-      this.Result = Module1.baf(this.Text, this.IndexMode, this.SP);
+      this.Result = Module1.GetValue_(this.Text, this.IndexMode, this.SP);
     }
 
     public void SetAcc_ValueFromText(string inputText)
     {
       this.Text_Acc = inputText;
-      this.Result_Acc = Module1.baf(this.Text_Acc, this.IndexMode, this.SP);
+      this.Result_Acc = Module1.GetValue_(this.Text_Acc, this.IndexMode, this.SP);
     }
 
     public string GetText()
     {
-      string str = Module1.bah(this.Result, this.IndexMode, this.NoDec, this.SP);
+      string str = Module1.Get_FormText_(this.Result, this.IndexMode, this.NoDec, this.SP);
       return str;
     }
 
     public string GetText_Acc()
     {
-      string str = Module1.bah(this.Result_Acc, this.IndexMode, this.NoDec, this.SP);
+      string str = Module1.Get_FormText_(this.Result_Acc, this.IndexMode, this.NoDec, this.SP);
       return str;
     }
 
@@ -99,8 +99,8 @@ namespace VALVIREX
 
     public void Set_Text()
     {
-      this.Text = Module1.bah(this.Result, this.IndexMode, this.NoDec, this.SP);
-      this.Text_Acc = Module1.bah(this.Result_Acc, this.IndexMode, this.NoDec, this.SP);
+      this.Text = Module1.Get_FormText_(this.Result, this.IndexMode, this.NoDec, this.SP);
+      this.Text_Acc = Module1.Get_FormText_(this.Result_Acc, this.IndexMode, this.NoDec, this.SP);
     }
 
     /// <summary>
@@ -108,7 +108,7 @@ namespace VALVIREX
     /// </summary>
     public string GetConversion()
     {
-      string str = Module1.bah(1.0, 2, 20, this.SP);
+      string str = Module1.Get_FormText_(1.0, 2, 20, this.SP);
       return str;
     }
 
@@ -117,25 +117,25 @@ namespace VALVIREX
     /// </summary>
     public double PowerCost_Value()
     {
-      double num = Module1.bag(this.Result, this.SP.Sort_Powercost_Index, this.SP);
+      double num = Module1.GetValueWithSort(this.Result, this.SP.Sort_Powercost_Index, this.SP);
       return num;
     }
 
     public double Cost_Value()
     {
-      double num = Module1.bag(this.Result, this.SP.Sort_Savingcost_Index, this.SP);
+      double num = Module1.GetValueWithSort(this.Result, this.SP.Sort_Savingcost_Index, this.SP);
       return num;
     }
 
     public double Cost_After_Value()
     {
-      double num = Module1.bag(this.Result, this.SP.Sort_Savingcost_Index, this.SP);
+      double num = Module1.GetValueWithSort(this.Result, this.SP.Sort_Savingcost_Index, this.SP);
       return num;
     }
 
     public double PowerCost_After_Value()
     {
-      double num = Module1.bag(this.Result, this.SP.Sort_Powercost_Index, this.SP);
+      double num = Module1.GetValueWithSort(this.Result, this.SP.Sort_Powercost_Index, this.SP);
       return num;
     }
 

@@ -42,31 +42,31 @@ namespace VALVIREX
     /// </summary>
     public double GetValue()
     {
-      double num = Module1.baf(this.Text, this.IndexMode, this.SP);
+      double num = Module1.GetValue_(this.Text, this.IndexMode, this.SP);
       return num;
     }
 
     public void SetValueFromText(string inputText)
     {
       this.Text = inputText;
-      this.Result = Module1.baf(this.Text, this.IndexMode, this.SP);
+      this.Result = Module1.GetValue_(this.Text, this.IndexMode, this.SP);
     }
 
     public void SetAcc_ValueFromText(string inputText)
     {
       this.Text_Acc = inputText;
-      this.Result_Acc = Module1.baf(this.Text_Acc, this.IndexMode, this.SP);
+      this.Result_Acc = Module1.GetValue_(this.Text_Acc, this.IndexMode, this.SP);
     }
 
     public string GetText()
     {
-      string str = Module1.bah(this.Result, this.IndexMode, this.NoDec, this.SP);
+      string str = Module1.Get_FormText_(this.Result, this.IndexMode, this.NoDec, this.SP);
       return str;
     }
 
     public string GetText_Acc()
     {
-      string str = Module1.bah(this.Result_Acc, this.IndexMode, this.NoDec, this.SP);
+      string str = Module1.Get_FormText_(this.Result_Acc, this.IndexMode, this.NoDec, this.SP);
       return str;
     }
 
@@ -100,8 +100,8 @@ namespace VALVIREX
 
     public void Set_Text()
     {
-      this.Text = Module1.bah(this.Result, this.IndexMode, this.NoDec, this.SP);
-      this.Text_Acc = Module1.bah(this.Result_Acc, this.IndexMode, this.NoDec, this.SP);
+      this.Text = Module1.Get_FormText_(this.Result, this.IndexMode, this.NoDec, this.SP);
+      this.Text_Acc = Module1.Get_FormText_(this.Result_Acc, this.IndexMode, this.NoDec, this.SP);
     }
 
     /// <summary>
@@ -109,7 +109,7 @@ namespace VALVIREX
     /// </summary>
     public string GetConversion()
     {
-      string str = Module1.bah(1.0, this.IndexMode, 20, this.SP);
+      string str = Module1.Get_FormText_(1.0, this.IndexMode, 20, this.SP);
       return str;
     }
 

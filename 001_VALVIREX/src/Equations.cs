@@ -422,16 +422,16 @@ namespace VALVIREX
         }
         else
         {
-          // A non-integer lifetime goes through Module1.log and Module1.bgp instead of a direct
+          // A non-integer lifetime goes through Module1.log instead of a direct
           // power.
           if ((int) EconomicalLifetime != EconomicalLifetime)
           {
-            num9 = (1.0 - Module1.pow(10.0, -EconomicalLifetime * Module1.log(Math.Abs(1.0 + Rent)) / Module1.bgp(10))) / Rent;
+            num9 = (1.0 - Module1.pow(10.0, -EconomicalLifetime * Module1.log(Math.Abs(1.0 + Rent)) / Module1.log(10))) / Rent;
           }
           else if (Rent <= 1000.0)
           {
             num9 = 1.0 + Rent;
-            if (EconomicalLifetime > 1.0 && Math.Abs(num9) < 1.0 && EconomicalLifetime - Module1.log(-Rent) / Module1.bgp(10) > 60.0)
+            if (EconomicalLifetime > 1.0 && Math.Abs(num9) < 1.0 && EconomicalLifetime - Module1.log(-Rent) / Module1.log(10) > 60.0)
             {
               num1 = Rent * 100.0;
               flag = true;

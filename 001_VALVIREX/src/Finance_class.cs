@@ -72,9 +72,9 @@ namespace VALVIREX
 			// returns 0.
 			while (num2 <= SP.Calc_Time)
 			{
-				// Operating_Net / num is the same every period; only the Module1.bai term is
+				// Operating_Net / num is the same every period; only the Module1.OperatingNetGrowth term is
 				// discounted by num to the power of the year.
-				result += Operating_Net / num + Module1.bai(Operating_Net, SP.Calc_Rent, Operating_Net_GrowingCoef) / Module1.pow(num, num2);
+				result += Operating_Net / num + Module1.OperatingNetGrowth(Operating_Net, SP.Calc_Rent, Operating_Net_GrowingCoef) / Module1.pow(num, num2);
 				num2 = checked(num2 + 1);
 			}
 			double num3 = result;

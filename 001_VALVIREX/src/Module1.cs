@@ -24,11 +24,6 @@ namespace VALVIREX
 			return Math.Log(x);
 		}
 
-		public static double bgp(int x)
-		{
-			return Math.Log(x);
-		}
-
 		public static double Max_(double a, double b)
 		{
 			return Math.Max(a, b);
@@ -65,17 +60,17 @@ namespace VALVIREX
 		/// <summary>
 		/// A displayed text into a stored value.
 		/// </summary>
-		public static double baf(string text, int index, Special_Multiplicator_class sp)
+		public static double GetValue_(string text, int index, Special_Multiplicator_class sp)
 		{
-			return bae(Val(text), SortIndex(index, sp), sp);
+			return GetValueFromSort(Val(text), SortIndex(index, sp), sp);
 		}
 
 		/// <summary>
 		/// A stored value into the text shown, with noDec decimals and this machine's decimal sign.
 		/// </summary>
-		public static string bah(double value, int index, int noDec, Special_Multiplicator_class sp)
+		public static string Get_FormText_(double value, int index, int noDec, Special_Multiplicator_class sp)
 		{
-			return bag(value, SortIndex(index, sp), sp).ToString("F" + noDec, CultureInfo.CurrentCulture);
+			return GetValueWithSort(value, SortIndex(index, sp), sp).ToString("F" + noDec, CultureInfo.CurrentCulture);
 		}
 
 		/// <summary>
@@ -104,15 +99,15 @@ namespace VALVIREX
 		/// <summary>
 		/// A stored value into the unit that the sort index names, as Project_class.GetValueWithSort_Ext.
 		/// </summary>
-		public static double bag(double value, int sortIndex, Special_Multiplicator_class sp)
+		public static double GetValueWithSort(double value, int sortIndex, Special_Multiplicator_class sp)
 		{
 			return value / Scale(sortIndex, sp);
 		}
 
 		/// <summary>
-		/// The inverse of bag: a value in the sort index's unit back into the stored one.
+		/// The inverse of GetValueWithSort: a value in the sort index's unit back into the stored one.
 		/// </summary>
-		public static double bae(double value, int sortIndex, Special_Multiplicator_class sp)
+		public static double GetValueFromSort(double value, int sortIndex, Special_Multiplicator_class sp)
 		{
 			double scale = Scale(sortIndex, sp);
 			return double.IsInfinity(scale) ? 0 : value * scale;
@@ -121,7 +116,7 @@ namespace VALVIREX
 		/// <summary>
 		/// The yearly growth of the operating net at the growing coefficient (in percent).
 		/// </summary>
-		public static double bai(double operatingNet, double rent, double growingCoef)
+		public static double OperatingNetGrowth(double operatingNet, double rent, double growingCoef)
 		{
 			return operatingNet * growingCoef / 100.0;
 		}

@@ -4169,7 +4169,7 @@ namespace VALVIREX
 
 		/// <summary>
 		/// Annuity factor (1 - Rent_1) / Rent, where Rent_1 = 10^(-EconomicalLifetime ×
-		/// Module1.log(1 + Rent) / Module1.bgp(10)). When that exponent is the base-10 logarithm,
+		/// Module1.log(1 + Rent) / Module1.log(10)). When that exponent is the base-10 logarithm,
 		/// Rent_1 is (1 + Rent)^-lifetime. For example, 0.10 over 10 years gives about 6.14.
 		/// </summary>
 		public double CalculateFactor(double Rent, double EconomicalLifetime)
@@ -4182,11 +4182,11 @@ namespace VALVIREX
 			double Help;
 
 
-			// For rates below -1 the exponent drops the logarithm of 1 + Rent and uses 1 / bgp(10)
+			// For rates below -1 the exponent drops the logarithm of 1 + Rent and uses 1 / log(10)
 			// alone.
 			if (Rent < -0.9999999999999999)
 			{
-				LIFE_CYCLES_PER_YEAR = 1.0 / Module1.bgp(10);//More accuracy
+				LIFE_CYCLES_PER_YEAR = 1.0 / Module1.log(10);//More accuracy
 				Rent_1 = Module1.pow(10.0, -EconomicalLifetime * LIFE_CYCLES_PER_YEAR);
 				rs = (1 - Rent_1) / Rent;
 			}
@@ -4194,7 +4194,7 @@ namespace VALVIREX
 			{
 				Help = 1.0 + Rent;
 				Help = Module1.abs(Help);
-				LIFE_CYCLES_PER_YEAR = Module1.log(Help) / Module1.bgp(10);//More accuracy
+				LIFE_CYCLES_PER_YEAR = Module1.log(Help) / Module1.log(10);//More accuracy
 				Rent_1 = Module1.pow(10.0, -EconomicalLifetime * LIFE_CYCLES_PER_YEAR);
 
 

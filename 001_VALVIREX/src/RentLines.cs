@@ -180,10 +180,10 @@ namespace VALVIREX
 
 		public bool SetRentLines(Project_class P)
 		{
-			// The limits pass through bae before clipping. The computed points pass through bag in
-			// the second loop.
-			double maxX = Module1.bae(this.MaxX, P.SpecialMulti.Sort_Investment_Index, P.SpecialMulti);
-			double maxY = Module1.bae(this.MaxY, P.SpecialMulti.Sort_Savingcost_Index, P.SpecialMulti);
+			// The limits pass through GetValueFromSort before clipping. The computed points pass
+			// through GetValueWithSort in the second loop.
+			double maxX = Module1.GetValueFromSort(this.MaxX, P.SpecialMulti.Sort_Investment_Index, P.SpecialMulti);
+			double maxY = Module1.GetValueFromSort(this.MaxY, P.SpecialMulti.Sort_Savingcost_Index, P.SpecialMulti);
 			// Line[0].Rent is clamped to 0..999 on every call.
 			if (this.Line[0].Rent < 0.0)
 			{
@@ -410,16 +410,16 @@ namespace VALVIREX
 					// 1..enabledCount are converted.
 					this.Line[i].Part[0].X = 0.0;
 					this.Line[i].Part[0].Y = 0.0;
-					this.LastPoint[i].X = Module1.bag(this.LastPoint[i].X, P.SpecialMulti.Sort_Investment_Index, P.SpecialMulti);
-					this.LastPoint[i].Y = Module1.bag(this.LastPoint[i].Y, P.SpecialMulti.Sort_Savingcost_Index, P.SpecialMulti);
+					this.LastPoint[i].X = Module1.GetValueWithSort(this.LastPoint[i].X, P.SpecialMulti.Sort_Investment_Index, P.SpecialMulti);
+					this.LastPoint[i].Y = Module1.GetValueWithSort(this.LastPoint[i].Y, P.SpecialMulti.Sort_Savingcost_Index, P.SpecialMulti);
 					int part = 0;
 					for (int j = 1; j <= noMeasures; j++)
 					{
 						if (P.Enabled[j])
 						{
 							part++;
-							this.Line[i].Part[part].X = Module1.bag(this.Line[i].Part[part].X, P.SpecialMulti.Sort_Investment_Index, P.SpecialMulti);
-							this.Line[i].Part[part].Y = Module1.bag(this.Line[i].Part[part].Y, P.SpecialMulti.Sort_Savingcost_Index, P.SpecialMulti);
+							this.Line[i].Part[part].X = Module1.GetValueWithSort(this.Line[i].Part[part].X, P.SpecialMulti.Sort_Investment_Index, P.SpecialMulti);
+							this.Line[i].Part[part].Y = Module1.GetValueWithSort(this.Line[i].Part[part].Y, P.SpecialMulti.Sort_Savingcost_Index, P.SpecialMulti);
 						}
 					}
 				}

@@ -136,55 +136,55 @@ namespace VALVIREX {
 		//-----------------------------------------------------------------------------------------------
 		public double PowerCost_Value() {
 			double Result;
-			// bag gets the raw result, this quantity's sort index and SP. The other seven *_Value
+			// GetValueWithSort gets the raw result, this quantity's sort index and SP. The other seven *_Value
 			// methods follow the same pattern with their own index.
-			Result = Module1.bag(PowerCost.Result,PowerCost.SP.Sort_Powercost_Index,SP);
+			Result = Module1.GetValueWithSort(PowerCost.Result,PowerCost.SP.Sort_Powercost_Index,SP);
 			return Result;
 		}
 		//-----------------------------------------------------------------------------------------------
 		public double Cost_Value() {
 			double Result;
-			Result = Module1.bag(Cost.Result,Cost.SP.Sort_Savingcost_Index,SP);
+			Result = Module1.GetValueWithSort(Cost.Result,Cost.SP.Sort_Savingcost_Index,SP);
 			return Result;
 		}
 		//-----------------------------------------------------------------------------------------------
 		public double Energy_Value() {
 			double Result;
-			Result = Module1.bag(Energy.Result,Energy.SP.Sort_Energy_Index,SP);
+			Result = Module1.GetValueWithSort(Energy.Result,Energy.SP.Sort_Energy_Index,SP);
 			return Result;
 		}
 		//-----------------------------------------------------------------------------------------------
 		public double Power_Value() {
 			double Result;
-			Result = Module1.bag(Power.Result,Power.SP.Sort_Power_Index,SP);
+			Result = Module1.GetValueWithSort(Power.Result,Power.SP.Sort_Power_Index,SP);
 			return Result;
 		}
 
 		//-----------------------------------------------------------------------------------------------
 		public double Cost_After_Value() {
 			double Result;
-			Result = Module1.bag(Cost_After.Result,Cost_After.SP.Sort_Savingcost_Index,SP);
+			Result = Module1.GetValueWithSort(Cost_After.Result,Cost_After.SP.Sort_Savingcost_Index,SP);
 			return Result;
 		}
 
 		//-----------------------------------------------------------------------------------------------
 		public double PowerCost_After_Value() {
 			double Result;
-			Result = Module1.bag(PowerCost_After.Result,PowerCost_After.SP.Sort_Powercost_Index,SP);
+			Result = Module1.GetValueWithSort(PowerCost_After.Result,PowerCost_After.SP.Sort_Powercost_Index,SP);
 			return Result;
 		}
 
 		//-----------------------------------------------------------------------------------------------
 		public double Energy_After_Value() {
 			double Result;
-			Result = Module1.bag(Energy_After.Result,Energy_After.SP.Sort_Energy_Index,SP);
+			Result = Module1.GetValueWithSort(Energy_After.Result,Energy_After.SP.Sort_Energy_Index,SP);
 			return Result;
 		}
 
 		//-----------------------------------------------------------------------------------------------
 		public double Power_After_Value() {
 			double Result;
-			Result = Module1.bag(Power_After.Result,Power_After.SP.Sort_Power_Index,SP);
+			Result = Module1.GetValueWithSort(Power_After.Result,Power_After.SP.Sort_Power_Index,SP);
 			return Result;
 		}
 		//-----------------------------------------------------------------------------------------------

@@ -41,7 +41,7 @@ namespace VALVIREX {
 			Power_After = 0.00;
 		}
 		/// <summary>
-		/// Compares the bag-adjusted *_Value of each quantity, not its raw Result.
+		/// Compares the GetValueWithSort-adjusted *_Value of each quantity, not its raw Result.
 		/// </summary>
 		public void Check_SavingValue(Saving Unit) {
 			if (PowerCost < Unit.PowerCost_Value()) PowerCost = Unit.PowerCost_Value();
