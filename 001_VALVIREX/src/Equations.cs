@@ -109,7 +109,7 @@ namespace VALVIREX
             }
             else
             {
-              double num5 = 1.0 - Module1.pow(num2 / num3, (double) year);
+              double num5 = 1.0 - Module1.pow(num2 / num3, year);
               num1 = num5 / num4;
             }
           }
@@ -131,7 +131,7 @@ namespace VALVIREX
       }
       else
       {
-        double factor = this.CalculateFactor(rent, (double) year);
+        double factor = this.CalculateFactor(rent, year);
         if (Math.Abs(factor) < 1E-10)
         {
           num1 = 0.0;
@@ -270,12 +270,12 @@ namespace VALVIREX
       double num2 = 0.0;
       double num3 = 0.0;
       double num4 = 0.0;
-      for (int signs_index1 = 1; signs_index1 <= P.NoMeasures; ++signs_index1)
+      for (int No = 1; No <= P.NoMeasures; ++No)
       {
-        num2 += P.Saving_Total[signs_index1].Cost.Result;
-        num1 += P.Investment[signs_index1].Result;
-        num3 += (double) P.LifeTime[signs_index1] * P.Saving_Total[signs_index1].Cost.Result;
-        num4 += P.Investment[signs_index1].Result / (double) P.LifeTime[signs_index1] * P.Saving_Total[signs_index1].Cost.Result / (double) P.LifeTime[signs_index1];
+        num2 += P.Saving_Total[No].Cost.Result;
+        num1 += P.Investment[No].Result;
+        num3 += P.LifeTime[No] * P.Saving_Total[No].Cost.Result;
+        num4 += P.Investment[No].Result / P.LifeTime[No] * P.Saving_Total[No].Cost.Result / P.LifeTime[No];
       }
       // Saving-weighted mean lifetime, divided only when the total saving is positive.
       if (num2 > 0.0)
@@ -303,8 +303,8 @@ namespace VALVIREX
         double num11 = 0.0;
         // The sum at a rate just below zero is about the sum of Investment_i * LifeTime_i. A
         // target above it needs a negative rate.
-        for (int signs_index2 = 1; signs_index2 <= P.NoMeasures; ++signs_index2)
-          num11 += P.Investment[signs_index2].Result * this.CalculateFactor(-1E-06, (double) P.LifeTime[signs_index2]);
+        for (int No = 1; No <= P.NoMeasures; ++No)
+          num11 += P.Investment[No].Result * this.CalculateFactor(-1E-06, P.LifeTime[No]);
         double num7;
         double num10;
         if (lower_factor_limit > num11)
@@ -319,8 +319,8 @@ namespace VALVIREX
             num13 = -Module1.pow(10.0, num12);
             ++num14;
             num11 = 0.0;
-            for (int signs_index2 = 1; signs_index2 <= P.NoMeasures; ++signs_index2)
-              num11 += P.Investment[signs_index2].Result * this.CalculateFactor(num13, (double) P.LifeTime[signs_index2]);
+            for (int No = 1; No <= P.NoMeasures; ++No)
+              num11 += P.Investment[No].Result * this.CalculateFactor(num13, P.LifeTime[No]);
           }
           num7 = num13;
           num10 = -num13;
@@ -338,15 +338,15 @@ namespace VALVIREX
             num14 = Module1.pow(10.0, num13);
             ++num15;
             num12 = 0.0;
-            for (int signs_index2 = 1; signs_index2 <= P.NoMeasures; ++signs_index2)
-              num12 += P.Investment[signs_index2].Result * this.CalculateFactor(num14, (double) P.LifeTime[signs_index2]);
+            for (int No = 1; No <= P.NoMeasures; ++No)
+              num12 += P.Investment[No].Result * this.CalculateFactor(num14, P.LifeTime[No]);
           }
           // Step back one decade so the bracket starts at a rate whose sum was below target.
           ++num13;
           num14 = Module1.pow(10.0, num13);
           num12 = 0.0;
-          for (int signs_index2 = 1; signs_index2 <= P.NoMeasures; ++signs_index2)
-            num12 += P.Investment[signs_index2].Result * this.CalculateFactor(num14, (double) P.LifeTime[signs_index2]);
+          for (int No = 1; No <= P.NoMeasures; ++No)
+            num12 += P.Investment[No].Result * this.CalculateFactor(num14, P.LifeTime[No]);
           num11 = num12;
           num7 = num14;
           num10 = num14;
@@ -360,8 +360,8 @@ namespace VALVIREX
           // The sum falls as the rate rises, so a sum at or above target moves the rate up.
           double num13 = num11 >= lower_factor_limit ? num7 + num12 : num7 - num12;
           double num14 = 0.0;
-          for (int signs_index2 = 1; signs_index2 <= P.NoMeasures; ++signs_index2)
-            num14 += P.Investment[signs_index2].Result * this.CalculateFactor(num13, (double) P.LifeTime[signs_index2]);
+          for (int No = 1; No <= P.NoMeasures; ++No)
+            num14 += P.Investment[No].Result * this.CalculateFactor(num13, P.LifeTime[No]);
           num17 = Math.Abs((num14 - lower_factor_limit) / lower_factor_limit);
           num7 = num13;
           num10 = num12;
@@ -512,18 +512,18 @@ namespace VALVIREX
       double num5 = 0.0;
       double num6 = 0.0;
       double num7 = 0.0;
-      for (int signs_index = 1; signs_index <= Nr; ++signs_index)
+      for (int No = 1; No <= Nr; ++No)
       {
-        num7 += Project.Saving_Total[signs_index].Cost.Result;
-        num4 += Project.Investment[signs_index].Result;
-        double result1 = Project.Saving_Total[signs_index].Cost.Result;
-        double lifeTime = (double) Project.LifeTime[signs_index];
+        num7 += Project.Saving_Total[No].Cost.Result;
+        num4 += Project.Investment[No].Result;
+        double result1 = Project.Saving_Total[No].Cost.Result;
+        double lifeTime = Project.LifeTime[No];
         double num8 = result1 * lifeTime;
         num6 += num8;
-        num5 += (double) Project.LifeTime[signs_index];
+        num5 += Project.LifeTime[No];
       }
       // Sum of lifetimes divided by Nr. Lifetimes 10 and 20 with Nr 2 give 15.
-      double num9 = num5 / (double) Nr;
+      double num9 = num5 / Nr;
       double num10;
       if (num6 > 0.0)
       {
@@ -532,18 +532,18 @@ namespace VALVIREX
         {
           num10 = result2 - 1.0;
           int num12 = 4;
-          double num13 = Module1.pow(10.0, (double) num12);
+          double num13 = Module1.pow(10.0, num12);
           int num14;
           for (num14 = 0; num10 < result2 && num14 < 100; ++num14)
           {
             --num12;
-            num13 = Module1.pow(10.0, (double) num12);
+            num13 = Module1.pow(10.0, num12);
             num10 = this.CalculateFactor(num13, num9);
           }
           // Step back one decade so the bisection starts above the root. The tolerance here is
           // 1e-3, with at most 100 steps.
           int num15 = num12 + 1;
-          double num16 = Module1.pow(10.0, (double) num15);
+          double num16 = Module1.pow(10.0, num15);
           double num17 = this.CalculateFactor(num16, num9);
           int num18 = 0;
           double num19 = num16;

@@ -2897,7 +2897,7 @@ namespace VALVIREX
 
 			double ConLifeTime;
 
-			ConLifeTime = (double)LifeTime[No];
+			ConLifeTime = LifeTime[No];
 
 			Heat_Value = 0;
 			El_Value = 0;
@@ -3911,7 +3911,7 @@ namespace VALVIREX
 
 			Investment = this.Investment[Index].Result;
 
-			LifeTime = (double)this.LifeTime[Index];
+			LifeTime = this.LifeTime[Index];
 
 			ResultValue = 0;
 			if (Savings > 0f)
@@ -3987,10 +3987,10 @@ namespace VALVIREX
 				{
 					Savings = Savings + Saving_Total[a].Cost.Result;
 					Sum = Sum + this.Investment[a].Result;
-					LifeTime = (double)this.LifeTime[a];
+					LifeTime = this.LifeTime[a];
 					LifeTime = LifeTime * Saving_Total[a].Cost.Result;
 					Est = Est + LifeTime;
-					Calc_NII = Calc_NII + this.Investment[a].Result / (double)this.LifeTime[a] * Saving_Total[a].Cost.Result / (double)this.LifeTime[a];
+					Calc_NII = Calc_NII + this.Investment[a].Result / this.LifeTime[a] * Saving_Total[a].Cost.Result / this.LifeTime[a];
 				}
 			}
 
@@ -4030,7 +4030,7 @@ namespace VALVIREX
 						{
 							// CalculateFactor is given -0.000001 rather than 0, because an exact
 							// zero rate makes it return 9999.
-							IHelp = IHelp + Saving_Total[a].Cost.Result * CalculateFactor(-0.000001, (double)this.LifeTime[a]);
+							IHelp = IHelp + Saving_Total[a].Cost.Result * CalculateFactor(-0.000001, this.LifeTime[a]);
 						}
 					}
 
@@ -4062,7 +4062,7 @@ namespace VALVIREX
 							{
 								if ((bool)Enabled[c] == true)
 								{
-									IHelp = IHelp + Saving_Total[c].Cost.Result * CalculateFactor(Par, (double)this.LifeTime[c]);
+									IHelp = IHelp + Saving_Total[c].Cost.Result * CalculateFactor(Par, this.LifeTime[c]);
 								}
 							}
 							if (Savings > 0)
@@ -4092,7 +4092,7 @@ namespace VALVIREX
 							{
 								if ((bool)Enabled[d] == true)
 								{
-									IHelp = IHelp + Saving_Total[d].Cost.Result * CalculateFactor(Par, (double)this.LifeTime[d]);
+									IHelp = IHelp + Saving_Total[d].Cost.Result * CalculateFactor(Par, this.LifeTime[d]);
 								}
 							}
 							if (Savings > 0)
@@ -4111,7 +4111,7 @@ namespace VALVIREX
 						{
 							if ((bool)Enabled[e] == true)
 							{
-								IHelp = IHelp + Saving_Total[e].Cost.Result * CalculateFactor(Par, (double)this.LifeTime[e]);
+								IHelp = IHelp + Saving_Total[e].Cost.Result * CalculateFactor(Par, this.LifeTime[e]);
 							}
 						}
 						if (Savings > 0)
@@ -4142,7 +4142,7 @@ namespace VALVIREX
 						{
 							if ((bool)Enabled[f] == true)
 							{
-								IHelp = IHelp + Saving_Total[f].Cost.Result * CalculateFactor(Par, (double)this.LifeTime[f]);
+								IHelp = IHelp + Saving_Total[f].Cost.Result * CalculateFactor(Par, this.LifeTime[f]);
 							}
 						}
 						if (Savings > 0)
