@@ -309,8 +309,7 @@ namespace VALVIREX
             {
                 flag = false;
             }
-            bool flag2 = flag;
-            return flag2;
+            return flag;
         }
 
         /// <summary>

@@ -41,8 +41,7 @@ namespace VALVIREX
     /// </summary>
     public double GetValue()
     {
-      double num = Module1.GetValue_(this.Text, this.IndexMode, this.SP);
-      return num;
+      return Module1.GetValue_(this.Text, this.IndexMode, this.SP);
     }
 
     public void SetValueFromText(string inputText)
@@ -59,14 +58,12 @@ namespace VALVIREX
 
     public string GetText()
     {
-      string str = Module1.Get_FormText_(this.Result, this.IndexMode, this.NoDec, this.SP);
-      return str;
+      return Module1.Get_FormText_(this.Result, this.IndexMode, this.NoDec, this.SP);
     }
 
     public string GetText_Acc()
     {
-      string str = Module1.Get_FormText_(this.Result_Acc, this.IndexMode, this.NoDec, this.SP);
-      return str;
+      return Module1.Get_FormText_(this.Result_Acc, this.IndexMode, this.NoDec, this.SP);
     }
 
     public void SetSp(Special_Multiplicator_class SP_)
@@ -108,8 +105,7 @@ namespace VALVIREX
     /// </summary>
     public string GetConversion()
     {
-      string str = Module1.Get_FormText_(1.0, 2, 20, this.SP);
-      return str;
+      return Module1.Get_FormText_(1.0, 2, 20, this.SP);
     }
 
     /// <summary>
@@ -117,26 +113,22 @@ namespace VALVIREX
     /// </summary>
     public double PowerCost_Value()
     {
-      double num = Module1.GetValueWithSort(this.Result, this.SP.Sort_Powercost_Index, this.SP);
-      return num;
+      return Module1.GetValueWithSort(this.Result, this.SP.Sort_Powercost_Index, this.SP);
     }
 
     public double Cost_Value()
     {
-      double num = Module1.GetValueWithSort(this.Result, this.SP.Sort_Savingcost_Index, this.SP);
-      return num;
+      return Module1.GetValueWithSort(this.Result, this.SP.Sort_Savingcost_Index, this.SP);
     }
 
     public double Cost_After_Value()
     {
-      double num = Module1.GetValueWithSort(this.Result, this.SP.Sort_Savingcost_Index, this.SP);
-      return num;
+      return Module1.GetValueWithSort(this.Result, this.SP.Sort_Savingcost_Index, this.SP);
     }
 
     public double PowerCost_After_Value()
     {
-      double num = Module1.GetValueWithSort(this.Result, this.SP.Sort_Powercost_Index, this.SP);
-      return num;
+      return Module1.GetValueWithSort(this.Result, this.SP.Sort_Powercost_Index, this.SP);
     }
 
     /// <summary>

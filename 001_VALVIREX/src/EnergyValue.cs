@@ -42,8 +42,7 @@ namespace VALVIREX
     /// </summary>
     public double GetValue()
     {
-      double num = Module1.GetValue_(this.Text, this.IndexMode, this.SP);
-      return num;
+      return Module1.GetValue_(this.Text, this.IndexMode, this.SP);
     }
 
     public void SetValueFromText(string inputText)
@@ -60,14 +59,12 @@ namespace VALVIREX
 
     public string GetText()
     {
-      string str = Module1.Get_FormText_(this.Result, this.IndexMode, this.NoDec, this.SP);
-      return str;
+      return Module1.Get_FormText_(this.Result, this.IndexMode, this.NoDec, this.SP);
     }
 
     public string GetText_Acc()
     {
-      string str = Module1.Get_FormText_(this.Result_Acc, this.IndexMode, this.NoDec, this.SP);
-      return str;
+      return Module1.Get_FormText_(this.Result_Acc, this.IndexMode, this.NoDec, this.SP);
     }
 
     public void SetSp(Special_Multiplicator_class SP_)
@@ -109,8 +106,7 @@ namespace VALVIREX
     /// </summary>
     public string GetConversion()
     {
-      string str = Module1.Get_FormText_(1.0, this.IndexMode, 20, this.SP);
-      return str;
+      return Module1.Get_FormText_(1.0, this.IndexMode, 20, this.SP);
     }
 
     /// <summary>

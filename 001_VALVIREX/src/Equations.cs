@@ -54,14 +54,12 @@ namespace VALVIREX
 
     public double Sub(double A1, double A2)
     {
-      double num = A1 - A2;
-      return num;
+      return A1 - A2;
     }
 
     public double Exp(double Base, double Exp)
     {
-      double num = Module1.pow(Base, Exp);
-      return num;
+      return Module1.pow(Base, Exp);
     }
 
     /// <summary>
@@ -166,8 +164,7 @@ namespace VALVIREX
         ++num3;
       }
       while (factor < Factor && num3 < 100);
-      double num6 = num5;
-      return num6;
+      return num5;
     }
 
     /// <summary>
@@ -190,8 +187,7 @@ namespace VALVIREX
         ++num3;
       }
       while (factor < Factor && factor < num4 && num3 < 100);
-      double num7 = -Module1.pow(10.0, num1);
-      return num7;
+      return -Module1.pow(10.0, num1);
     }
 
     /// <summary>
@@ -255,8 +251,7 @@ namespace VALVIREX
           num3 = num7 * 100.0;
         }
       }
-      double num12 = num3;
-      return num12;
+      return num3;
     }
 
     /// <summary>
@@ -369,8 +364,7 @@ namespace VALVIREX
         }
         num6 = num7 * 100.0;
       }
-      double num18 = num6;
-      return num18;
+      return num6;
     }
 
     public double CalculateRent_(double intFaktor, double EconomicalLifetime)
@@ -496,8 +490,7 @@ namespace VALVIREX
           }
         }
       }
-      double num14 = num1;
-      return num14;
+      return num1;
     }
 
     /// <summary>
@@ -559,8 +552,7 @@ namespace VALVIREX
           num3 = num16 * 100.0;
         }
       }
-      double num21 = num3;
-      return num21;
+      return num3;
     }
 
     public double NowValueEnergyCost(double LifeTime, double Savings, double Rent, double EnergyPriceIncrease, double Inflation)

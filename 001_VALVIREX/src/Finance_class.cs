@@ -57,8 +57,7 @@ namespace VALVIREX
 
 		public double Net_Capitalization_Method()
 		{
-			double num = Operating_Net * Net_Capitalization_Factor;
-			return num;
+			return Operating_Net * Net_Capitalization_Factor;
 		}
 
 		public double Cash_Flow_Method()
@@ -77,8 +76,7 @@ namespace VALVIREX
 				result += Operating_Net / num + Module1.OperatingNetGrowth(Operating_Net, SP.Calc_Rent, Operating_Net_GrowingCoef) / Module1.pow(num, num2);
 				num2 = checked(num2 + 1);
 			}
-			double num3 = result;
-			return num3;
+			return result;
 		}
 
 		protected virtual void Dispose([MarshalAs(UnmanagedType.U1)] bool A_0)

@@ -713,8 +713,7 @@ namespace VALVIREX
 
 		public double AreaOfBuilding_Get()
 		{
-			double AreaOfBuilding_ = SpecialMulti.AreaOfBuilding;
-			return AreaOfBuilding_;
+			return SpecialMulti.AreaOfBuilding;
 		}
 
 		/// <summary>

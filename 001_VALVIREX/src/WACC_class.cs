@@ -48,8 +48,7 @@ namespace VALVIREX
 		public double ResultRent()
 		{
 			// Turns the fraction from Result into percent, e.g. 0.0768 into 7.68.
-			double num = Result() * 100.0;
-			return num;
+			return Result() * 100.0;
 		}
 
 		protected virtual void Dispose([MarshalAs(UnmanagedType.U1)] bool A_0)
