@@ -713,8 +713,7 @@ namespace VALVIREX
 
 		public double AreaOfBuilding_Get()
 		{
-			double AreaOfBuilding_ = SpecialMulti.AreaOfBuilding;
-			return AreaOfBuilding_;
+			return SpecialMulti.AreaOfBuilding;
 		}
 
 		/// <summary>
@@ -2897,7 +2896,7 @@ namespace VALVIREX
 
 			double ConLifeTime;
 
-			ConLifeTime = (double)LifeTime[No];
+			ConLifeTime = LifeTime[No];
 
 			Heat_Value = 0;
 			El_Value = 0;
@@ -3911,7 +3910,7 @@ namespace VALVIREX
 
 			Investment = this.Investment[Index].Result;
 
-			LifeTime = (double)this.LifeTime[Index];
+			LifeTime = this.LifeTime[Index];
 
 			ResultValue = 0;
 			if (Savings > 0f)
@@ -3987,10 +3986,10 @@ namespace VALVIREX
 				{
 					Savings = Savings + Saving_Total[a].Cost.Result;
 					Sum = Sum + this.Investment[a].Result;
-					LifeTime = (double)this.LifeTime[a];
+					LifeTime = this.LifeTime[a];
 					LifeTime = LifeTime * Saving_Total[a].Cost.Result;
 					Est = Est + LifeTime;
-					Calc_NII = Calc_NII + this.Investment[a].Result / (double)this.LifeTime[a] * Saving_Total[a].Cost.Result / (double)this.LifeTime[a];
+					Calc_NII = Calc_NII + this.Investment[a].Result / this.LifeTime[a] * Saving_Total[a].Cost.Result / this.LifeTime[a];
 				}
 			}
 
@@ -4030,7 +4029,7 @@ namespace VALVIREX
 						{
 							// CalculateFactor is given -0.000001 rather than 0, because an exact
 							// zero rate makes it return 9999.
-							IHelp = IHelp + Saving_Total[a].Cost.Result * CalculateFactor(-0.000001, (double)this.LifeTime[a]);
+							IHelp = IHelp + Saving_Total[a].Cost.Result * CalculateFactor(-0.000001, this.LifeTime[a]);
 						}
 					}
 
@@ -4062,7 +4061,7 @@ namespace VALVIREX
 							{
 								if ((bool)Enabled[c] == true)
 								{
-									IHelp = IHelp + Saving_Total[c].Cost.Result * CalculateFactor(Par, (double)this.LifeTime[c]);
+									IHelp = IHelp + Saving_Total[c].Cost.Result * CalculateFactor(Par, this.LifeTime[c]);
 								}
 							}
 							if (Savings > 0)
@@ -4092,7 +4091,7 @@ namespace VALVIREX
 							{
 								if ((bool)Enabled[d] == true)
 								{
-									IHelp = IHelp + Saving_Total[d].Cost.Result * CalculateFactor(Par, (double)this.LifeTime[d]);
+									IHelp = IHelp + Saving_Total[d].Cost.Result * CalculateFactor(Par, this.LifeTime[d]);
 								}
 							}
 							if (Savings > 0)
@@ -4111,7 +4110,7 @@ namespace VALVIREX
 						{
 							if ((bool)Enabled[e] == true)
 							{
-								IHelp = IHelp + Saving_Total[e].Cost.Result * CalculateFactor(Par, (double)this.LifeTime[e]);
+								IHelp = IHelp + Saving_Total[e].Cost.Result * CalculateFactor(Par, this.LifeTime[e]);
 							}
 						}
 						if (Savings > 0)
@@ -4142,7 +4141,7 @@ namespace VALVIREX
 						{
 							if ((bool)Enabled[f] == true)
 							{
-								IHelp = IHelp + Saving_Total[f].Cost.Result * CalculateFactor(Par, (double)this.LifeTime[f]);
+								IHelp = IHelp + Saving_Total[f].Cost.Result * CalculateFactor(Par, this.LifeTime[f]);
 							}
 						}
 						if (Savings > 0)
@@ -4169,7 +4168,7 @@ namespace VALVIREX
 
 		/// <summary>
 		/// Annuity factor (1 - Rent_1) / Rent, where Rent_1 = 10^(-EconomicalLifetime ×
-		/// Module1.log(1 + Rent) / Module1.bgp(10)). When that exponent is the base-10 logarithm,
+		/// Module1.log(1 + Rent) / Module1.log(10)). When that exponent is the base-10 logarithm,
 		/// Rent_1 is (1 + Rent)^-lifetime. For example, 0.10 over 10 years gives about 6.14.
 		/// </summary>
 		public double CalculateFactor(double Rent, double EconomicalLifetime)
@@ -4182,11 +4181,11 @@ namespace VALVIREX
 			double Help;
 
 
-			// For rates below -1 the exponent drops the logarithm of 1 + Rent and uses 1 / bgp(10)
+			// For rates below -1 the exponent drops the logarithm of 1 + Rent and uses 1 / log(10)
 			// alone.
 			if (Rent < -0.9999999999999999)
 			{
-				LIFE_CYCLES_PER_YEAR = 1.0 / Module1.bgp(10);//More accuracy
+				LIFE_CYCLES_PER_YEAR = 1.0 / Module1.log(10);//More accuracy
 				Rent_1 = Module1.pow(10.0, -EconomicalLifetime * LIFE_CYCLES_PER_YEAR);
 				rs = (1 - Rent_1) / Rent;
 			}
@@ -4194,7 +4193,7 @@ namespace VALVIREX
 			{
 				Help = 1.0 + Rent;
 				Help = Module1.abs(Help);
-				LIFE_CYCLES_PER_YEAR = Module1.log(Help) / Module1.bgp(10);//More accuracy
+				LIFE_CYCLES_PER_YEAR = Module1.log(Help) / Module1.log(10);//More accuracy
 				Rent_1 = Module1.pow(10.0, -EconomicalLifetime * LIFE_CYCLES_PER_YEAR);
 
 
