@@ -10,9 +10,9 @@ Module AdmonistrationModule
     Public Sub DoFileToEnglish(Fullname As String)
         If File.Exists(Fullname) Then
 
-            Dim objReader As New StreamReader(Fullname)
+            Using objReader As New StreamReader(Fullname)
 
-            Dim objWriter As New StreamWriter(Fullname + "_ENG")
+            Using objWriter As New StreamWriter(Fullname + "_ENG")
 
             Do While objReader.Peek() <> -1
                 Dim Svenska As String
@@ -48,6 +48,8 @@ Module AdmonistrationModule
             Loop
             objReader.Close()
             objWriter.Close()
+            End Using
+            End Using
             Beep()
         Else
 
