@@ -15,7 +15,7 @@ Public Class CategoriClass
                 ' through value.
                 ReDim Preserve SubCategories(value)
                 For n = SubCategoriesNrOf_ To value
-                    SubCategories(n) = New CategoriClass
+                    If SubCategories(n) Is Nothing Then SubCategories(n) = New CategoriClass
                 Next
             ElseIf value < SubCategoriesNrOf_ Then
                 For n = value + 1 To SubCategoriesNrOf_
