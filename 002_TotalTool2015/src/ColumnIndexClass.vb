@@ -155,7 +155,7 @@ Public Class ColumIndexsClass
             Case 8
                 GP.SpecialMulti.Sort_Savingcost = GP.SpecialMulti.Name_2 & GP.Currency + "/m²"
             Case Else
-                GP.SpecialMulti.Sort_Savingcost = "?(" & GP.SpecialMulti.Sort_Investment_Index & ")"
+                GP.SpecialMulti.Sort_Savingcost = "?(" & GP.SpecialMulti.Sort_Savingcost_Index & ")"
         End Select
 
         '-----------------
@@ -180,7 +180,7 @@ Public Class ColumIndexsClass
             Case 8
                 GP.SpecialMulti.Sort_Energy = GP.SpecialMulti.Name_2 & "Wh/m²"
             Case Else
-                GP.SpecialMulti.Sort_Energy = "?(" & GP.SpecialMulti.Sort_Investment_Index & ")"
+                GP.SpecialMulti.Sort_Energy = "?(" & GP.SpecialMulti.Sort_Energy_Index & ")"
         End Select
 
         Select Case GP.SpecialMulti.Sort_Power_Index
@@ -203,7 +203,7 @@ Public Class ColumIndexsClass
             Case 8
                 GP.SpecialMulti.Sort_Power = GP.SpecialMulti.Name_2 & "W/m²"
             Case Else
-                GP.SpecialMulti.Sort_Power = "?(" & GP.SpecialMulti.Sort_Investment_Index & ")"
+                GP.SpecialMulti.Sort_Power = "?(" & GP.SpecialMulti.Sort_Power_Index & ")"
         End Select
 
         Select Case GP.SpecialMulti.Sort_Water_Index
@@ -226,7 +226,7 @@ Public Class ColumIndexsClass
             Case 8
                 GP.SpecialMulti.Sort_Water = GP.SpecialMulti.Name_2 & "m3/h,m²"
             Case Else
-                GP.SpecialMulti.Sort_Water = "?(" & GP.SpecialMulti.Sort_Investment_Index & ")"
+                GP.SpecialMulti.Sort_Water = "?(" & GP.SpecialMulti.Sort_Water_Index & ")"
         End Select
 
         'Spaltenname festlegen
@@ -278,7 +278,7 @@ Public Class ColumIndexsClass
         ColumnList(32).SetData(L.UText(SelectColumnsForm, "Total saved power"), 0, True, SortOrder.None, GP.Saving_Total_Power, 4, GetSortPerYear_with_BRACKET(4, GP.SpecialMulti.Sort_Energy_Index))
         ColumnList(33).SetData(L.UText(SelectColumnsForm, "Total saved powercost"), 0, True, SortOrder.None, GP.Saving_Total_Power, 5, GetSortPerYear_with_BRACKET(1, GP.SpecialMulti.Sort_Savingcost_Index))
 
-        ColumnList(34).SetData(L.UText(SelectColumnsForm, "Total saved cost"), 0, True, SortOrder.None, GP.Saving_Total, 3, GetSortPerYear_with_BRACKET(1, GP.SpecialMulti.Sort_Energy_Index))
+        ColumnList(34).SetData(L.UText(SelectColumnsForm, "Total saved cost"), 0, True, SortOrder.None, GP.Saving_Total, 3, GetSortPerYear_with_BRACKET(1, GP.SpecialMulti.Sort_Savingcost_Index))
 
         ' Profit, Rent and Sum rent pass Nothing as ValueLink and carry fixed brackets, so they
         ' ignore the unit settings above.
