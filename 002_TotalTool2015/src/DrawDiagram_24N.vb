@@ -209,15 +209,16 @@ Module DrawDiagram_24N
 
         Dim Kf As Double = P.Y - Kd * P.X
         Dim Point As Point
-        Point.X = 0
+        Dim PX As Double = 0
         If Math.Abs(Ka - Kd) > 0 Then
             ' This is where the segment's line meets the perpendicular through P, which is P
             ' projected onto the line.
-            Point.X = -(Kc - Kf) / (Ka - Kd)
+            PX = -(Kc - Kf) / (Ka - Kd)
         End If
+        Point.X = PX
 
-        ' Point has integer fields, so X is already rounded when Y is computed from it.
-        Point.Y = Ka * Point.X + Kc
+        ' Point has integer fields, so Y is computed from the unrounded X.
+        Point.Y = Ka * PX + Kc
 
         ' Clamps the projection to the segment's ends, first by the X range and then by the Y
         ' range.
