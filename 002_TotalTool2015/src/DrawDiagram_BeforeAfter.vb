@@ -79,6 +79,7 @@ Module DrawDiagram_BeforeAfter
         Rectangle_.Y = CInt(SY(Level))
         G.FillRectangle(Brushes, Rectangle_)
         G.DrawRectangle(Pen, Rectangle_)
+        Pen.Dispose()
     End Sub
 
     ''' <summary>
@@ -95,6 +96,7 @@ Module DrawDiagram_BeforeAfter
         Rectangle_.Y = CInt(SY(Level))
         G.FillRectangle(Brushes, Rectangle_)
         G.DrawRectangle(Pen, Rectangle_)
+        Pen.Dispose()
     End Sub
     Private Property BrukTider_Antal As Integer
     Private ThingsToMove_Antal(10) As Integer, ThingsToMove(10, 1000, 2) As Single
