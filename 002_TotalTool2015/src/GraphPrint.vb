@@ -19,7 +19,6 @@ Public Class GraphPrint
             Case 3
                 DrawDiagramProperty_Value.DrawDiag_Property(PB, 1, GP.Finance.Method)
         End Select
-        DrawDiagram_24N.DrawDiag_24N(PB, 2, Color.White)
     End Sub
     '-------------------------------------------------------------------------
     Private Sub xButton1_Click(sender As System.Object, e As System.EventArgs)
@@ -102,11 +101,15 @@ Public Class GraphPrint
         Dim PrintDialog1 As New PrintDialog
 
         Dim psize As New Drawing.Printing.PaperSize(pkSize, 210, 297)
-        ' PaperSizes(3) indexes the paper list of the printer currently in
-        ' PrintForm.PrinterSettings, not the one picked below, and throws if that list has fewer
-        ' than four entries.
-        PrintForm.PrinterSettings.DefaultPageSettings.PaperSize = PrintForm.PrinterSettings.PaperSizes(3)
-        PrintDialog1.PrinterSettings.DefaultPageSettings.PaperSize = PrintForm.PrinterSettings.PaperSizes(3)
+        ' The A4 entry is taken from the paper list of the printer currently in
+        ' PrintForm.PrinterSettings, not the one picked below, when that list holds one.
+        For Each ps As Printing.PaperSize In PrintForm.PrinterSettings.PaperSizes
+            If ps.Kind = Printing.PaperKind.A4 Then
+                PrintForm.PrinterSettings.DefaultPageSettings.PaperSize = ps
+                PrintDialog1.PrinterSettings.DefaultPageSettings.PaperSize = ps
+                Exit For
+            End If
+        Next
         PrintForm.PrinterSettings.DefaultPageSettings.Margins.Bottom = 0
         PrintForm.PrinterSettings.DefaultPageSettings.Margins.Top = 0
         ' Margins are in hundredths of an inch; only the left edge keeps a small gap here.
