@@ -201,9 +201,14 @@ Public Class IndataPrint
         PrintForm.PrinterSettings.DefaultPageSettings.Margins.Left = 0
         PrintForm.PrinterSettings.DefaultPageSettings.Margins.Right = 0
         PrintForm.PrinterSettings.DefaultPageSettings.Landscape = True
-        ' This needs the printer to report at least four resolutions, since it uses index 3. This
-        ' assignment replaces the resolution object whose Kind was set above.
-        PrintForm.PrinterSettings.DefaultPageSettings.PrinterResolution = PrintForm.PrinterSettings.PrinterResolutions(3)
+        ' When the printer lists a High resolution entry, that entry replaces the resolution
+        ' object whose Kind was set above.
+        For Each res As PrinterResolution In PrintForm.PrinterSettings.PrinterResolutions
+            If res.Kind = PrinterResolutionKind.High Then
+                PrintForm.PrinterSettings.DefaultPageSettings.PrinterResolution = res
+                Exit For
+            End If
+        Next
         PrintForm.PrintAction = Drawing.Printing.PrintAction.PrintToPrinter
         PrintForm.Print(Me, PowerPacks.Printing.PrintForm.PrintOption.ClientAreaOnly)
         Me.Close()
@@ -220,10 +225,15 @@ Public Class IndataPrint
         Dim paperA4 As New Drawing.Printing.PaperSize(CStr(CInt(i1)), 210, 297)
 
 
-        ' This needs at least four paper sizes at index 3. The message box only warns; printing
-        ' still goes on if that entry is not A4.
-        PrintForm.PrinterSettings.DefaultPageSettings.PaperSize = PrintForm.PrinterSettings.PaperSizes(3)
-        printdialog1.PrinterSettings.DefaultPageSettings.PaperSize = PrintForm.PrinterSettings.PaperSizes(3)
+        ' The printer's A4 entry is used when it lists one. The message box only warns; printing
+        ' still goes on if the paper size is not A4.
+        For Each ps As PaperSize In PrintForm.PrinterSettings.PaperSizes
+            If ps.Kind = PaperKind.A4 Then
+                PrintForm.PrinterSettings.DefaultPageSettings.PaperSize = ps
+                printdialog1.PrinterSettings.DefaultPageSettings.PaperSize = ps
+                Exit For
+            End If
+        Next
         If PrintForm.PrinterSettings.DefaultPageSettings.PaperSize.Kind <> Drawing.Printing.PaperKind.A4 Then
             MsgBox("Not A4")
         End If
