@@ -5,6 +5,8 @@ Imports System.EventArgs
 Partial Public Class Indata_Form
     Inherits System.Windows.Forms.Form
 
+    Private LastContextMenu As ContextMenuStrip
+
     Private Sub Data_Grid_DataBindingComplete(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewBindingCompleteEventArgs) Handles Data_Grid.DataBindingComplete
         ' SortingComplete is True after binding and is set back to False in Data_Grid_Sorted.
         SortingComplete = True
@@ -81,13 +83,13 @@ Partial Public Class Indata_Form
             If ListDirection(e.Column.Index) <> SortOrder.Descending And Data_Grid.SortOrder = SortOrder.Ascending Then
                 If CellV1 > CellV2 Then
                     e.SortResult = 1
-                Else
+                ElseIf CellV1 < CellV2 Then
                     e.SortResult = -1
                 End If
             Else
                 If CellV1 < CellV2 Then
                     e.SortResult = 1
-                Else
+                ElseIf CellV1 > CellV2 Then
                     e.SortResult = -1
                 End If
             End If
@@ -177,7 +179,9 @@ Partial Public Class Indata_Form
                 Y += Data_Grid.Location.Y + Me.Top
                 Dim menuÅtgärd As New Point(X, Y)
 
+                If LastContextMenu IsNot Nothing Then LastContextMenu.Dispose()
                 Dim contextMenuStrip1 As New ContextMenuStrip()
+                LastContextMenu = contextMenuStrip1
                 Dim item As ToolStripItem
                 Dim item2 As ToolStripItem
                 item = contextMenuStrip1.Items.Add("Kopiera")
@@ -278,9 +282,13 @@ Partial Public Class Indata_Form
 
         Call DrawRow(Data_Grid_Summa, 0, 1000, "S U M M A", "", 2)
         Data_Grid_Summa.Rows(0).Cells(12).Value = "-"
-        ' The rent column holds an accumulated value, so the last measure's value is the total. At
-        ' least one measure must exist, because there is no row at index -1.
-        Data_Grid_Summa.Rows(0).Cells(13).Value = Data_Grid.Rows(GP.NoMeasures - 1).Cells(15).Value
+        ' The rent column holds an accumulated value, so the last measure's value is the total. With
+        ' no measures, a dash is shown instead.
+        If GP.NoMeasures > 0 Then
+            Data_Grid_Summa.Rows(0).Cells(13).Value = Data_Grid.Rows(GP.NoMeasures - 1).Cells(15).Value
+        Else
+            Data_Grid_Summa.Rows(0).Cells(13).Value = "-"
+        End If
 
 
         If GP.NoMeasures_Part = 0 Then
@@ -290,7 +298,7 @@ Partial Public Class Indata_Form
         Else
             Text = "Summa to row " & GP.NoMeasures_Part
             Call DrawRow(Data_Grid_Break, 0, 999, Text, "", 2)
-            Data_Grid_Break.Rows(0).Cells(13).Value = Data_Grid.Rows(GP.NoMeasures - 1).Cells(15).Value
+            Data_Grid_Break.Rows(0).Cells(13).Value = Data_Grid.Rows(GP.NoMeasures_Part - 1).Cells(15).Value
         End If
 
         Call SetReadOnlyColumns()
@@ -525,7 +533,7 @@ Partial Public Class Indata_Form
         Grid.Columns(11).Width = Data_Grid.Columns(13).Width
         Grid.Columns(12).Width = Data_Grid.Columns(14).Width
         Grid.Columns(13).Width = Data_Grid.Columns(15).Width
-        Grid.Columns(14).Width = Data_Grid.Columns(15).Width
+        Grid.Columns(14).Width = Data_Grid.Columns(16).Width
         Grid.Columns(15).Width = Data_Grid.Columns(17).Width - 5
 
     End Sub
