@@ -356,9 +356,9 @@ Public Class Language_Class
                 ' Menu bars are handled here and skipped with Continue For, so the Select below
                 ' never sees them.
                 If TypeOf c1 Is ToolStrip Then
-                    For Each c As Object In CType(c1, MenuStrip).Items
+                    For Each c As Object In CType(c1, ToolStrip).Items
                         c.Text = L.UText(Sender, c.Text)
-                        If c.HasDropDownItems Then
+                        If TypeOf c Is ToolStripDropDownItem AndAlso c.HasDropDownItems Then
                             renamesubs(c.DropDownItems, Sender)
                         End If
                     Next
@@ -489,9 +489,9 @@ Public Class Language_Class
         Dim uf As System.IO.StreamWriter = New IO.StreamWriter("C:\Text_For_Form_" + Sender.Name + ".txt")
         For Each c1 As System.Windows.Forms.Control In Sender.Controls
             If TypeOf c1 Is ToolStrip Then
-                For Each c As Object In CType(c1, MenuStrip).Items
+                For Each c As Object In CType(c1, ToolStrip).Items
                     uf.Write("<" + c.Text + ">" + c.text + "</>" + vbNewLine)
-                    If c.HasDropDownItems Then
+                    If TypeOf c Is ToolStripDropDownItem AndAlso c.HasDropDownItems Then
                         For Each c11 As Object In c.DropDownItems
                             uf.Write("<" + c11.Text + ">" + c11.Text + "</>" + vbNewLine)
                         Next
@@ -502,6 +502,8 @@ Public Class Language_Class
             Select Case c1.GetType
                 Case GetType(MenuStrip)
                 Case GetType(TextBox)
+                    uf.Write("<" + c1.text + ">" + c1.text + "</" + ">" + vbNewLine)
+                Case GetType(Label), GetType(Button), GetType(CheckBox)
                     uf.Write("<" + c1.text + ">" + c1.text + "</" + ">" + vbNewLine)
                 Case GetType(PictureBox)
                     'Ignore the picture
