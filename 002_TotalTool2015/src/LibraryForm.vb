@@ -56,16 +56,13 @@ Public Class LibraryForm
             For j = 0 To CP.Cat.SubCategories(CP.Cat.SelectedItem).SubCategoriesNrOf - 1
                 Categori_ComboBox_2.Items.Add(CP.Cat.SubCategories(CP.Cat.SelectedItem).SubCategories(j).Namn)
             Next
-            Categori_ComboBox_2.SelectedItem = CP.Cat.SubCategories(CP.Cat.SelectedItem).SelectedItem
-            If CP.Cat.SubCategories(CP.Cat.SelectedItem).SubCategoriesNrOf > 0 Then
-                If CP.Cat.SubCategories(CP.Cat.SelectedItem).SubCategories(CP.Cat.SubCategories(CP.Cat.SelectedItem).SelectedItem).SubCategoriesNrOf > 0 Then
-                Else
-                    ' With Categori_Label_1.Top at 39, one level puts the file list label at 89
-                    ' and the list at 372 high. Two levels give 129 and 332, and three give 169
-                    ' and 292. In each case the list bottom stays at 477.
-                    LabelTop = Categori_Label_1.Top + 120 + 10
-                    ListHeight = 595 - 303
-                End If
+            Categori_ComboBox_2.SelectedIndex = CP.Cat.SubCategories(CP.Cat.SelectedItem).SelectedItem
+            If CP.Cat.SubCategories(CP.Cat.SelectedItem).SubCategories(CP.Cat.SubCategories(CP.Cat.SelectedItem).SelectedItem).SubCategoriesNrOf > 0 Then
+                ' With Categori_Label_1.Top at 39, one level puts the file list label at 89
+                ' and the list at 372 high. Two levels give 129 and 332, and three give 169
+                ' and 292. In each case the list bottom stays at 477.
+                LabelTop = Categori_Label_1.Top + 120 + 10
+                ListHeight = 595 - 303
             Else
                 LabelTop = Categori_Label_1.Top + 80 + 10
                 ListHeight = 595 - 263
@@ -157,7 +154,11 @@ Public Class LibraryForm
         ' CP.Number_of_Categories is 1-based and must be 1..5 to select an item.
         Number_of_Categories_ComboBox.SelectedIndex = CP.Number_of_Categories - 1
         ' Setting the name raises TextChanged, which rebuilds the header with the stored name.
-        Categori_Panel_1_NameTextBox.Text = CP.Cat.Namn
+        Select Case Nr
+            Case 2 : Categori_Panel_1_NameTextBox.Text = CP.Cat.SubCategories(EditIndex(1)).Namn
+            Case 3 : Categori_Panel_1_NameTextBox.Text = CP.Cat.SubCategories(EditIndex(1)).SubCategories(EditIndex(2)).Namn
+            Case Else : Categori_Panel_1_NameTextBox.Text = CP.Cat.Namn
+        End Select
         HideRest.BringToFront()
         HideRest.Visible = True
         Categori_Panel_1.BringToFront()
@@ -167,11 +168,23 @@ Public Class LibraryForm
     Private Sub Ok_Categori_Panel_Button_Click(sender As Object, e As EventArgs) Handles Ok_Categori_Panel_Button.Click
         ' The 0-based index 0..4 is saved as a count of 1..5.
         CP.Number_of_Categories = Number_of_Categories_ComboBox.SelectedIndex + 1
-        CP.Cat.Namn = Categori_Panel_1_NameTextBox.Text
+        Select Case NrToEdit
+            Case 2 : CP.Cat.SubCategories(EditIndex(1)).Namn = Categori_Panel_1_NameTextBox.Text
+            Case 3 : CP.Cat.SubCategories(EditIndex(1)).SubCategories(EditIndex(2)).Namn = Categori_Panel_1_NameTextBox.Text
+            Case Else : CP.Cat.Namn = Categori_Panel_1_NameTextBox.Text
+        End Select
         HideRest.Visible = False
         Categori_Panel_1.Visible = False
         RedrawForm()
     End Sub
+
+    Private Function EditIndex(Level As Integer) As Integer
+        If MemOfEdit(NrToEdit - 1) = 0 Then
+            If Level = 1 Then Return Categori_ComboBox_1.SelectedIndex
+            Return Categori_ComboBox_2.SelectedIndex
+        End If
+        Return MemOfEdit(Level)
+    End Function
 
     Private Sub Cancel_Categori_Panel_Button_Click(sender As Object, e As EventArgs) Handles Cancel_Categori_Panel_Button.Click
         HideRest.Visible = False
@@ -242,38 +255,43 @@ Public Class LibraryForm
         Set_SameAS()
     End Sub
 
+    Private Sub StoreSameAs(k As Integer, Key As String)
+        If k > UBound(SameAs) Then ReDim Preserve SameAs(2 * k)
+        SameAs(k) = Key
+    End Sub
+
 
     ''' <summary>
     ''' Flattens the tree, up to five levels deep, into the combo items. SameAs(k) holds the path
-    ''' key of item k, for example "2-0-1" for child 1 of child 0 of root choice 2. Only 1026 keys
-    ''' fit. Entries below the root show only the parent's name and their own.
+    ''' key of item k, for example "2-0-1" for child 1 of child 0 of root choice 2. The array grows
+    ''' when more keys are needed. Entries below the root show only the parent's name and their own.
     ''' </summary>
     Public Sub Set_SameAS()
         Dim k As Integer = 0
         Categori_Panel_1_SameAs_ComboBox.Items.Clear()
         For i = 0 To CP.Cat.SubCategoriesNrOf - 1
             Categori_Panel_1_SameAs_ComboBox.Items.Add(CP.Cat.SubCategories(i).Namn)
-            SameAs(k) = i
+            StoreSameAs(k, CStr(i))
             k += 1
             If CP.Cat.SubCategories(i).SubCategoriesNrOf > 0 Then
                 For j = 0 To CP.Cat.SubCategories(i).SubCategoriesNrOf - 1
                     Categori_Panel_1_SameAs_ComboBox.Items.Add(CP.Cat.SubCategories(i).Namn & " - " & CP.Cat.SubCategories(i).SubCategories(j).Namn)
-                    SameAs(k) = i & "-" & j
+                    StoreSameAs(k, i & "-" & j)
                     k += 1
                     If CP.Cat.SubCategories(i).SubCategories(j).SubCategoriesNrOf > 0 Then
                         For h = 0 To CP.Cat.SubCategories(i).SubCategories(j).SubCategoriesNrOf - 1
                             Categori_Panel_1_SameAs_ComboBox.Items.Add(CP.Cat.SubCategories(i).SubCategories(j).Namn & " - " & CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).Namn)
-                            SameAs(k) = i & "-" & j & "-" & h
+                            StoreSameAs(k, i & "-" & j & "-" & h)
                             k += 1
                             If CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).SubCategoriesNrOf > 0 Then
                                 For l As Integer = 0 To CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).SubCategoriesNrOf - 1
                                     Categori_Panel_1_SameAs_ComboBox.Items.Add(CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).Namn & " - " & CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).SubCategories(l).Namn)
-                                    SameAs(k) = i & "-" & j & "-" & h & "-" & l
+                                    StoreSameAs(k, i & "-" & j & "-" & h & "-" & l)
                                     k += 1
                                     If CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).SubCategories(l).SubCategoriesNrOf > 0 Then
                                         For m = 0 To CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).SubCategories(l).SubCategoriesNrOf - 1
                                             Categori_Panel_1_SameAs_ComboBox.Items.Add(CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).SubCategories(l).Namn & " - " & CP.Cat.SubCategories(i).SubCategories(j).SubCategories(h).SubCategories(l).SubCategories(m).Namn)
-                                            SameAs(k) = i & "-" & j & "-" & h & "-" & l & "-" & m
+                                            StoreSameAs(k, i & "-" & j & "-" & h & "-" & l & "-" & m)
                                             k += 1
                                         Next
                                     End If
@@ -499,11 +517,12 @@ Public Class LibraryForm
     Private Sub Wizard_Up_1_Button_Click(sender As Object, e As EventArgs) Handles Wizard_Up_1_Button.Click
         Dim X As String = Wizard_ListBox1.SelectedItem
         Dim U As Integer = Wizard_ListBox1.SelectedIndex
-        ' Moving row U up writes both affected positions. With U = 2, Order(0, 2) becomes 1 and
-        ' Order(0, 1) becomes 2. The Up button is visible only when U > 0, so U - 1 is never
-        ' negative.
-        Order(0, U) = U - 1
-        Order(0, U - 1) = U
+        ' Moving row U up swaps the slots of both affected positions. From the identity order with
+        ' U = 2, Order(0, 2) becomes 1 and Order(0, 1) becomes 2. The Up button is visible only
+        ' when U > 0, so U - 1 is never negative.
+        Dim T As Integer = Order(0, U)
+        Order(0, U) = Order(0, U - 1)
+        Order(0, U - 1) = T
         Wizard_ListBox1.Items.RemoveAt(U)
         Wizard_ListBox1.Items.Insert(U - 1, X)
         Wizard_ListBox1.SelectedIndex = U - 1
@@ -514,8 +533,9 @@ Public Class LibraryForm
         Dim U As Integer = Wizard_ListBox1.SelectedIndex
         ' Mirror of the Up move. The Down button is visible only when U is above the last row, so
         ' U + 1 is always a valid row.
-        Order(0, U) = U + 1
-        Order(0, U + 1) = U
+        Dim T As Integer = Order(0, U)
+        Order(0, U) = Order(0, U + 1)
+        Order(0, U + 1) = T
         Wizard_ListBox1.Items.RemoveAt(U)
         Wizard_ListBox1.Items.Insert(U + 1, X)
         Wizard_ListBox1.SelectedIndex = U + 1
@@ -641,16 +661,13 @@ Public Class LibraryForm
                     Case 1
                         ' The new entry's slot is the row count before Items.Add. With 3 rows,
                         ' both the slot and the new row are index 3.
-                        CP.OptionValue(0, Wizard_ListBox1.Items.Count).Namn = WizardEdit_Panel_NameTextBox.Text
-                        CP.OptionValue(0, Wizard_ListBox1.Items.Count).Filearea = WizardEdit_Panel_AreaTextBox.Text
+                        WizardMemory(0, Order(0, Wizard_ListBox1.Items.Count)) = WizardEdit_Panel_AreaTextBox.Text
                         Wizard_ListBox1.Items.Add(WizardEdit_Panel_NameTextBox.Text)
                     Case 2
-                        CP.OptionValue(1, Wizard_ListBox2.Items.Count).Namn = WizardEdit_Panel_NameTextBox.Text
-                        CP.OptionValue(1, Wizard_ListBox2.Items.Count).Filearea = WizardEdit_Panel_AreaTextBox.Text
+                        WizardMemory(1, Order(1, Wizard_ListBox2.Items.Count)) = WizardEdit_Panel_AreaTextBox.Text
                         Wizard_ListBox2.Items.Add(WizardEdit_Panel_NameTextBox.Text)
                     Case 3
-                        CP.OptionValue(2, Wizard_ListBox3.Items.Count).Namn = WizardEdit_Panel_NameTextBox.Text
-                        CP.OptionValue(2, Wizard_ListBox3.Items.Count).Filearea = WizardEdit_Panel_AreaTextBox.Text
+                        WizardMemory(2, Order(2, Wizard_ListBox3.Items.Count)) = WizardEdit_Panel_AreaTextBox.Text
                         Wizard_ListBox3.Items.Add(WizardEdit_Panel_NameTextBox.Text)
                 End Select
             Case "Edit"
@@ -658,16 +675,13 @@ Public Class LibraryForm
                     Case 1
                         ' Edit writes to the slot that Order gives for the selected row, not to
                         ' the row index itself.
-                        CP.OptionValue(0, Order(0, Wizard_ListBox1.SelectedIndex)).Namn = WizardEdit_Panel_NameTextBox.Text
-                        CP.OptionValue(0, Order(0, Wizard_ListBox1.SelectedIndex)).Filearea = WizardEdit_Panel_AreaTextBox.Text
+                        WizardMemory(0, Order(0, Wizard_ListBox1.SelectedIndex)) = WizardEdit_Panel_AreaTextBox.Text
                         Wizard_ListBox1.Items(Wizard_ListBox1.SelectedIndex) = WizardEdit_Panel_NameTextBox.Text
                     Case 2
-                        CP.OptionValue(1, Order(1, Wizard_ListBox2.SelectedIndex)).Namn = WizardEdit_Panel_NameTextBox.Text
-                        CP.OptionValue(1, Order(1, Wizard_ListBox2.SelectedIndex)).Filearea = WizardEdit_Panel_AreaTextBox.Text
+                        WizardMemory(1, Order(1, Wizard_ListBox2.SelectedIndex)) = WizardEdit_Panel_AreaTextBox.Text
                         Wizard_ListBox2.Items(Wizard_ListBox2.SelectedIndex) = WizardEdit_Panel_NameTextBox.Text
                     Case 3
-                        CP.OptionValue(2, Order(2, Wizard_ListBox3.SelectedIndex)).Namn = WizardEdit_Panel_NameTextBox.Text
-                        CP.OptionValue(2, Order(2, Wizard_ListBox3.SelectedIndex)).Filearea = WizardEdit_Panel_AreaTextBox.Text
+                        WizardMemory(2, Order(2, Wizard_ListBox3.SelectedIndex)) = WizardEdit_Panel_AreaTextBox.Text
                         Wizard_ListBox3.Items(Wizard_ListBox3.SelectedIndex) = WizardEdit_Panel_NameTextBox.Text
                 End Select
         End Select
