@@ -14,7 +14,7 @@ Partial Public Class MeasurEdit_Form
     End Sub
 
     Private Sub MeasurEdit_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        STform.Enabled = True
+        STform.Enabled = False
 
         General.L.RenameForm(Me)
         ' CenterToScreen centres on the screen, not over STform.
