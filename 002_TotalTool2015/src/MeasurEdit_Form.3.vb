@@ -31,9 +31,9 @@ Partial Public Class MeasurEdit_Form
         Dim SE As String = GP.GetSortOfEnergy(GP.ScaleOf_BeforeAfter.Energy.IndexMode)
         Dim SP As String = GP.GetSortOfPower(GP.ScaleOf_BeforeAfter.Power.IndexMode)
 
-        ' The energy unit is written as a fixed MWh per year, with water in m³ per year. The power
-        ' header below uses the unit chosen by the power scale instead.
-        Energy_Annual_Head.Text = L.UText(Me, "Energy") & " [ MWh/" & L.Text(Me, "peryear") & " (" & L.Text(Me, "Water") & "=m³/" & L.Text(Me, "peryear") & ") ]"
+        ' The energy unit is the table's, in which the energy boxes below are shown, per year, with
+        ' water in m³ per year. The power header below uses the unit chosen by the power scale.
+        Energy_Annual_Head.Text = L.UText(Me, "Energy") & " [ " & GP.SpecialMulti.Sort_Energy & "/" & L.Text(Me, "peryear") & " (" & L.Text(Me, "Water") & "=m³/" & L.Text(Me, "peryear") & ") ]"
         Energy_Peak_Head.Text = L.UText(Me, "Power") & " [" & SP & "/" & L.Text(Me, "peryear") & " (" & L.Text(Me, "Water") & "= " & L.Text(Me, "not valid") & L.Text(Me, "year") & ") ]"
         ' The power column header and its labels follow GP.PowerEnabled, just like the peak rows
         ' below.
