@@ -84,6 +84,7 @@ Module Printing_Module
 
         On Error GoTo PROC_ERR
 
+        If mftFont IsNot Nothing Then mftFont.Dispose()
         mftFont = New Font(msFontName, msFontSize, mfntFontStyle, GraphicsUnit.Pixel)
         mgfxGraphics.DrawString(sText, mftFont, mbrsColor, msngCurPosX, msngCurPosY, System.Drawing.StringFormat.GenericDefault)
         mpicPictureBox.Refresh()
@@ -131,6 +132,7 @@ PROC_ERR:
             ' on.
             If Value.Image Is Nothing Then Value.Image = Image.FromFile(My.Application.Info.DirectoryPath & "\BlankBackground.bmp")
             ' Every Print draws into this image.
+            If mgfxGraphics IsNot Nothing Then mgfxGraphics.Dispose()
             mgfxGraphics = Graphics.FromImage(Value.Image)
             Exit Property
 PROC_ERR:
