@@ -4,7 +4,7 @@ Imports System.IO
 
 ''' <summary>
 ''' Edits the report texts and key figures held in GP.report. GetData fills the boxes from it, and
-''' SetData writes them back. Only Ok (Button5) calls SetData; Cancel closes without it.
+''' SetData writes them back. Ok (Button5), Save and Save As call SetData; Cancel closes without it.
 ''' </summary>
 Public Class RapportDataForm
     Private Sub Project_Name_TextChanged(sender As Object, e As EventArgs) Handles byggår.TextChanged
@@ -277,13 +277,17 @@ Public Class RapportDataForm
 
         ' A missing picture file leaves the old image in place and is not reported.
         If System.IO.File.Exists(FileName_1_TextBox.Text) Then
+            Dim oldImage As Image = PictureBox1.Image
             PictureBox1.Image = New Bitmap(FileName_1_TextBox.Text)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
 
         FileName_2_TextBox.Text = Condinatio(GP.report.picture_2)
 
         If System.IO.File.Exists(FileName_2_TextBox.Text) Then
+            Dim oldImage As Image = PictureBox2.Image
             PictureBox2.Image = New Bitmap(FileName_2_TextBox.Text)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 
@@ -321,7 +325,9 @@ Public Class RapportDataForm
         If iResult = DialogResult.OK Then
             FileName_1_TextBox.Text = OpenFileDialog.FileName
 
+            Dim oldImage As Image = PictureBox1.Image
             PictureBox1.Image = New Bitmap(FileName_1_TextBox.Text)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 
@@ -332,7 +338,9 @@ Public Class RapportDataForm
         If iResult = DialogResult.OK Then
             FileName_2_TextBox.Text = OpenFileDialog.FileName
 
+            Dim oldImage As Image = PictureBox2.Image
             PictureBox2.Image = New Bitmap(FileName_2_TextBox.Text)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
     End Sub
 
@@ -401,6 +409,7 @@ Public Class RapportDataForm
 
         Dim iResult As Integer
 
+        SetData()
         iResult = SaveFileDialog.ShowDialog()
         If iResult = DialogResult.OK Then
 
@@ -443,6 +452,7 @@ Public Class RapportDataForm
         ' Plain save writes only to an existing file that is not the example. The initial "-" and
         ' a deleted file both fall through to Save As.
         If System.IO.File.Exists(path) And path_root <> path Then
+            SetData()
             If GP.SaveReportData(path) Then
                 Beep()
             Else
