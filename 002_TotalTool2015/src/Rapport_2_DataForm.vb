@@ -268,8 +268,7 @@ Public Class Rapport_2_DataForm
             SplitArr = Splitting(GP.report.controlling, "$PB$")
             Control_system_1.Text = Condinatio(SplitArr(0))
             Measures_1.Text = Condinatio(SplitArr(1))
-            Control_system_1.Text = Condinatio(SplitArr(2))
-            Other_system_1.Text = ""
+            Control_system_1.Text &= Condinatio(SplitArr(2))
             Energy_use_1.Text = ""
         End If
 
@@ -564,7 +563,9 @@ Public Class Rapport_2_DataForm
         dialog_Status = OpenFileDialog.ShowDialog()
         If dialog_Status = DialogResult.OK Then
             FileName_1_TextBox.Text = OpenFileDialog.FileName
+            Dim oldImage As Image = PictureBox1.Image
             PictureBox1.Image = New Bitmap(FileName_1_TextBox.Text)
+            If oldImage IsNot Nothing Then oldImage.Dispose()
         End If
 
     End Sub
@@ -805,7 +806,7 @@ Public Class Rapport_2_DataForm
                 ' GetScrollInfo needs cbSize to hold the structure size before the call.
                 Inf.cbSize = Len(Inf)
                 If GetScrollInfo(Me.Handle, SB_VERT, Inf) Then
-                    Return 1
+                    Return GetScrollPos(Me.Handle, SB_VERT)
                 End If
                 Return 0
             End Get
