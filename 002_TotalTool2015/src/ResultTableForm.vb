@@ -67,11 +67,14 @@ Public Class ResultTableForm
         End If
 
         ' Row 0 is the state before any measures, rows 1..NoMeasures are the measures, and one
-        ' more row is for the sum. Rows are only added here, so a grid that already has enough
-        ' rows is reused as it is.
+        ' more row is for the sum. Missing rows are added and surplus rows from an earlier draw
+        ' are removed, so the last grid row is always the sum row.
         For i = 0 To GP.NoMeasures + 1
             If DG.RowCount < i + 1 Then DG.Rows.Add()
         Next
+        Do While DG.RowCount > GP.NoMeasures + 2
+            DG.Rows.RemoveAt(DG.RowCount - 1)
+        Loop
 
         DrawHeader(TypeOfData_ComboBox.SelectedIndex)
 
@@ -510,6 +513,7 @@ Public Class ResultTableForm
         strNewPage = (e.MarginBounds.Right + e.MarginBounds.Left) / 2 - measuredSize.Width / 2
         SRec = New RectangleF(strNewPage, e.MarginBounds.Top - 50, measuredSize.Width, 25)
         e.Graphics.DrawString(Text, standardFont, Brushes.Black, SRec, S)
+        standardFont.Dispose()
 
 
 
