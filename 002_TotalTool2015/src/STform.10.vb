@@ -151,14 +151,14 @@ Partial Public Class STform
                 ' The header is wrapped to the column width less 4.2. Break and Summa show the
                 ' unwrapped text.
                 s = SplitTextInRows(SEL.Text, Data_Grid.Columns(k).Width - 4.2, 3, Data_Grid.Font)
-                While (((Asc(Microsoft.VisualBasic.Left(s, 1)) = 10) Or (Asc(Microsoft.VisualBasic.Left(s, 1)) = 13) Or (Asc(Microsoft.VisualBasic.Left(s, 1)) = 32)) And s.Length > 0)
-                    s = Microsoft.VisualBasic.Left(s, s.Length - 1)
+                While (s.Length > 0 AndAlso ((Asc(Microsoft.VisualBasic.Left(s, 1)) = 10) Or (Asc(Microsoft.VisualBasic.Left(s, 1)) = 13) Or (Asc(Microsoft.VisualBasic.Left(s, 1)) = 32)))
+                    s = Mid(s, 2)
                 End While
 
                 ' Strips leading line breaks and spaces so the sort line under the header starts
                 ' with visible text.
                 If SEL.Sort.Length > 0 Then
-                    While (((Asc(Mid(SEL.Sort, 1, 1)) = 10) Or (Asc(Mid(SEL.Sort, 1, 1)) = 13) Or (Asc(Mid(SEL.Sort, 1, 1)) = 32)) And SEL.Sort.Length > 0)
+                    While (SEL.Sort.Length > 0 AndAlso ((Asc(Mid(SEL.Sort, 1, 1)) = 10) Or (Asc(Mid(SEL.Sort, 1, 1)) = 13) Or (Asc(Mid(SEL.Sort, 1, 1)) = 32)))
                         SEL.Sort = Mid(SEL.Sort, 2)
                     End While
                 End If
@@ -213,7 +213,7 @@ Partial Public Class STform
             Data_Grid_Break.Rows.Add()
         End While
         While Data_Grid_Break.RowCount > 1
-            Data_Grid_Break.Rows.RemoveAt(2)
+            Data_Grid_Break.Rows.RemoveAt(Data_Grid_Break.RowCount - 1)
         End While
 
         ' Index 999 asks GetColumnvalue for the part result. Column pointer 37 instead shows the
@@ -236,7 +236,7 @@ Partial Public Class STform
             Data_Grid_Summa.Rows.Add()
         End While
         While Data_Grid_Summa.RowCount > 1
-            Data_Grid_Summa.Rows.RemoveAt(2)
+            Data_Grid_Summa.Rows.RemoveAt(Data_Grid_Summa.RowCount - 1)
         End While
 
         ' Index 1000 asks for the total, also for column pointer 37: the last measure may be
