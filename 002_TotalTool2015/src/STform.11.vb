@@ -215,14 +215,14 @@ Partial Public Class STform
         StartBreak = StartBreak + Data_Grid_Summa.Height
 
         NewLocation.X = NewLocation.X
-        NewLocation.Y = 25 + Data_Grid.Height + Data_Grid_Break.Height + Data_Grid_Summa.Height
+        NewLocation.Y = 25 + QButton_Panel.Height + Data_Grid.Height + Data_Grid_Break.Height + Data_Grid_Summa.Height
         FirstPanel.Location = NewLocation
         FirstPanel.Height = MaxOf(Me.ClientRectangle.Height - StartBreak, VariantType.Empty)
-        FirstPanel.Width = Data_Grid.Width
 
         Data_Grid.Width = MaxOf(Me.ClientRectangle.Width - 20, VariantType.Empty)
         Data_Grid_Summa.Width = Data_Grid.Width
         Data_Grid_Break.Width = Data_Grid.Width
+        FirstPanel.Width = Data_Grid.Width
 
         ' The quotient is a Double rounded into an Integer, so a client width of 810 gives 20.
         SizePBX = Me.ClientRectangle.Width / 40
