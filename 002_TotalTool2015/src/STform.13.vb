@@ -19,6 +19,8 @@ Partial Public Class STform
         Header_Label.Text = GeneralHeader(DiagramType)
         ' 2 is the before/after diagram, 3 is the property value diagram, and any other value gets
         ' the total concept layout.
+        Sort_of_Savingscale_Label.Visible = True
+        Sort_of_Savingscale_ComboBox.Visible = True
         Select Case DiagramType
             Case 2
 
@@ -483,7 +485,7 @@ Partial Public Class STform
 
         Dim hxcode As Integer
 
-        hxcode = color.R + &HFF * color.G + &HFFFF * color.B
+        hxcode = color.R + &H100 * color.G + &H10000 * color.B
 
         Return hxcode
 
