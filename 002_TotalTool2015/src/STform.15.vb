@@ -36,6 +36,7 @@ Partial Public Class STform
         ' the table area.
         TempRectF = New RectangleF(X, e.MarginBounds.Top - 50, Sz.Width, 25)
         e.Graphics.DrawString(PstString, F, Brushes.Black, TempRectF, PrintFormat)
+        F.Dispose()
         For Page As Integer = TBL_StartPage To TBL.NrOfPage
             ' Loopa första förekomsten av sidan
             For Block As Integer = TBL_StartBlock To TBL.NrOfBlock
@@ -316,9 +317,9 @@ Partial Public Class STform
                     If DataRow.Cells(DGVColumn.Index).Value IsNot Nothing Then
                         strbackup1 &= DataRow.Cells(DGVColumn.Index).Value.ToString
                     End If
+                    ' Only visible columns with a tooltip add a tab, as in the header rows.
+                    strbackup1 &= vbTab
                 End If
-                ' Every visible column adds a tab, whether or not it has a tooltip.
-                strbackup1 &= vbTab
                 DGVColumn = NextVisibleColumn(dgv.Columns, DGVColumn)
                 CountCol = 1
             Loop While Not DGVColumn Is Nothing
@@ -370,6 +371,7 @@ Partial Public Class STform
             ' bitmap.
             TempPictureBox.DrawToBitmap(TempBitmap, New Rectangle(0, 0, TempW, TempH))
             Clipboard.SetImage(TempBitmap)
+            TempPictureBox.Dispose()
         End If
         Beep()
 
