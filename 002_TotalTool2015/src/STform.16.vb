@@ -352,6 +352,7 @@ Partial Class STform
         Dim Row2Del As Integer
         Dim nextdisplayedRow As Integer = Data_Grid.RowCount - Data_Grid.Rows.GetRowCount(DataGridViewElementStates.Displayed)
 
+        If e.ScrollOrientation = ScrollOrientation.HorizontalScroll Then Exit Sub
         If e.NewValue > e.OldValue Then
             For I = 0 To e.NewValue - 1
                 If Data_Grid.Rows(I).Selected = True Then Data_Grid.Rows(I).Selected = False
