@@ -112,7 +112,7 @@ Partial Public Class STform
                 Language = Trim(Temp(0))
 
                 If UCase(Language) = "SWEDISH" Then Language = "Svenska"
-                If UCase(Language) = "SWEDISH" Then Language = "Svenska"
+                If UCase(Language) = "SVENSKA" Then Language = "Svenska"
 
                 If Language = "Svenska" Then
                     GP.Currency = "kr"
@@ -177,7 +177,9 @@ Partial Public Class STform
             request = Net.WebRequest.Create(URL)
             request.Timeout = 30000
             response = request.GetResponse
-            If DirectCast(response, Net.HttpWebResponse).StatusCode = Net.HttpStatusCode.OK Then
+            Dim IsOk As Boolean = DirectCast(response, Net.HttpWebResponse).StatusCode = Net.HttpStatusCode.OK
+            response.Close()
+            If IsOk Then
 
                 Dim sr As New StreamReader(httpclient.OpenRead(URL))
 
@@ -192,6 +194,8 @@ Partial Public Class STform
 
                 Dim S3 As String = S
                 S3 = sr.ReadToEnd()
+                sr.Close()
+                httpclient.Dispose()
                 Dim S4 = Replace(S3, "</>", "")
                 Dim S5 = Replace(S4, Chr(13), "")
                 Dim S6 = Replace(S5, Chr(10), "")
