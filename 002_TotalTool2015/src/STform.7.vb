@@ -13,7 +13,7 @@ Partial Public Class STform
         ' Running x positions of the column edges, starting left of the row header and shifted
         ' back by any horizontally scrolled width. This reads Columns(0) to Columns(7), so the
         ' grid needs at least eight columns.
-        DistArray(0) = RentLines_DataGridView.Left - RentLines_DataGridView.FirstDisplayedScrollingColumnHiddenWidth
+        DistArray(0) = -RentLines_DataGridView.FirstDisplayedScrollingColumnHiddenWidth
         DistArray(1) = DistArray(0) + RentLines_DataGridView.RowHeadersWidth
         DistArray(2) = DistArray(1) + RentLines_DataGridView.Columns(0).Width
         DistArray(3) = DistArray(2) + RentLines_DataGridView.Columns(1).Width
@@ -101,13 +101,12 @@ Partial Public Class STform
             Value2 = 0
         End If
 
-        ' Ties are broken by the parsed numbers, and equal values give -1, so this branch never
-        ' returns 0.
+        ' Ties are broken by the parsed numbers, and equal values leave 0.
         If e.SortResult = 0 Then
             CompNr = String.Compare("B", "A")
             If Value1 > Value2 Then
                 e.SortResult = 1
-            Else
+            ElseIf Value1 < Value2 Then
                 e.SortResult = -1
             End If
 
@@ -134,6 +133,7 @@ Partial Public Class STform
         Dim i As Integer
         Dim StringValue As String
 
+        If e.RowIndex = -1 AndAlso RentLines_DataGridView.RowCount = 0 Then Exit Sub
         Select Case e.ColumnIndex
             Case 1
                 If e.RowIndex = -1 Then
@@ -172,10 +172,11 @@ Partial Public Class STform
                 RentLines_Cancel_Button.Visible = False
                 If e.RowIndex = -1 Then
                     ColorDialog.Color = RentLines_DataGridView.Rows(0).Cells(e.ColumnIndex).Style.BackColor
-                    ColorDialog.ShowDialog()
-                    For i = 0 To RentLines_DataGridView.RowCount - 1
-                        RentLines_DataGridView.Rows(i).Cells(e.ColumnIndex).Style.BackColor = ColorDialog.Color
-                    Next
+                    If ColorDialog.ShowDialog() = DialogResult.OK Then
+                        For i = 0 To RentLines_DataGridView.RowCount - 1
+                            RentLines_DataGridView.Rows(i).Cells(e.ColumnIndex).Style.BackColor = ColorDialog.Color
+                        Next
+                    End If
                 Else
                     ColorDialog.Color = RentLines_DataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).Style.BackColor
                     ColorDialog.ShowDialog()
@@ -314,8 +315,11 @@ Partial Public Class STform
         p1.X = 0 : p1.Y = 500
         p2.X = 1000 : p2.Y = 500
         Draw.DrawLine(MyPen1, p1, p2)
+        MyPen1.Dispose()
+        Dim OldImage As Drawing.Image = RentLines_LineType_PictureBox.Image
         RentLines_LineType_PictureBox.Image = myImage
-        ' Only the Graphics object is disposed. The bitmap stays in use as the picture box image.
+        If OldImage IsNot Nothing Then OldImage.Dispose()
+        ' The Graphics object, the pen and the replaced image are disposed. The new bitmap stays in use as the picture box image.
         Draw.Dispose()
     End Sub
 
