@@ -265,8 +265,12 @@ Partial Public Class STform
         Pen.Width = 1
         g.DrawEllipse(Pen, x, y, br, hö)
 
+        Dim OldMap As Image = Curve_PictureBox.Image
         Curve_PictureBox.Image = NewMap
+        If OldMap IsNot Nothing Then OldMap.Dispose()
 
+        Pen.Dispose()
+        Brush.Dispose()
         g.Dispose()
     End Sub
 
