@@ -5,6 +5,16 @@ Imports System.Drawing
 Partial Public Class STform
     Inherits System.Windows.Forms.Form
 
+    Private CachedMenuBoldFont As Drawing.Font
+    Private CachedMenuRegularFont As Drawing.Font
+    Private GridContextMenu As ContextMenuStrip
+
+    Private Function GetMenuFont(ByVal Bold As Boolean) As Drawing.Font
+        If CachedMenuBoldFont Is Nothing Then CachedMenuBoldFont = New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Bold)
+        If CachedMenuRegularFont Is Nothing Then CachedMenuRegularFont = New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Regular)
+        If Bold Then Return CachedMenuBoldFont Else Return CachedMenuRegularFont
+    End Function
+
     ''' <summary>
     ''' Sets the flag so the energy figures are shown. The energy diagram is then drawn through the
     ''' before/after path.
@@ -26,8 +36,8 @@ Partial Public Class STform
     ''' marks only the given one. The fonts are based on the Scales menu font.
     ''' </summary>
     Public Sub SetActMenu(ByVal menu As ToolStripMenuItem)
-        Dim Bold As New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Bold)
-        Dim Regular_ As New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Regular)
+        Dim Bold As Drawing.Font = GetMenuFont(True)
+        Dim Regular_ As Drawing.Font = GetMenuFont(False)
 
         UseAdvancedMenuForInputToolStripMenuItem.Visible = False
 
@@ -70,8 +80,8 @@ Partial Public Class STform
     ''' resets Energy and Indata, is not called in that mode.
     ''' </summary>
     Private Sub PropertyValueToolStripMenuItem2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles PropertyValueToolStripMenuItem2.Click
-        Dim Bold As New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Bold)
-        Dim Regular_ As New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Regular)
+        Dim Bold As Drawing.Font = GetMenuFont(True)
+        Dim Regular_ As Drawing.Font = GetMenuFont(False)
 
         EnergyAsInputToolStripMenuItem.Visible = False
         UseAdvancedMenuForInputToolStripMenuItem.Visible = False
@@ -165,8 +175,8 @@ Partial Public Class STform
     ''' item matching GP.Finance.Method is shown in bold.
     ''' </summary>
     Private Sub AToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AToolStripMenuItem.Click
-        Dim Bold As New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Bold)
-        Dim Regular_ As New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Regular)
+        Dim Bold As Drawing.Font = GetMenuFont(True)
+        Dim Regular_ As Drawing.Font = GetMenuFont(False)
 
         Style = 0
         GP.Finance.Method = 1
@@ -191,8 +201,8 @@ Partial Public Class STform
     End Sub
 
     Private Sub NetCapitalizationMethodToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles NetCapitalizationMethodToolStripMenuItem.Click
-        Dim Bold As New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Bold)
-        Dim Regular_ As New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Regular)
+        Dim Bold As Drawing.Font = GetMenuFont(True)
+        Dim Regular_ As Drawing.Font = GetMenuFont(False)
 
         Style = 0
         GP.Finance.Method = 2
@@ -217,8 +227,8 @@ Partial Public Class STform
     End Sub
 
     Private Sub CashFlowMethodToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CashFlowMethodToolStripMenuItem.Click
-        Dim Bold As New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Bold)
-        Dim Regular_ As New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Regular)
+        Dim Bold As Drawing.Font = GetMenuFont(True)
+        Dim Regular_ As Drawing.Font = GetMenuFont(False)
 
         Style = 0
         GP.Finance.Method = 3
@@ -244,8 +254,8 @@ Partial Public Class STform
     End Sub
 
     Private Sub AllThreeToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AllThreeToolStripMenuItem.Click
-        Dim Bold As New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Bold)
-        Dim Regular_ As New Drawing.Font(ScalesToolStripMenuItem.Font, FontStyle.Regular)
+        Dim Bold As Drawing.Font = GetMenuFont(True)
+        Dim Regular_ As Drawing.Font = GetMenuFont(False)
 
         Style = 0
         GP.Finance.Method = 0
@@ -323,7 +333,7 @@ Partial Public Class STform
             HelpText.Top = Data_Grid.Top + Data_Grid.Rows(RowIndex).Height
             HelpText.Left = Data_Grid.Left
             For Columni = 0 To ColumnIndex
-                HelpText.Left += Data_Grid.Columns(ColumnIndex).Width
+                HelpText.Left += Data_Grid.Columns(Columni).Width
             Next
         End If
     End Sub
@@ -396,17 +406,16 @@ Partial Public Class STform
         End If
         If IsNumeric(str1) Then val11 = Val(str1) Else val11 = 0.0
         If IsNumeric(str2) Then val21 = Val(str2) Else val21 = 0.0
-        ' Never returns 0. Equal values give -1 in both directions, so ties are not kept in a
-        ' fixed order.
+        ' Equal values give 0 in both directions.
         If e.SortResult = 0 Then
             val1 = String.Compare("B", "A")
             ' Ascending only when the grid sorts ascending and the column's ListDirection entry is
             ' not Descending. Any other mix sorts descending. ListDirection must have an entry for
             ' every column index.
             If Not (ListDirection(e.Column.Index) = SortOrder.Descending) And Data_Grid.SortOrder = SortOrder.Ascending Then
-                If val11 > val21 Then e.SortResult = 1 Else e.SortResult = -1
+                e.SortResult = val11.CompareTo(val21)
             Else
-                If val11 < val21 Then e.SortResult = 1 Else e.SortResult = -1
+                e.SortResult = val21.CompareTo(val11)
             End If
             SortingColumn = e.Column.Index
         End If
@@ -450,8 +459,8 @@ Partial Public Class STform
                 For c = 0 To Data_Grid.ColumnCount - 1
                     For r = 0 To Data_Grid.RowCount - 1
                         If Data_Grid.Rows(r).Cells(c).Selected Then
-                            str = Data_Grid.Rows(r).Cells(c).Value.ToString
-                            If str <> "True" Then
+                            str = Convert.ToString(Data_Grid.Rows(r).Cells(c).Value)
+                            If str <> "True" AndAlso str <> "" Then
                                 Clipboard.Clear()
                                 System.Windows.Forms.Clipboard.SetText(str)
                             End If
@@ -513,7 +522,9 @@ Partial Public Class STform
                 ' A new context menu is built on each right-click. The Paste item is shown
                 ' disabled when the clipboard holds no text, and otherwise shows the text it would
                 ' paste.
+                If GridContextMenu IsNot Nothing Then GridContextMenu.Dispose()
                 cms = New ContextMenuStrip
+                GridContextMenu = cms
                 cmi = cms.Items.Add(L.UText(Me, "Copy"))
                 cmi.Tag = 1
                 AddHandler cmi.Click, AddressOf menuChoice
@@ -673,7 +684,7 @@ Loop1:
     ''' </summary>
     Public Sub DrawBlankRow(ByVal Grid As DataGridView, ByVal No As Integer, ByVal Adjust As Integer)
         Dim dgbc As DataGridViewButtonCell
-        If Grid.RowCount < No Then
+        If Grid.RowCount <= No Then
             Grid.Rows.Add()
         End If
 
