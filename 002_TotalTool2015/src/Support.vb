@@ -43,6 +43,7 @@ Public Class TablesqrClass0
             ReDim TBLDim_X(NrOfCol)
             ReDim TBLDim_Y(NrOfCol)
 
+            If NrOfRow > PageIndex.GetUpperBound(0) Then ReDim PageIndex(NrOfRow, 2)
             For i = 0 To NrOfRow
                 PageIndex(i, 1) = -99
                 PageIndex(i, 2) = -99
@@ -116,9 +117,10 @@ Public Class TablesqrClass0
             ColumnCount(Index) = NrOfCol
             ShiftDY = NrOfCol - x
             Do While x > -1
-                ' The next block takes the remaining columns plus three repeated leading ones. For
-                ' example, 10 columns with x = 4 gives 4 in this block and 9 in the next.
-                ColumnCount(Index + 1) = ColumnCount(Index) - x + 3
+                ' The next block takes the remaining columns plus the HeaderCol repeated leading ones.
+                ' For example, 10 columns with x = 4 and three header columns gives 4 in this block
+                ' and 9 in the next.
+                ColumnCount(Index + 1) = ColumnCount(Index) - x + HeaderCol
                 ColumnCount(Index) = x
                 For Riga = 0 To NrOfRow
                     For Colonna8 = 0 To HeaderCol - 1
@@ -139,19 +141,19 @@ Public Class TablesqrClass0
                 Next
                 TBLDim_X(Index) = ColumnCount(Index) - 1
                 TBLDim_Y(Index) = NrOfRow
-                TBLDim_X(Index + 1) = ColumnCount(Index + 1)
+                TBLDim_X(Index + 1) = ColumnCount(Index + 1) - 1
                 TBLDim_Y(Index + 1) = NrOfRow
                 NrOfBlock = Index + 1
                 x = -1
 
                 ' Index only advances when the new block still overflows. Otherwise x stays -1 and
                 ' the split ends.
-                For j = 1 To ShiftDY + 3
+                For j = 1 To ShiftDY + HeaderCol
                     If x = -1 Then
                         If TBL(Index + 1, j, 0).X > e.MarginBounds.Right Then
                             x = j - 1
                             Index += 1
-                            ShiftDY = ShiftDY - x
+                            ShiftDY = ShiftDY - x + HeaderCol
                         End If
                     End If
                 Next
