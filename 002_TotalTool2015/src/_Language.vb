@@ -103,7 +103,7 @@ Found:
                 End If
             End If
             ' Duplicates are only reported; the entry is still stored.
-            For i = 1 To TextNoOf - 1
+            For i = 1 To TextNoOf
                 If Text_Key(i) = tg Then
                     MsgBox("Error in languagefile (" + tg + ") exist several times!" + Name + Chr(13) + Chr(10) + "Textstring=" + Left(Sender.BufferMemory, 35))
                 End If
