@@ -92,14 +92,14 @@ Public Class HelpTests
         Run(Sub()
                 WebRequest.DefaultWebProxy = InfoProxy(Nothing)
                 MainForm()
-                For Each Latest In {"9.0.0", ThisVersion, Nothing}
+                For Each Latest In {"9.0.0", "10.0.0", ThisVersion, Nothing}
                     WebRequest.DefaultWebProxy = InfoProxy(Latest)
                     Using A As New About
                         A.Show()
                         Assert.Contains(ThisVersion, A.ThisVersionText.Text)
                         Assert.True(A.LatestVersionText.Bottom <= A.ClientSize.Height)
-                        If Latest = "9.0.0" Then
-                            Assert.Contains("9.0.0", A.LatestVersionText.Text)
+                        If Latest IsNot Nothing AndAlso Latest <> ThisVersion Then
+                            Assert.Contains(Latest, A.LatestVersionText.Text)
                             Assert.True(A.Update_Button.Visible And A.Update_Button.Bottom <= A.ClientSize.Height)
                         Else
                             Assert.Equal("This is the latest version", A.LatestVersionText.Text)

@@ -67,6 +67,10 @@ Public Class PrintTests
                 Assert.Equal({"Sum", "601.67", "835.11"}, {R.DG.Rows(7).Cells(0).Value, R.DG.Rows(7).Cells(2).Value, R.DG.Rows(7).Cells(9).Value})
                 R.CopyGraph_Button.PerformClick()
                 Assert.Contains("Sum" & vbTab & "-" & vbTab & "601.67" & vbTab, Clipboard.GetText())
+                ' With one measure fewer, a redraw of the open table ends with the sum row.
+                GP.DeleteMeasure(6)
+                R.Acumulerat.Checked = True
+                Assert.Equal({7, "Sum"}, {R.DG.RowCount, R.DG.Rows(6).Cells(0).Value})
                 R.Close()
             End Sub)
     End Sub

@@ -229,6 +229,7 @@ Public Class TableTests
             F.Multiplikator_Value_0.Checked = True
             Raise(F.Multiplikator_Ok)
             Assert.Equal("200000.00", Cell(F, -1, 3))
+            Assert.Contains("[ kWh/", Edit(F, 0).Energy_Annual_Head.Text)
         End Sub)
     End Sub
 
