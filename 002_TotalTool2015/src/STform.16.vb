@@ -296,8 +296,8 @@ Partial Class STform
         Dim I As Integer
         Dim X, Y As Long
         TextMoving_Tot = -1
-        X = e.X * 115 - PB.ClientRectangle.Width * 10
-        Y = e.Y * 120 - PB.ClientRectangle.Height * 10
+        X = e.X * WX - PB.ClientRectangle.Width * 10
+        Y = e.Y * WY - PB.ClientRectangle.Height * 10
         For I = 0 To GP.NoMeasures
             TextMoving(I) = False
             If TextMeasures(I).Inside(CInt(X), CInt(Y)) Then
@@ -317,8 +317,8 @@ Partial Class STform
 
         Dim X, Y As Long
         If TextMoving_Tot > -1 Then
-            X = e.X * 115 - PB.ClientRectangle.Width * 10
-            Y = e.Y * 120 - PB.ClientRectangle.Height * 10
+            X = e.X * WX - PB.ClientRectangle.Width * 10
+            Y = e.Y * WY - PB.ClientRectangle.Height * 10
             TextMoving(TextMoving_Tot) = False
             GP.Text_dx(TextMoving_Tot) = SX_Inv(CSng(X - TextMoving_dxy(0, 0)))
             GP.Text_dy(TextMoving_Tot) = SYD_Inv(CSng(TextMoving_dxy(0, 1) - Y))
@@ -334,8 +334,8 @@ Partial Class STform
 
             TextMoving(TextMoving_Tot) = False
 
-            X = e.X * 115 - PB.ClientRectangle.Width * 10
-            Y = e.Y * 120 - PB.ClientRectangle.Height * 10
+            X = e.X * WX - PB.ClientRectangle.Width * 10
+            Y = e.Y * WY - PB.ClientRectangle.Height * 10
 
             GP.Text_dx(TextMoving_Tot) = SX_Inv(CSng(X - TextMoving_dxy(0, 0)))
             GP.Text_dy(TextMoving_Tot) = SYD_Inv(CSng(TextMoving_dxy(0, 1) - Y))
