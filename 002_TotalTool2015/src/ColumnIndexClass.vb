@@ -288,9 +288,9 @@ Public Class ColumIndexsClass
 
         ColumnList(38).SetData(L.UText(SelectColumnsForm, "LCC"), 0, True, SortOrder.None, GP.LCC, 31, GetSort_with_BRACKET(3, GP.SpecialMulti.Sort_Investment_Index))
 
-        ColumnList(39).SetData(L.UText(SelectColumnsForm, "Building value, Dividend Yield"), 0, True, SortOrder.None, CType(GP.BuildingValue, Object), 24, GetSort_with_BRACKET(3, GP.SpecialMulti.Sort_Investment_Index))
-        ColumnList(40).SetData(L.UText(SelectColumnsForm, "Building value, Net Capitalization"), 0, True, SortOrder.None, CType(GP.BuildingValue, Object), 25, GetSort_with_BRACKET(3, GP.SpecialMulti.Sort_Investment_Index))
-        ColumnList(41).SetData(L.UText(SelectColumnsForm, "Building value, Cash Flow"), 0, True, SortOrder.None, CType(GP.BuildingValue, Object), 26, GetSort_with_BRACKET(3, GP.SpecialMulti.Sort_Investment_Index))
+        ColumnList(39).SetData(L.UText(SelectColumnsForm, "Building value, Dividend Yield"), 0, True, SortOrder.None, GP.BuildingValue, 24, GetSort_with_BRACKET(3, GP.SpecialMulti.Sort_Investment_Index))
+        ColumnList(40).SetData(L.UText(SelectColumnsForm, "Building value, Net Capitalization"), 0, True, SortOrder.None, GP.BuildingValue, 25, GetSort_with_BRACKET(3, GP.SpecialMulti.Sort_Investment_Index))
+        ColumnList(41).SetData(L.UText(SelectColumnsForm, "Building value, Cash Flow"), 0, True, SortOrder.None, GP.BuildingValue, 26, GetSort_with_BRACKET(3, GP.SpecialMulti.Sort_Investment_Index))
 
         ColumnList(42).SetData(L.UText(SelectColumnsForm, "Fix place"), 4, False, SortOrder.None, GP.FixPlace, 0, "")
         ColumnList(43).SetData(L.UText(SelectColumnsForm, "Fix place nr"), 0, True, SortOrder.None, GP.FixPlaceNr, 0, "")

@@ -91,12 +91,12 @@ Partial Public Class STform
         End If
 
         If IsNumeric(CellValue1) Then
-            Value1 = CDbl(Val(CellValue1))
+            Value1 = Val(CellValue1)
         Else
             Value1 = 0
         End If
         If IsNumeric(CellValue2) Then
-            Value2 = CDbl(Val(CellValue2))
+            Value2 = Val(CellValue2)
         Else
             Value2 = 0
         End If
