@@ -62,26 +62,26 @@ namespace VALVIREX
 
 		public double Cash_Flow_Method()
 		{
-			int num2;
+			int year;
 			double result;
-			double num = 1.0 + SP.Calc_Rent / 100.0;
+			double factor = 1.0 + SP.Calc_Rent / 100.0;
 			result = 0.0;
-			num2 = 1;
+			year = 1;
 			// SP is not set by the constructor and must be assigned first. A Calc_Time below 1
 			// returns 0.
-			while (num2 <= SP.Calc_Time)
+			while (year <= SP.Calc_Time)
 			{
-				// Operating_Net / num is the same every period; only the Module1.OperatingNetGrowth term is
-				// discounted by num to the power of the year.
-				result += Operating_Net / num + Module1.OperatingNetGrowth(Operating_Net, SP.Calc_Rent, Operating_Net_GrowingCoef) / Module1.pow(num, num2);
-				num2 = checked(num2 + 1);
+				// Operating_Net / factor is the same every period; only the Module1.OperatingNetGrowth term is
+				// discounted by factor to the power of the year.
+				result += Operating_Net / factor + Module1.OperatingNetGrowth(Operating_Net, SP.Calc_Rent, Operating_Net_GrowingCoef) / Module1.pow(factor, year);
+				year = checked(year + 1);
 			}
 			return result;
 		}
 
-		protected virtual void Dispose([MarshalAs(UnmanagedType.U1)] bool A_0)
+		protected virtual void Dispose([MarshalAs(UnmanagedType.U1)] bool disposing)
 		{
-			if (!A_0)
+			if (!disposing)
 			{
 				return;
 			}
