@@ -40,9 +40,9 @@ namespace VALVIREX {
 		}
 
 		//-------------------------------------------------------------------------------------
-        protected virtual void Dispose(bool A_0)
+        protected virtual void Dispose(bool disposing)
         {
-            if (A_0)
+            if (disposing)
             {
                 if (Font != null)
                 {

@@ -92,9 +92,9 @@ namespace VALVIREX
 			Label_dY = Source.Label_dY;
 		}
 
-		protected virtual void Dispose([MarshalAs(UnmanagedType.U1)] bool A_0)
+		protected virtual void Dispose([MarshalAs(UnmanagedType.U1)] bool disposing)
 		{
-			if (!A_0)
+			if (!disposing)
 			{
 				return;
 			}

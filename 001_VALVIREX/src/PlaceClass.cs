@@ -25,7 +25,7 @@ namespace VALVIREX {
 			Reset();
 		}
 
-        protected virtual void Dispose(bool A_0)
+        protected virtual void Dispose(bool disposing)
         {
         }
 		

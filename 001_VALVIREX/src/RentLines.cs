@@ -21,9 +21,9 @@ namespace VALVIREX
 			this.Reset();
 		}
 
-		protected virtual void Dispose(bool A_0)
+		protected virtual void Dispose(bool disposing)
 		{
-			if (A_0)
+			if (disposing)
 			{
 				this.DisposeMembers();
 			}

@@ -52,11 +52,11 @@ namespace VALVIREX {
 		}
 
 		//-----------------------------------------------------------------------------------------------
-        protected virtual void Dispose(bool A_0)
+        protected virtual void Dispose(bool disposing)
         {
             // Only the explicit Dispose path releases the held values. No finalizer is declared,
             // so a false argument does nothing.
-            if (A_0)
+            if (disposing)
             {
                 if (Cost != null)
                 {

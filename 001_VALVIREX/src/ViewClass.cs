@@ -19,9 +19,9 @@ namespace VALVIREX {
 		public SubViewClass  Property;			// Property results
 		public SubViewClass  PropertyCat;		// Property results without before / after
 
-        protected virtual void Dispose(bool A_0)
+        protected virtual void Dispose(bool disposing)
         {
-            if (A_0)
+            if (disposing)
             {
                 if (Header != null)
                 {

@@ -22,7 +22,7 @@ namespace VALVIREX {
 			reset();
 		}
 
-        protected virtual void Dispose(bool A_0)
+        protected virtual void Dispose(bool disposing)
         {
         }
 
