@@ -69,6 +69,7 @@ Public Class PrintTests
                 Assert.Contains("Sum" & vbTab & "-" & vbTab & "601.67" & vbTab, Clipboard.GetText())
                 ' With one measure fewer, a redraw of the open table ends with the sum row.
                 GP.DeleteMeasure(6)
+                F.DrawData()
                 R.Acumulerat.Checked = True
                 Assert.Equal({7, "Sum"}, {R.DG.RowCount, R.DG.Rows(6).Cells(0).Value})
                 R.Close()
