@@ -40,6 +40,22 @@ Public Class PrintTests
             End Sub)
     End Sub
 
+    <Fact>
+    Public Sub FilePrintGraphShowsTheChosenDiagram()
+        Run(Sub()
+                Dim F = MainForm()
+                F.RunningCostsToolStripMenuItem1.PerformClick()
+                F.TotalConceptGraphToolStripMenuItem.PerformClick()
+                Dim G = TotalTool_2015.My.MyProject.Forms.GraphPrint
+                G.Refresh()
+                ' The running costs' heat bars are orange-red, a colour the total concept graph lacks.
+                Dim Image = CType(G.PB.Image, Bitmap)
+                G.Close()
+                F.TotalConceptToolStripMenuItem1.PerformClick()
+                Assert.Contains(Enumerable.Range(0, Image.Width), Function(x) Image.GetPixel(x, Image.Height * 3 \ 4).ToArgb() = Color.OrangeRed.ToArgb())
+            End Sub)
+    End Sub
+
     ''' <summary>
     ''' The table is printed in two blocks of columns, one below the other, each closed by the
     ''' bottom line of the last measure's row.
