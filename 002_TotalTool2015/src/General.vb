@@ -1012,4 +1012,13 @@ Module General
     Public SpecialMulti_Name_2 As String
     Public SpecialMulti_Value_2 As Single
 
+    ''' <summary>
+    ''' Shows NewImage in PB and frees the image it replaces.
+    ''' </summary>
+    Public Sub ReplaceImage(ByVal PB As PictureBox, ByVal NewImage As Image)
+        Dim OldImage As Image = PB.Image
+        PB.Image = NewImage
+        If OldImage IsNot Nothing Then OldImage.Dispose()
+    End Sub
+
 End Module

@@ -277,17 +277,13 @@ Public Class RapportDataForm
 
         ' A missing picture file leaves the old image in place and is not reported.
         If System.IO.File.Exists(FileName_1_TextBox.Text) Then
-            Dim oldImage As Image = PictureBox1.Image
-            PictureBox1.Image = New Bitmap(FileName_1_TextBox.Text)
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            ReplaceImage(PictureBox1, New Bitmap(FileName_1_TextBox.Text))
         End If
 
         FileName_2_TextBox.Text = Condinatio(GP.report.picture_2)
 
         If System.IO.File.Exists(FileName_2_TextBox.Text) Then
-            Dim oldImage As Image = PictureBox2.Image
-            PictureBox2.Image = New Bitmap(FileName_2_TextBox.Text)
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            ReplaceImage(PictureBox2, New Bitmap(FileName_2_TextBox.Text))
         End If
     End Sub
 
@@ -325,9 +321,7 @@ Public Class RapportDataForm
         If iResult = DialogResult.OK Then
             FileName_1_TextBox.Text = OpenFileDialog.FileName
 
-            Dim oldImage As Image = PictureBox1.Image
-            PictureBox1.Image = New Bitmap(FileName_1_TextBox.Text)
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            ReplaceImage(PictureBox1, New Bitmap(FileName_1_TextBox.Text))
         End If
     End Sub
 
@@ -338,9 +332,7 @@ Public Class RapportDataForm
         If iResult = DialogResult.OK Then
             FileName_2_TextBox.Text = OpenFileDialog.FileName
 
-            Dim oldImage As Image = PictureBox2.Image
-            PictureBox2.Image = New Bitmap(FileName_2_TextBox.Text)
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            ReplaceImage(PictureBox2, New Bitmap(FileName_2_TextBox.Text))
         End If
     End Sub
 

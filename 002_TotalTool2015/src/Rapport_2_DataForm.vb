@@ -563,9 +563,7 @@ Public Class Rapport_2_DataForm
         dialog_Status = OpenFileDialog.ShowDialog()
         If dialog_Status = DialogResult.OK Then
             FileName_1_TextBox.Text = OpenFileDialog.FileName
-            Dim oldImage As Image = PictureBox1.Image
-            PictureBox1.Image = New Bitmap(FileName_1_TextBox.Text)
-            If oldImage IsNot Nothing Then oldImage.Dispose()
+            ReplaceImage(PictureBox1, New Bitmap(FileName_1_TextBox.Text))
         End If
 
     End Sub

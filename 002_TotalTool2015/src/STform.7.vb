@@ -316,9 +316,7 @@ Partial Public Class STform
         p2.X = 1000 : p2.Y = 500
         Draw.DrawLine(MyPen1, p1, p2)
         MyPen1.Dispose()
-        Dim OldImage As Drawing.Image = RentLines_LineType_PictureBox.Image
-        RentLines_LineType_PictureBox.Image = myImage
-        If OldImage IsNot Nothing Then OldImage.Dispose()
+        ReplaceImage(RentLines_LineType_PictureBox, myImage)
         ' The Graphics object, the pen and the replaced image are disposed. The new bitmap stays in use as the picture box image.
         Draw.Dispose()
     End Sub

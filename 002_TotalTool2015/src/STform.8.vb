@@ -265,9 +265,7 @@ Partial Public Class STform
         Pen.Width = 1
         g.DrawEllipse(Pen, x, y, br, hö)
 
-        Dim OldMap As Image = Curve_PictureBox.Image
-        Curve_PictureBox.Image = NewMap
-        If OldMap IsNot Nothing Then OldMap.Dispose()
+        ReplaceImage(Curve_PictureBox, NewMap)
 
         Pen.Dispose()
         Brush.Dispose()
