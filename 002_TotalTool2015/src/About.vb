@@ -47,7 +47,7 @@ Public Class About
 
         ThisVersionText.Text = L.Text(Me, "Version") + " " + General.ThisVersion + " " + L.Text(Me, "Date") + " " + General.ThisDate
 
-        If IsNewerVersion(MyParts(2), General.ThisVersion) Then
+        If VersionKey(MyParts(2)) > VersionKey(General.ThisVersion) Then
             LatestVersionText.Text = L.Text(Me, "Latest avilably version are") + " " + MyParts(2) + " " + L.Text(Me, "with date") + " " + MyParts(4)
 
             Update_Button.Visible = True
@@ -83,21 +83,4 @@ Public Class About
         Process.Start(MyString)
 
     End Sub
-
-    Private Function IsNewerVersion(online As String, current As String) As Boolean
-        Dim a() As String = online.Trim().Split("."c)
-        Dim b() As String = current.Trim().Split("."c)
-        For i As Integer = 0 To Math.Max(a.Length, b.Length) - 1
-            Dim sa As String = If(i < a.Length, a(i), "0")
-            Dim sb As String = If(i < b.Length, b(i), "0")
-            Dim x As Integer = 0
-            Dim y As Integer = 0
-            If Integer.TryParse(sa, x) AndAlso Integer.TryParse(sb, y) Then
-                If x <> y Then Return x > y
-            ElseIf sa <> sb Then
-                Return String.CompareOrdinal(sa, sb) > 0
-            End If
-        Next
-        Return False
-    End Function
 End Class

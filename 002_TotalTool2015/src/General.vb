@@ -1013,6 +1013,15 @@ Module General
     Public SpecialMulti_Value_2 As Single
 
     ''' <summary>
+    ''' A version such as "2.10.3" as "002010003", so that versions compare part by part as text.
+    ''' Missing parts count as 0.
+    ''' </summary>
+    Public Function VersionKey(ByVal Version As String) As String
+        Dim Parts() = Split(Version & "..", ".")
+        Return Format(Val(Parts(0)), "000") & Format(Val(Parts(1)), "000") & Format(Val(Parts(2)), "000")
+    End Function
+
+    ''' <summary>
     ''' Shows NewImage in PB and frees the image it replaces.
     ''' </summary>
     Public Sub ReplaceImage(ByVal PB As PictureBox, ByVal NewImage As Image)

@@ -202,13 +202,8 @@ Partial Public Class STform
                 Dim S7 = Replace(S6, ">", "<")
 
                 Dim Parts() = Split(S7, "<")
-                Dim K() = Split(Parts(2), ".")
-                Dim J() = Split(ThisVersion, ".")
 
-                Dim WebVersion = Format(Val(K(0)), "000") & Format(Val(K(1)), "000") & Format(Val(K(2)), "000")
-                Dim OwnVersion = Format(Val(J(0)), "000") & Format(Val(J(1)), "000") & Format(Val(J(2)), "000")
-
-                If WebVersion > OwnVersion Then
+                If VersionKey(Parts(2)) > VersionKey(ThisVersion) Then
                     ThisVersionText.Text = L.Text(About, "Version") & " " & ThisVersion & " " & L.Text(About, "Date") & " " & ThisDate
                     LatestVersionText.Text = L.Text(About, "Latest avilably version are") & " " & Parts(2) & " " & L.Text(About, "with date") & " " & Parts(4)
                     Update_Button.Visible = True
