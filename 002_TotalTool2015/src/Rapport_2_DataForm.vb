@@ -804,7 +804,7 @@ Public Class Rapport_2_DataForm
                 ' GetScrollInfo needs cbSize to hold the structure size before the call.
                 Inf.cbSize = Len(Inf)
                 If GetScrollInfo(Me.Handle, SB_VERT, Inf) Then
-                    Return GetScrollPos(Me.Handle, SB_VERT)
+                    Return Inf.nPos
                 End If
                 Return 0
             End Get
