@@ -90,6 +90,7 @@ Public Class DialogsTests
             Assert.Equal(850.0, EuroVal_dbl(GP.Saving_Heat(0).Energy_After.Text), 6)
             B = Open()
             Assert.Equal(1, B.CPB_H.SelectedIndex)
+            Assert.Contains("/m²", CStr(B.CPB_W.Items(1)))     ' water's second entry is per m², as it is read
             Assert.Equal("100", B.Consumption_Heat_TextBox.Text)
             B.PropertyValue_TextBox.Text = CStr(Value / 1000000)
             B.CPB_H.SelectedIndex = 0

@@ -27,6 +27,8 @@ Public Class LibraryTests
         ' The saving's present value at 5 % over 10 years, 77217.35, over the investment.
         Assert.Equal(0.7721735, P.Result(1).Profit.Result, 5)
         Assert.True(P.LCC(1).Total.Result <> 0)
+        ' The cash flow value: the saving, grown by 2 %, over 10 years at 5 %.
+        Assert.Equal(77217.35 * 1.02, P.Result(1).Cashflow, 1)
         ' A 4-year life in the 10-year period: bought again at 4 and 8, half of that left at year 10.
         Assert.Equal(50000.0 / 1.05 ^ 10, Example("100", "4", "10").LCC(1).Restvalue.Result, 6)
     End Sub

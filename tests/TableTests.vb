@@ -129,6 +129,8 @@ Public Class TableTests
             Assert.Equal("0.00", Cell(F, -1, 3))
             F.Data_Grid.Rows(0).Cells(Col(3)).Value = ""
             Assert.Equal(0.0, GP.Investment(1).Result)
+            F.Data_Grid.Rows(0).Cells(Col(4)).Value = "12,5"
+            Assert.Equal(12.5, GP.LifeTime(1))
         End Sub)
     End Sub
 
@@ -272,6 +274,7 @@ Public Class TableTests
         OnNew(3, Sub(F)
             Dim M = Edit(F, 2)
             M.IndataMenu_Investment_TextBox.Text = "50"
+            M.Fixplace_TextBox.Text = ""
             Raise(M.IndataMenu_OkButton)
             Assert.Equal("250.00", Cell(F, -1, 3))
             M = Edit(F, 1)

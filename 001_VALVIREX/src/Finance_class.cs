@@ -71,9 +71,9 @@ namespace VALVIREX
 			// returns 0.
 			while (year <= SP.Calc_Time)
 			{
-				// Operating_Net / factor is the same every period; only the Module1.OperatingNetGrowth term is
-				// discounted by factor to the power of the year.
-				result += Operating_Net / factor + Module1.OperatingNetGrowth(Operating_Net, SP.Calc_Rent, Operating_Net_GrowingCoef) / Module1.pow(factor, year);
+				// The operating net and its Module1.OperatingNetGrowth term are both discounted by
+				// factor to the power of the year.
+				result += Operating_Net / Module1.pow(factor, year) + Module1.OperatingNetGrowth(Operating_Net, SP.Calc_Rent, Operating_Net_GrowingCoef) / Module1.pow(factor, year);
 				year = checked(year + 1);
 			}
 			return result;

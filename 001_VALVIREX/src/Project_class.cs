@@ -1517,7 +1517,7 @@ namespace VALVIREX
 							}
 							else
 							{
-								EnergyPerCost_ = Saving / PowerPrice[2];
+								EnergyPerCost_ = Saving / PowerPrice[3];
 							}
 						}
 						else if (PowerPrice[4] < LevelBefore - Saving)
@@ -1537,7 +1537,7 @@ namespace VALVIREX
 
 							if (PowerPrice[1] > 0.000000000001)
 							{
-								EnergyPerCost_ = EnergyPerCost_ + (Saving - LevelBefore - PowerPrice[4]) / PowerPrice[1];
+								EnergyPerCost_ = EnergyPerCost_ + (Saving - LevelBefore + PowerPrice[4]) / PowerPrice[1];
 							}
 						}
 						else
@@ -1552,7 +1552,7 @@ namespace VALVIREX
 							}
 							if (PowerPrice[2] > 0.000000000001)
 							{
-								EnergyPerCost_ = EnergyPerCost_ + (Saving - LevelBefore - PowerPrice[5]) / PowerPrice[2];
+								EnergyPerCost_ = EnergyPerCost_ + (Saving - LevelBefore + PowerPrice[5]) / PowerPrice[2];
 							}
 						}
 					}
@@ -1581,7 +1581,7 @@ namespace VALVIREX
 							}
 							if (PowerPrice[1] > 0.000000000001)
 							{
-								EnergyPerCost_ = EnergyPerCost_ + (Saving - LevelBefore - PowerPrice[4]) / PowerPrice[1];
+								EnergyPerCost_ = EnergyPerCost_ + (Saving - LevelBefore + PowerPrice[4]) / PowerPrice[1];
 							}
 						}
 					}
@@ -1624,7 +1624,7 @@ namespace VALVIREX
 							}
 							if (PowerPrice[1] > 0.000000000001)
 							{
-								EnergyPerCost_ = EnergyPerCost_ + (Saving - LevelBefore - PowerPrice[4]) / PowerPrice[1];
+								EnergyPerCost_ = EnergyPerCost_ + (Saving - LevelBefore + PowerPrice[4]) / PowerPrice[1];
 							}
 						}
 					}
@@ -2745,7 +2745,7 @@ namespace VALVIREX
 
 				if (CoolEnabled == true)
 				{
-					Saving_Total[No].PowerCost.Result = Saving_Total[No].PowerCost.Result + Saving_El_Int[No].PowerCost.Result;
+					Saving_Total[No].PowerCost.Result = Saving_Total[No].PowerCost.Result + Saving_Cool[No].PowerCost.Result;
 				}
 
 				if (WaterEnabled == true)
@@ -2766,7 +2766,7 @@ namespace VALVIREX
 
 				if (CoolEnabled == true)
 				{
-					Saving_Total[No].PowerCost_After.Result = Saving_Total[No].PowerCost_After.Result + Saving_El_Int[No].PowerCost_After.Result;
+					Saving_Total[No].PowerCost_After.Result = Saving_Total[No].PowerCost_After.Result + Saving_Cool[No].PowerCost_After.Result;
 				}
 
 				if (WaterEnabled == true)
@@ -2799,6 +2799,7 @@ namespace VALVIREX
 
 				// Before ----------------------------------------------------
 
+				Saving_Total[No].PowerCost.Result = 0;
 				Saving_Total[No].PowerCost.Result = Saving_Total[No].PowerCost.Result + Saving_Heat[No].PowerCost.Result;
 				Saving_Total[No].PowerCost.Result = Saving_Total[No].PowerCost.Result + Saving_El[No].PowerCost.Result;
 				if (SplitElEnabled == true)
@@ -2819,6 +2820,7 @@ namespace VALVIREX
 
 
 				//After---------------------------
+				Saving_Total[No].PowerCost_After.Result = 0;
 				Saving_Total[No].PowerCost_After.Result = Saving_Total[No].PowerCost_After.Result + Saving_Heat[No].PowerCost_After.Result;
 				Saving_Total[No].PowerCost_After.Result = Saving_Total[No].PowerCost_After.Result + Saving_El[No].PowerCost_After.Result;
 				if (SplitElEnabled == true)

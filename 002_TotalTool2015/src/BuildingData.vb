@@ -64,9 +64,9 @@ Public Class BuildingData
         SetCombo_X3(CPB_C, Temp.Cool, AfterText, BeforText, PerAreaText)
         'Spala
         AfterText = "m³/" & L.Text(Me, "peryear")
-        ' Water keeps the cost unit from BeforText as its second entry and uses its stored index
-        ' directly.
-        SetCombo_X2(CPB_W, Temp.Water.Consum_Index, AfterText, BeforText)    'Sätt Combo
+        ' Water's second entry is its volume per m² in litres, which EnergyComboChange shows, and
+        ' it uses its stored index directly.
+        SetCombo_X2(CPB_W, Temp.Water.Consum_Index, AfterText, "l/m²," & L.Text(Me, "year"))    'Sätt Combo
         'Hjälpel
         Consumption_Aux_TextBox.Text = Temp.Aux.Cost
         ' Auxiliary energy is entered as a cost, so only the cost unit is shown.

@@ -864,7 +864,7 @@ Module General
     ''' Val reads the leading number and stops at the first character it cannot use. So "1,5" gives
     ''' 1.5, "abc" gives 0, and "1.234,5" becomes "1.234.5", which gives 1.234.
     ''' </summary>
-    Public Function EuroVal(ByVal Text As String) As VariantType
+    Public Function EuroVal(ByVal Text As String) As Double
         Dim A As String, v As Double
         A = Replace(Text, ",", ".")
         v = Val(A)

@@ -366,9 +366,9 @@ Partial Public Class MeasurEdit_Form
         GP.LifeTime(Row) = Val(ThisDecSign(IndataMenu_Lifetime_TextBox.Text))
         GP.Enabled(Row) = Enabled_CheckBox.Checked
         GP.FixPlace(Row) = Fixplace_CheckBox.Checked
-        ' The text is converted to Integer implicitly. Empty or non-numeric text throws, and a
-        ' fractional entry is rounded, for example 2.5 to 2.
-        Dim ff As Integer = Fixplace_TextBox.Text
+        ' Val reads empty or non-numeric text as 0, and a fractional entry is rounded, for example
+        ' 2.5 to 2.
+        Dim ff As Integer = CInt(Val(Fixplace_TextBox.Text))
         ' The fixed place is kept within 1 to NoMeasures. With 6 measures, an entry of 0 is stored
         ' as 1 and an entry of 9 is stored as 6.
         If ff < 1 Then ff = 1

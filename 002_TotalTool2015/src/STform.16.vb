@@ -195,7 +195,7 @@ Partial Class STform
             If File.Exists(PathName + "\totaltool_2_setup.exe") Then File.Delete(PathName + "\totaltool_2_setup.exe")
             httpclient = New System.Net.WebClient
             AddHandler httpclient.DownloadFileCompleted, AddressOf Downloaded
-            httpclient.DownloadFileAsync(New Uri("http://updates.example/totaltool_2_setup.exe"), PathName + "\totaltool_2_setup.exe")
+            httpclient.DownloadFileAsync(New Uri("https://updates.example/totaltool_2_setup.exe"), PathName + "\totaltool_2_setup.exe")
         End If
 
     End Sub
