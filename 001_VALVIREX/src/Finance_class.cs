@@ -71,9 +71,9 @@ namespace VALVIREX
 			// returns 0.
 			while (year <= SP.Calc_Time)
 			{
-				// The operating net and its Module1.OperatingNetGrowth term are both discounted by
+				// The operating net and its Module1.OperatingNetGrowth term are discounted together by
 				// factor to the power of the year.
-				result += Operating_Net / Module1.pow(factor, year) + Module1.OperatingNetGrowth(Operating_Net, SP.Calc_Rent, Operating_Net_GrowingCoef) / Module1.pow(factor, year);
+				result += (Operating_Net + Module1.OperatingNetGrowth(Operating_Net, SP.Calc_Rent, Operating_Net_GrowingCoef)) / Module1.pow(factor, year);
 				year = checked(year + 1);
 			}
 			return result;
